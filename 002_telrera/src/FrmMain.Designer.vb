@@ -1,0 +1,83 @@
+Option Strict Off
+Option Explicit On
+
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataColumn75 As System.Data.DataColumn
+    Friend WithEvents DataColumn76 As System.Data.DataColumn
+    Friend WithEvents DataColumn77 As System.Data.DataColumn
+    Friend WithEvents DataColumn78 As System.Data.DataColumn
+    Friend WithEvents DataColumn79 As System.Data.DataColumn
+    Friend WithEvents DataColumn80 As System.Data.DataColumn
+    Friend WithEvents DataColumn81 As System.Data.DataColumn
+    Friend WithEvents DataColumn82 As System.Data.DataColumn
+    Friend WithEvents DataColumn83 As System.Data.DataColumn
+    Friend WithEvents DataColumn84 As System.Data.DataColumn
+    Friend WithEvents DataColumn14 As System.Data.DataColumn
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents tbInfo As System.Windows.Forms.ToolBar
+    Friend WithEvents bEditInfo As System.Windows.Forms.ToolBarButton
+    Friend WithEvents sComm As System.Windows.Forms.ColumnHeader
+    Friend WithEvents tbMain As System.Windows.Forms.ToolBar
+    Friend WithEvents bFileOpen As System.Windows.Forms.ToolBarButton
+    Friend WithEvents mnuTerra As System.Windows.Forms.MenuItem
+    Friend WithEvents bSaveFile As System.Windows.Forms.ToolBarButton
+    Friend WithEvents bTerra As System.Windows.Forms.ToolBarButton
+    Friend WithEvents bFillForAll As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents bExit As System.Windows.Forms.ToolBarButton
+    Friend WithEvents bXPlus As System.Windows.Forms.ToolBarButton
+    Friend WithEvents bXMinus As System.Windows.Forms.ToolBarButton
+    Friend WithEvents bYP As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents bYPlus As System.Windows.Forms.ToolBarButton
+    Friend WithEvents bYMinus As System.Windows.Forms.ToolBarButton
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
+    Friend WithEvents mnuZmist As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReg As System.Windows.Forms.MenuItem
+    Friend WithEvents DataColumn10 As System.Data.DataColumn
+    Friend WithEvents DataTable6 As System.Data.DataTable
+    Friend WithEvents DataColumn11 As System.Data.DataColumn
+    Friend WithEvents DataColumn13 As System.Data.DataColumn
+    Friend WithEvents DataColumn25 As System.Data.DataColumn
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuChek As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuErrList As System.Windows.Forms.MenuItem
+    Friend WithEvents bChek As System.Windows.Forms.ToolBarButton
+    Friend WithEvents bShowErr As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+    Friend WithEvents ToolBarButton4 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbReg As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbDzk As System.Windows.Forms.ToolBarButton
+    Friend WithEvents DataColumn33 As System.Data.DataColumn
+    Friend WithEvents DataColumn36 As System.Data.DataColumn
+    Friend WithEvents DataColumn37 As System.Data.DataColumn
+    Friend WithEvents pStatus As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents tZone As System.Windows.Forms.TextBox
+    Friend WithEvents DataColumn38 As System.Data.DataColumn
+    Friend WithEvents DataColumn39 As System.Data.DataColumn
+    Friend WithEvents lStatus As System.Windows.Forms.Label
+    Friend WithEvents mnuServise As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuUmPozn As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents cMnuEdit As System.Windows.Forms.MenuItem
+    Friend WithEvents cMnuAll As System.Windows.Forms.MenuItem
+    Friend WithEvents cMnuR As System.Windows.Forms.MenuItem
+    Friend WithEvents cMnuDzk As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuKartka As System.Windows.Forms.MenuItem
+    Friend WithEvents ToolBarButton5 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbKart As System.Windows.Forms.ToolBarButton
+    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSelect As System.Windows.Forms.MenuItem
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents ToolBarButton6 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbFind As System.Windows.Forms.ToolBarButton
+    Friend WithEvents Splitter3 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter4 As System.Windows.Forms.Splitter
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+End Class
