@@ -919,8 +919,8 @@ Module mdlMain
                     SetNewValueForParcel(BD, parId, sKey, Lst, lstDL)
                 Case "lm"
                     If CurrentButton = 1 Then
-                        arVal = Split(myValue, ",")
-                        kls.FillCmbCls(frmC.lstKls, sKey, arVal(0).ToString)
+                        arrVal = Split(myValue, ",")
+                        kls.FillCmbCls(frmC.lstKls, sKey, arrVal(0).ToString)
                         frmC.lKey.Text = "Ключ " & sKey.ToUpper
                         frmC.ShowDialog(mFrm)
                     Else
@@ -929,8 +929,8 @@ Module mdlMain
                     End If
                     SetNewValueForParcel(BD, parId, sKey, Lst, lstDL)
                 Case "pf", "cv", "cp", "kz"
-                    arVal = Split(myValue, ",")
-                    kls.FillCmbCls(frmC.lstKls, sKey, arVal(0).ToString)
+                    arrVal = Split(myValue, ",")
+                    kls.FillCmbCls(frmC.lstKls, sKey, arrVal(0).ToString)
                     frmC.lKey.Text = "Ключ " & sKey.ToUpper
                     frmC.ShowDialog(mFrm)
                     If NewValue.Length > 0 Then
@@ -1064,14 +1064,14 @@ Module mdlMain
                     End If
                     SetNewValueForOwner(BD, ObjId, sKey, Lst)
                 Case "fg", "ed", "gr"
-                    arVal = Split(myValue, ",")
-                    kls.FillCmbCls(frmC.lstKls, sKey, arVal(0).ToString)
+                    arrVal = Split(myValue, ",")
+                    kls.FillCmbCls(frmC.lstKls, sKey, arrVal(0).ToString)
                     frmC.lKey.Text = "Ключ " & sKey.ToUpper
                     frmC.ShowDialog(mFrm)
                     SetNewValueForOwner(BD, ObjId, sKey, Lst)
                 Case "cn"
-                    arVal = Split(myValue, ",")
-                    kls.FillCmbCls(frmC.lstKls, sKey, arVal(0).ToString)
+                    arrVal = Split(myValue, ",")
+                    kls.FillCmbCls(frmC.lstKls, sKey, arrVal(0).ToString)
                     frmC.lKey.Text = "Ключ " & sKey.ToUpper
                     frmC.ShowDialog(mFrm)
                     If NewValue.Length > 0 Then
