@@ -448,9 +448,9 @@ Partial Public Class frmMain
         frmM.prBar.Minimum = 0
         frmM.prBar.Visible = True
 
-        ' Every line up to the first "///" or "\\\" marker becomes a point, unless a point with
-        ' the same X and Y already exists.
-        For ii = 0 To lines.Length - 2
+        ' Every line after the owner and count lines, up to the first "///" or "\\\" marker,
+        ' becomes a point, unless a point with the same X and Y already exists.
+        For ii = 2 To lines.Length - 2
 
             If lines(ii) <> "///" And lines(ii) <> "\\\" Then
                 If ChekForPoints(mData, Val(GetPoints(lines(ii), PointsSpliter.PointX)), Val(GetPoints(lines(ii), PointsSpliter.PointY))) = False Then
@@ -505,6 +505,15 @@ Partial Public Class frmMain
                     End If
 
                     lastyear = GetPoints(lines(ii), PointsSpliter.PointX)
+                    ' The point becomes the parcel's next boundary point, in file order.
+                    dTempRow2 = mData.Tables("point").NewRow
+                    dTempRow2("point_id") = ChekForPoints(mData, Val(GetPoints(lines(ii), PointsSpliter.PointX)), Val(GetPoints(lines(ii), PointsSpliter.PointY)))
+                    dTempRow2("point_pp") = nn
+                    dTempRow2("obj_type") = 1
+                    dTempRow2("obj_id") = parcelId
+                    mData.Tables("point").Rows.Add(dTempRow2)
+                    nn += 1
+                    frmM.prBar.myValue = ii
                 Else
 
                     Exit For
@@ -512,6 +521,8 @@ Partial Public Class frmMain
 
             End If
         Next
+        dTempRow("area") = GetArea(mData, parcelId, 1)
+        frmM.prBar.Visible = False
     End Sub
 
     Private Sub stBar_PanelClick(ByVal sender As Object, ByVal e As System.Windows.Forms.StatusBarPanelClickEventArgs) Handles stBar.PanelClick

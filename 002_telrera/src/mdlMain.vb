@@ -296,10 +296,11 @@ Module mdlMain
                             End If
                         End If
                     ' NO, AO, KO and PO share one lease row per parcel block. Whichever of them
-                    ' comes first creates it.
+                    ' comes first creates it and adds it to the orenda table.
                     Case "NO"
                         If MySR = False Then
                             orendaRow = BD.Tables("orenda").NewRow
+                            BD.Tables("orenda").Rows.Add(orendaRow)
                             MySR = True
                         End If
                         orendaRow("nm") = GetStrings(strLine(nn).ToString)
@@ -307,6 +308,7 @@ Module mdlMain
                     Case "AO"
                         If MySR = False Then
                             orendaRow = BD.Tables("orenda").NewRow
+                            BD.Tables("orenda").Rows.Add(orendaRow)
                             MySR = True
                         End If
                         orendaRow("au") = GetStrings(strLine(nn).ToString)
@@ -316,6 +318,7 @@ Module mdlMain
                     Case "KO"
                         If MySR = False Then
                             orendaRow = BD.Tables("orenda").NewRow
+                            BD.Tables("orenda").Rows.Add(orendaRow)
                             MySR = True
                         End If
                         orendaRow("kf") = GetStrings(strLine(nn).ToString)
@@ -323,6 +326,7 @@ Module mdlMain
                     Case "PO"
                         If MySR = False Then
                             orendaRow = BD.Tables("orenda").NewRow
+                            BD.Tables("orenda").Rows.Add(orendaRow)
                             MySR = True
                         End If
                         orendaRow("pp") = GetStrings(strLine(nn).ToString)
