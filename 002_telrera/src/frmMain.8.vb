@@ -457,4 +457,50 @@ Partial Public Class frmMain
 
 #End Region
 
+    ''' <summary>
+    ''' Makes the registration card of parcel pId as a new Word document: the parcel's keys, then
+    ''' each owner's, then each land part's, with the captions of lstInfo. Word is shown once the
+    ''' card is written.
+    ''' </summary>
+    Private Sub CreateKart(ByVal pId As Integer)
+        Try
+            Dim aRow As DataRow, aRows() As DataRow
+            Dim pRow As DataRow, pRows() As DataRow
+            Dim wd As New Word.Application, wDoc As Word.Document
+            pRows = mData.Tables("parcel").Select("id=" & pId)
+            wDoc = wd.Documents.Add
+            ' vbCr ends a paragraph in Word.
+            With wDoc.Content
+                .InsertAfter("РЕЄСТРАЦІЙНА КАРТКА" & vbCr)
+                .InsertAfter("ДІЛЯНКА" & vbCr)
+                For Each pRow In pRows
+                    .InsertAfter("Повний кадастровий номер земельної ділянки (0 - ділянка приймається): " & pRow.Item("kk") & vbCr)
+                    .InsertAfter("Код земельної ділянки (для ДЗК повинен містити 7 символів): " & pRow.Item("sc") & vbCr)
+                    .InsertAfter("Кадастрова зона, до якої належить земельна ділянка: " & pRow.Item("zn") & vbCr)
+                    .InsertAfter("Адреса земельної ділянки: " & pRow.Item("ad") & vbCr)
+                    .InsertAfter("Площа земельної ділянки: " & Format(pRow.Item("area") / 10000, "0.0000") & " га." & vbCr)
+                    .InsertAfter("Цільове призначення земельної ділянки: " & pRow.Item("cp") & vbCr)
+                    .InsertAfter("Форма власності: " & pRow.Item("pf") & vbCr)
+                Next
+                .InsertAfter("ВЛАСНИК" & vbCr)
+                aRows = mData.Tables("ownship").Select("parcel_id=" & pId)
+                For Each aRow In aRows
+                    .InsertAfter("Назва власника: " & aRow.Item("nm") & vbCr)
+                    .InsertAfter("Код власника: " & aRow.Item("kf") & vbCr)
+                    .InsertAfter("Паспортні дані власника: " & aRow.Item("pp") & vbCr)
+                    .InsertAfter("Адреса власника: " & aRow.Item("au") & vbCr)
+                Next
+                .InsertAfter("УГІДДЯ" & vbCr)
+                aRows = mData.Tables("part").Select("parcel_id=" & pId)
+                For Each aRow In aRows
+                    .InsertAfter("Тип угіддя: " & aRow.Item("cn") & vbCr)
+                    .InsertAfter("Площа угіддя: " & Format(aRow.Item("area") / 10000, "0.0000") & " га." & vbCr)
+                Next
+            End With
+            wd.Visible = True
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Додаткова інформація")
+        End Try
+    End Sub
+
 End Class
