@@ -389,7 +389,7 @@ Public Class DopInfo
                 lvwNew.Text = strItem
                 fLS.lstVal.Items.Add(lvwNew)
             Next
-            If strBuf.Length = 6 Then
+            If strBuf.Length = 7 Then
                 fLS.tKode.Text = strBuf(0).ToString
                 If strBuf(1) = "З" Then
                     fLS.Zakon.Checked = True
