@@ -3,7 +3,8 @@ Module mdlDop
     ''' The dialogs hand their result back through sValue; frmTV and frmTM clear it on load and
     ''' leave it empty on cancel.
     ''' </summary>
-    Public sValue, tmpValue As String
+    Public sValue As String
+    Public tmpValue As String = ""
     Public ddx, ddy As Double
     Public nx, ny As Double
     Public Sub GetCheketPV(ByVal mChr As String, ByVal frm As frmPV)
