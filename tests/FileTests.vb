@@ -1,9 +1,27 @@
 Public Class FileTests
-    ''' <summary>Файл → Відкрити: the file dialog, then the code page dialog.</summary>
-    Friend Shared Sub Open(ByVal f As frmMain, ByVal file As String, Optional ByVal dos As Boolean = False)
-        Ui.Answer(Sub() f.mnuFOpen.PerformClick(), Ui.FileName(Ui.Data(file)),
-                  Ui.Fill(Sub(p) CType(p, frmPage).rbAdd.Checked = dos, "bOk"), Ui.Click("No"))
+    ''' <summary>Файл → Відкрити: the file dialog, frmOpen (add or new) once parcels are loaded, then
+    ''' the code page dialog; the first load sets the zone, and its question is answered No.</summary>
+    Friend Shared Sub Open(ByVal f As frmMain, ByVal file As String, Optional ByVal dos As Boolean = False, Optional ByVal add As Boolean = False)
+        Dim first As Boolean = f.mData.Tables("parcel").Rows.Count = 0
+        Dim answers As New List(Of Action(Of Form)) From {Ui.FileName(Ui.Data(file))}
+        If Not first Then answers.Add(Ui.Fill(Sub(o) CType(o, frmOpen).rbAdd.Checked = add, "bOk"))
+        answers.Add(Ui.Fill(Sub(p) CType(p, frmPage).rbAdd.Checked = dos, "bOk"))
+        If first Then answers.Add(Ui.Click("No"))
+        Ui.Answer(Sub() f.mnuFOpen.PerformClick(), answers.ToArray())
     End Sub
+
+    ''' <summary>Calls one of frmMain's file writers, which only a registered copy reaches.</summary>
+    Private Shared Sub Write(ByVal f As frmMain, ByVal writer As String, ByVal ParamArray args() As Object)
+        GetType(frmMain).GetMethod(writer, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, args)
+    End Sub
+
+    Private Shared Function Rows(ByVal ds As DataSet, ByVal table As String, ByVal where As String) As DataRow()
+        Return ds.Tables(table).Select(where)
+    End Function
+
+    Private Shared Function Col(ByVal ds As DataSet, ByVal table As String, ByVal where As String, ByVal column As String) As Object()
+        Return (From r In ds.Tables(table).Select(where) Select r(column)).ToArray()
+    End Function
 
     ' J1: both parcels of the ДЗК layout are read, listed and counted.
     <Fact>
@@ -19,18 +37,199 @@ Public Class FileTests
         End Using
     End Sub
 
-    ' J2: one parcel per ART file, its owner from line 1, its 4 points as the boundary.
+    ' J1, the reader's two layouts (SC per parcel after SR; SR,SC= on one line): the same parcels,
+    ' owners, parts and areas (GetArea) from either; in the district layout FL 17 is out of work.
+    <Theory, InlineData("a_mode2_dzk.in4", True), InlineData("b_mode1_district.in4", False)>
+    Public Sub ReadsBothLayouts(ByVal file As String, ByVal secondInWork As Boolean)
+        Using f As New frmMain
+            f.Show()
+            Open(f, file)
+            Dim p() As DataRow = f.mData.Tables("parcel").Select("", "sc")
+            Assert.Equal({"0010045", "0010046"}, From r In p Select CStr(r("sc")))
+            Assert.Equal({20000.0, 15000.0}, From r In p Select Math.Round(CDbl(r("area")), 3))
+            Assert.Equal({True, secondInWork}, From r In p Select CBool(r("actual")))
+            Assert.Equal("Іваненко Іван Іванович", Rows(f.mData, "ownship", "parcel_id=" & p(0)("id"))(0)("nm"))
+            Assert.Equal("ТОВ Світанок", Rows(f.mData, "ownship", "parcel_id=" & p(1)("id"))(0)("nm"))
+            Assert.Equal({10000.0, 10000.0, 7500.0, 7500.0}, From r As DataRow In f.mData.Tables("part").Rows Select Math.Round(CDbl(r("area")), 3))
+            Assert.Equal(9, f.mData.Tables("pkt").Rows.Count)
+        End Using
+    End Sub
+
+    ' J1, code pages and frmOpen: the 866 file opened as new (DOS) in place of the 1251 one (WIN)
+    ' gives the same texts; 866 has no "і", the file holds "?" and the reader turns it into "і".
+    ' Added again, a file adds its parcels but no second copy of the points it shares.
+    <Fact>
+    Public Sub OpensCodePagesAsNewAndAdds()
+        Using f As New frmMain
+            f.Show()
+            Dim texts As Func(Of List(Of String)) =
+                Function() (From r As DataRow In f.mData.Tables("parcel").Rows Select CStr(r("ad")) & CStr(r("tx")) & CStr(r("cv"))).Concat(
+                            From r As DataRow In f.mData.Tables("ownship").Rows Select CStr(r("nm")) & CStr(r("au"))).ToList()
+            Open(f, "a_mode2_dzk.in4")
+            Dim win As List(Of String) = texts()
+            Open(f, "a_mode2_dzk_cp866.in4", True)
+            Assert.Equal(2, f.mData.Tables("parcel").Rows.Count)
+            Assert.Equal(win, texts(), StringComparer.CurrentCultureIgnoreCase)
+            Assert.Contains("ТОВ Світанок", texts().Last())
+            Open(f, "a_mode2_dzk.in4", add:=True)
+            Assert.Equal(4, f.mData.Tables("parcel").Rows.Count)
+            Assert.Equal(9, f.mData.Tables("pkt").Rows.Count)
+        End Using
+    End Sub
+
+    ' J1 lease (issue 8): NO/AO/KO/PO become one orenda row of the parcel, which SaveFileRegion
+    ' (registered copies, Записати in the Район view) writes back as ON/OA/OP/OK.
+    <Fact>
+    Public Sub LeaseIsReadAndWrittenByRegion()
+        Using f As New frmMain
+            f.Show()
+            Open(f, "a_mode2_dzk.in4")
+            Dim o As DataRow = f.mData.Tables("orenda").Rows.Cast(Of DataRow).Single()
+            Assert.Equal(f.mData.Tables("parcel").Select("sc='0010045'")(0)("id"), o("parcel_id"))
+            Assert.Equal({"ТОВ Агрофірма Колос", "34567890", "ДОГ,01.02.2008,5 років"}, {o("nm"), o("kf"), o("pp")})
+            Assert.StartsWith("804,-,Київська обл.,Васильківський р-н,м. Васильків", CStr(o("au")))
+            sMainPathFiles = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+            Ui.Answer(Sub() Write(f, "SaveFileRegion"), Ui.Click("No"))
+            Dim lines() As String = IO.File.ReadAllLines(IO.Directory.GetFiles(sMainPathFiles).Single(), Text.Encoding.GetEncoding(1251))
+            Assert.Equal({"ON=""ТОВ Агрофірма Колос"",", "OA=""" & CStr(o("au")) & """,", "OP=""ДОГ,01.02.2008,5 років"",", "OK=""34567890"","},
+                         lines.SkipWhile(Function(l) Not l.StartsWith("ON=")).Take(4))
+            Assert.Equal(1, lines.Count(Function(l) l.StartsWith("ON=")))
+        End Using
+    End Sub
+
+    ' J3, registered copies: each writer's file opens again with the same parcels (SaveFile keeps
+    ' the last 4 digits of a 7-digit SC), owners, areas and parts.
+    <Theory, InlineData("SaveFile"), InlineData("SaveFileRegion"), InlineData("SaveFileDZK")>
+    Public Sub WrittenFileReadsBack(ByVal writer As String)
+        Using f As New frmMain
+            f.Show()
+            Open(f, "a_mode2_dzk.in4")
+            sMainPathFiles = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+            If writer = "SaveFile" Then
+                Ui.Answer(Sub() Write(f, writer, IO.Path.Combine(sMainPathFiles, "out.in4")), Ui.Click("No"))
+            Else
+                Ui.Answer(Sub() Write(f, writer), If(writer = "SaveFileRegion", {Ui.Click("No")}, {}))
+            End If
+            Dim back As DataSet = f.mData.Clone()
+            For Each file As String In IO.Directory.GetFiles(sMainPathFiles)
+                If Not file.EndsWith("_sm.in4") Then GetFileAttr(back, file, f, 2)
+            Next
+            For Each p As DataRow In f.mData.Tables("parcel").Rows
+                Dim b As DataRow = Rows(back, "parcel", "sc LIKE '%" & CStr(p("sc")).Substring(3) & "'").Single()
+                Assert.Equal(CDbl(p("area")), CDbl(b("area")), 3)
+                Assert.Equal(Col(f.mData, "ownship", "parcel_id=" & p("id"), "nm"), Col(back, "ownship", "parcel_id=" & b("id"), "nm"))
+                Assert.Equal(Col(f.mData, "part", "parcel_id=" & p("id"), "area"), Col(back, "part", "parcel_id=" & b("id"), "area"))
+                Assert.Equal(5, Rows(back, "point", "obj_type=1 And obj_id=" & b("id")).Length)
+            Next
+        End Using
+    End Sub
+
+    ' J3, the trial: Записати writes nothing but lists the lines in frmLst, in the ДЗК view
+    ' (SaveFileDZKtr) the parcels in work only, in the Район view (SaveFileTr) all of them.
+    <Theory, InlineData(2, False), InlineData(1, True)>
+    Public Sub SaveInTrialListsLines(ByVal view As Byte, ByVal listsOutOfWork As Boolean)
+        Using f As New frmMain
+            f.Show()
+            Open(f, "b_mode1_district.in4")
+            CurrentButton = view
+            f.mnuFSave.PerformClick()
+            Dim l As frmLst = Application.OpenForms.OfType(Of frmLst)().Single()
+            Dim lines As List(Of String) = (From i As ListViewItem In l.lstFile.Items Select i.Text).ToList()
+            l.Close()
+            Assert.Contains("NM=""Іваненко Іван Іванович"",", lines)
+            Assert.Contains("AS=2.0000,", lines)
+            Assert.Contains("KF=""2345678901"",", lines)
+            Assert.Equal(listsOutOfWork, lines.Any(Function(t) t.Contains("SC=""0010046""")))
+        End Using
+    End Sub
+
+    ''' <summary>Файл → Завантажити файл з кад.номерами (button bGetKK) with c_cadnum.in4, as WIN.</summary>
+    Private Shared Sub GetKK(ByVal f As frmMain)
+        Ui.Answer(Sub() f.bGetKK.PerformClick(), Ui.FileName(Ui.Data("c_cadnum.in4")),
+                  Ui.Fill(Sub(p) CType(p, frmPage).rbAdd.Checked = False, "bOk"), Ui.Click("OK"))
+    End Sub
+
+    ' J4: the cadastral numbers file goes into DataReg, not into the parcels worked on; its dialog
+    ' offers *.in4 files again after an ART import set it to *.art.
+    <Fact>
+    Public Sub GetKKLoadsNumbersFile()
+        Using f As New frmMain
+            f.Show()
+            Art(f)
+            GetKK(f)
+            Assert.StartsWith("Файли IN4 |*.in4", f.OpenFileDialog1.Filter)
+            Assert.Equal({"3221410100:01:001:0045", "3221410100:01:001:0046"}, From r As DataRow In f.DataReg.Tables("parcel").Rows Select r("kk"))
+            Assert.Equal(2, f.DataReg.Tables("ownship").Rows.Count)
+            Assert.Equal(1, f.mData.Tables("parcel").Rows.Count)
+        End Using
+    End Sub
+
+    ' J5: bSetKK lists the numbers file's owners in frmKK; the row double-clicked gives its KK to
+    ' the selected parcel.
+    <Fact>
+    Public Sub SetKKTakesPickedNumber()
+        Using f As New frmMain
+            f.Show()
+            Open(f, "a_mode2_dzk.in4")
+            GetKK(f)
+            f.lstDil.Items(0).Selected = True
+            Dim listed As Integer
+            Ui.Answer(Sub() f.bSetKK.PerformClick(),
+                      Sub(k)
+                          Dim lst As ListView = CType(k, frmKK).lst
+                          listed = lst.Items.Count
+                          lst.Items(1).Selected = True
+                          GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lst, {EventArgs.Empty})
+                      End Sub)
+            Assert.Equal(2, listed)
+            Assert.Equal("3221410100:01:001:0046", f.mData.Tables("parcel").Select("id=" & f.lstDil.Items(0).Tag)(0)("kk"))
+        End Using
+    End Sub
+
+    ' J6: Вихід ends the whole process (End), so it runs in a child process: the test runner again,
+    ' on this test alone, which there presses Вихід; the child ends before its runner reports.
+    <Fact>
+    Public Sub ExitEndsTheProgram()
+        If Environment.GetEnvironmentVariable("FILETESTS_EXIT") IsNot Nothing Then
+            Dim f As New frmMain
+            f.Show()
+            f.mnuExit.PerformClick()
+            Return
+        End If
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim si As New Diagnostics.ProcessStartInfo("mono", """" & IO.Path.Combine(dir, "xunit.console.exe") & """ """ & IO.Path.Combine(dir, "tests.dll") &
+                                                   """ -noshadow -method tests.FileTests.ExitEndsTheProgram") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        si.EnvironmentVariables("FILETESTS_EXIT") = "1"
+        Using c As Diagnostics.Process = Diagnostics.Process.Start(si)
+            Dim out As String = c.StandardOutput.ReadToEnd()
+            Assert.True(c.WaitForExit(60000))
+            Assert.Equal(0, c.ExitCode)
+            Assert.Contains("Starting:    tests", out)
+            Assert.DoesNotContain("Finished", out)
+        End Using
+    End Sub
+
+    ''' <summary>Файл → Імпорт → *.ART with parcel.art, as WIN.</summary>
+    Private Shared Sub Art(ByVal f As frmMain)
+        Ui.Answer(Sub() f.mnuArt.PerformClick(), Ui.FileName(Ui.Data("parcel.art")),
+                  Ui.Fill(Sub(p) CType(p, frmPage).rbAdd.Checked = False, "bOk"))
+    End Sub
+
+    ' J2: one parcel per ART file, its owner from line 1, its 4 points as the boundary, listed in
+    ' lstKoord once the parcel is selected.
     <Fact>
     Public Sub ImportArtMakesParcelWithBoundary()
         Using f As New frmMain
             f.Show()
-            Ui.Answer(Sub() f.mnuArt.PerformClick(), Ui.FileName(Ui.Data("parcel.art")),
-                      Ui.Fill(Sub(p) CType(p, frmPage).rbAdd.Checked = False, "bOk"))
+            Art(f)
             Assert.Equal(1, f.mData.Tables("parcel").Rows.Count)
             Assert.Equal(4, f.mData.Tables("pkt").Rows.Count)
             Assert.Equal(4, f.mData.Tables("point").Rows.Count)
             Assert.Equal(20000, CDbl(f.mData.Tables("parcel").Rows(0)("area")), 3)
+            Assert.Equal("Коваленко Петро Степанович", f.mData.Tables("ownship").Rows(0)("nm"))
             Assert.False(f.prBar.Visible)
+            f.lstDil.Items(0).Selected = True
+            Assert.Equal({"541000", "541100", "541100", "541000"}, From i As ListViewItem In f.lstKoord.Items Select i.SubItems(1).Text)
         End Using
     End Sub
 End Class

@@ -149,6 +149,7 @@ Partial Public Class frmMain
         Dim fOpen As New frmOpen
         Dim fPage As New frmPage
 
+        OpenFileDialog1.Filter = "Файли IN4 |*.in4|Файли IN4 (ДЗК) |*.in4"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             If DataReg.Tables("parcel").Rows.Count > 0 Then
 
