@@ -95,7 +95,7 @@ Partial Public Class frmMain
         parcelId = 0
         NewValue = ""
         lKoatu.Text = "КОАТУ: " & koatu
-        stBar.Panels(1).Text = "РАЙОН"
+        stBar.Panels(1).Text = "ДЗК"
 
         CurrentButton = 2
 

@@ -1383,12 +1383,12 @@ Partial Public Class frmMain
         '
         'cMnuR
         '
-        Me.cMnuR.Checked = True
         Me.cMnuR.Index = 5
         Me.cMnuR.Text = "Район"
         '
         'cMnuDzk
         '
+        Me.cMnuDzk.Checked = True
         Me.cMnuDzk.Index = 6
         Me.cMnuDzk.Text = "Центр Дзк"
         '
