@@ -86,7 +86,7 @@ Partial Public Class frmMain
                         Dim i As Int16
                         i = 0
                         For Each itm In lstInfo.SelectedItems
-                            sBuffer(i).key = itm.Text
+                            sBuffer(i).key = VB.Left(itm.Text, 2)
                             sBuffer(i).val = itm.SubItems(1).Text
                             i += 1
                         Next
@@ -104,7 +104,7 @@ Partial Public Class frmMain
                             ' copied key in none of the lists below is skipped without notice.
                             For i = 0 To sBuffer.Length - 1
                                 Select Case sBuffer(i).key.ToLower
-                                    Case "ad", "tx", "pv", "fl", "pf", "cv", "cp", "lm", "pz", "kz", "td", "ls", "le", "tm", "zn", "sl"
+                                    Case "ad", "tx", "pv", "fl", "pf", "cv", "cp", "lm", "pz", "kz", "td", "ls", "le", "tm", "zn", "sl", "ev"
                                         For Each itm In lstDil.SelectedItems
                                             ' Only the first row returned by Select is changed
                                             ' (Exit For). For ownship and part, a parcel with
@@ -296,7 +296,7 @@ Partial Public Class frmMain
     Private Sub FillAllForAll(ByVal mKey As String, ByVal mVal As String)
         Dim r() As DataRow
         Select Case mKey
-            Case "ad", "tx", "pv", "fl", "pf", "cv", "cp", "lm", "pz", "kz", "td", "ls", "le", "tm", "zn"
+            Case "ad", "tx", "pv", "fl", "pf", "cv", "cp", "lm", "pz", "kz", "td", "ls", "le", "tm", "zn", "sl"
                 r = mData.Tables("parcel").Select()
             Case "ev" ' длф сособого как вступивший в дело собственности
                 r = mData.Tables("parcel").Select()
