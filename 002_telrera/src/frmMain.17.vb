@@ -110,15 +110,15 @@ Partial Public Class frmMain
         Try
             Select Case e.Button.Tag
                 Case "bXPlus"
-                    ' Val accepts only a period as the decimal point, so "12.5" gives 12.5 while
-                    ' "12,5" gives 12 even though the key filter lets a comma in.
-                    ReKoord(Val(tKoordValue.Text), "x"c, "+"c)
+                    ' Val accepts only a period as the decimal point, so the comma that the key
+                    ' filter lets in is read as one: "12,5" gives 12.5.
+                    ReKoord(Val(tKoordValue.Text.Replace(",", ".")), "x"c, "+"c)
                 Case "bXMinus"
-                    ReKoord(Val(tKoordValue.Text), "x"c, "-"c)
+                    ReKoord(Val(tKoordValue.Text.Replace(",", ".")), "x"c, "-"c)
                 Case "bYPlus"
-                    ReKoord(Val(tKoordValue.Text), "y"c, "+"c)
+                    ReKoord(Val(tKoordValue.Text.Replace(",", ".")), "y"c, "+"c)
                 Case "bYMinus"
-                    ReKoord(Val(tKoordValue.Text), "y"c, "-"c)
+                    ReKoord(Val(tKoordValue.Text.Replace(",", ".")), "y"c, "-"c)
                 Case "tbPP"
                     Dim row As DataRow
                     Dim eInfo As String
