@@ -21,9 +21,9 @@ Public Class frmOrgan
         tRaiZem.Text = sRaiZem
         tGolova.Text = sGolova
 
-        ' This raises SelectedIndexChanged, which puts the first item's text into sParametr before
-        ' the branch below reads it.
-        cmb2.SelectedIndex = 0
+        ' The stored parameter goes into cmb2 first (selecting it when it is one of the items), so
+        ' that the radio button handlers below read it back instead of replacing it.
+        cmb2.Text = sParametr
         Select Case iKoord
             Case 0 : r0.Checked = True
             Case 1 : r1.Checked = True
