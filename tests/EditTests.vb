@@ -1,4 +1,3 @@
-Imports System.Reflection
 Public Class EditTests
     ''' <summary>The sample opened, parcel 0010045 selected (view Район when district).</summary>
     Private Shared Sub Load(ByVal f As frmMain, Optional ByVal district As Boolean = False)
@@ -9,10 +8,6 @@ Public Class EditTests
             Raise(f.tbInfo, "OnButtonClick", New ToolBarButtonClickEventArgs(f.tbReg))
         End If
         f.lstDil.Items(0).Selected = True
-    End Sub
-
-    Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
     ''' <summary>The info row of that key, selected.</summary>

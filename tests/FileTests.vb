@@ -179,7 +179,7 @@ Public Class FileTests
                           Dim lst As ListView = CType(k, frmKK).lst
                           listed = lst.Items.Count
                           lst.Items(1).Selected = True
-                          GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lst, {EventArgs.Empty})
+                          Ui.Raise(lst, "OnDoubleClick", EventArgs.Empty)
                       End Sub)
             Assert.Equal(2, listed)
             Assert.Equal("3221410100:01:001:0046", f.mData.Tables("parcel").Select("id=" & f.lstDil.Items(0).Tag)(0)("kk"))

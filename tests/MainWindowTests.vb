@@ -8,11 +8,6 @@ Public Class MainWindowTests
         Return f
     End Function
 
-    ' Raises a control's event through its protected On... method, as the control does itself.
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
-    End Sub
-
     ' Presses a toolbar button as a click does: a toggle button flips first, then ButtonClick.
     Private Shared Sub Press(ByVal bar As ToolBar, ByVal b As ToolBarButton)
         If b.Style = ToolBarButtonStyle.ToggleButton Then b.Pushed = Not b.Pushed

@@ -180,7 +180,7 @@ Public Class OptionsTests
             row.Selected = True
             Dim current As String = ""
             ' lstInfo_DoubleClick, raised as a double-click raises it.
-            Ui.Answer(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lstInfo, {EventArgs.Empty}), Ui.Fill(
+            Ui.Answer(Sub() Ui.Raise(f.lstInfo, "OnDoubleClick", EventArgs.Empty), Ui.Fill(
                 Sub(d)
                     Dim c As frmCmb = d
                     current = String.Join(" ", From i As ListViewItem In c.lstKls.SelectedItems Select i.Text)

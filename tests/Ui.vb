@@ -41,6 +41,11 @@ Module Ui
         Assert.Empty(pending)
     End Sub
 
+    ''' <summary>Raises a control's event through its protected On... method, as the control does itself.</summary>
+    Public Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
     ''' <summary>The control of that name anywhere on the form.</summary>
     Public Function Find(ByVal parent As Control, ByVal name As String) As Control
         For Each c As Control In parent.Controls
