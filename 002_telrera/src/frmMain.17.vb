@@ -108,17 +108,18 @@ Partial Public Class frmMain
         ' Any exception in these operations shows one generic failure message. Changes made before
         ' the exception are not undone.
         Try
+            ' Val accepts only a period as the decimal point, so the comma that the key filter
+            ' lets in is read as one: "12,5" gives 12.5.
+            Dim dShift As Double = Val(tKoordValue.Text.Replace(",", "."))
             Select Case e.Button.Tag
                 Case "bXPlus"
-                    ' Val accepts only a period as the decimal point, so the comma that the key
-                    ' filter lets in is read as one: "12,5" gives 12.5.
-                    ReKoord(Val(tKoordValue.Text.Replace(",", ".")), "x"c, "+"c)
+                    ReKoord(dShift, "x"c, "+"c)
                 Case "bXMinus"
-                    ReKoord(Val(tKoordValue.Text.Replace(",", ".")), "x"c, "-"c)
+                    ReKoord(dShift, "x"c, "-"c)
                 Case "bYPlus"
-                    ReKoord(Val(tKoordValue.Text.Replace(",", ".")), "y"c, "+"c)
+                    ReKoord(dShift, "y"c, "+"c)
                 Case "bYMinus"
-                    ReKoord(Val(tKoordValue.Text.Replace(",", ".")), "y"c, "-"c)
+                    ReKoord(dShift, "y"c, "-"c)
                 Case "tbPP"
                     Dim row As DataRow
                     Dim eInfo As String
