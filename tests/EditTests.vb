@@ -22,17 +22,6 @@ Public Class EditTests
         Return Nothing
     End Function
 
-    ''' <summary>The answer; when it throws, the dialog is closed, so that the test fails instead of waiting.</summary>
-    Private Shared Function Safe(ByVal act As Action(Of Form)) As Action(Of Form)
-        Return Sub(d)
-                   Try
-                       act(d)
-                   Catch
-                       d.Close()
-                   End Try
-               End Sub
-    End Function
-
     Private Shared Function Text(ByVal d As Form, ByVal name As String) As String
         Return Ui.Find(d, name).Text
     End Function
@@ -45,10 +34,10 @@ Public Class EditTests
             Row(f, "tx")
             Dim shown As String = ""
             Ui.Answer(Sub() Raise(f.lstInfo, "OnDoubleClick", EventArgs.Empty),
-                      Safe(Ui.Fill(Sub(d)
+                      Ui.Fill(Sub(d)
                                        shown = Text(d, "tVal")
                                        Ui.Find(d, "tVal").Text = "Рілля"
-                                   End Sub, "bOk")), Ui.Click("Yes"))
+                                   End Sub, "bOk"), Ui.Click("Yes"))
             Assert.Equal("Рілля та сіножаті", shown)
             Assert.Equal("Рілля", Row(f, "tx").SubItems(1).Text)
             Assert.Equal("Рілля", f.mData.Tables("parcel").Rows(0)("tx"))
@@ -73,14 +62,14 @@ Public Class EditTests
             Row(f, key)
             Dim seen As String = ""
             Ui.Answer(Sub() Raise(f.lstInfo, "OnDoubleClick", EventArgs.Empty),
-                      Safe(Sub(d)
+                      Sub(d)
                           seen = shown.Split("="c)(0) & "=" & Text(d, shown.Split("="c)(0))
                           For Each kv As String In fields.Split(";"c)
                               Ui.Find(d, kv.Split("="c)(0)).Text = kv.Split("="c)(1)
                           Next
                           If add <> "" Then Ui.Click(add)(d)
                           Ui.Click("bOk")(d)
-                      End Sub))
+                      End Sub)
             Assert.Equal(shown, seen)
             Assert.Equal(expected, Row(f, key).SubItems(1).Text)
             Assert.Equal(expected, f.mData.Tables(table).Rows(0)(key))
@@ -99,12 +88,12 @@ Public Class EditTests
             Row(f, key)
             Dim selected As String = ""
             Ui.Answer(Sub() f.cMnuEdit.PerformClick(),
-                      Safe(Ui.Fill(Sub(d)
+                      Ui.Fill(Sub(d)
                                        Dim lst As ListView = CType(Ui.Find(d, "lstKls"), ListView)
                                        selected = lst.SelectedItems(0).Text
                                        lst.SelectedItems.Clear()
                                        lst.FindItemWithText(pick).Selected = True
-                                   End Sub, "bOk")))
+                                   End Sub, "bOk"))
             Assert.Equal(current, selected)
             Assert.Equal(expected, Row(f, key).SubItems(1).Text)
             Assert.Equal(expected, f.mData.Tables(table).Rows(0)(key))
@@ -119,7 +108,7 @@ Public Class EditTests
             Load(f)
             Row(f, "kf")
             Ui.Answer(Sub() Raise(f.tbInfo, "OnButtonClick", New ToolBarButtonClickEventArgs(f.bEditInfo)),
-                      Safe(Ui.Fill(Sub(d) Ui.Find(d, "tVal").Text = "1111111111", "bOk")), Ui.Click("Yes"))
+                      Ui.Fill(Sub(d) Ui.Find(d, "tVal").Text = "1111111111", "bOk"), Ui.Click("Yes"))
             Assert.Equal("1111111111", f.mData.Tables("ownship").Rows(0)("kf"))
             Assert.Equal("03/06/1930", f.mData.Tables("ownship").Rows(0)("dn"))
             Assert.Equal("1111111111", CStr(f.mData.Tables("parcel").Rows(0)("le")).Split(","c)(1))
@@ -135,7 +124,7 @@ Public Class EditTests
             For Each k As String() In {({"tm", "tEval", "Button1"}), ({"pf", "lstKls", "bNo"}), ({"tx", "tVal", "bNo"})}
                 Dim before As String = Row(f, k(0)).SubItems(1).Text
                 Ui.Answer(Sub() Raise(f.lstInfo, "OnDoubleClick", EventArgs.Empty),
-                          Safe(Ui.Fill(Sub(d) Ui.Find(d, k(1)).Text = "9", k(2))))
+                          Ui.Fill(Sub(d) Ui.Find(d, k(1)).Text = "9", k(2)))
                 Assert.Equal(before, Row(f, k(0)).SubItems(1).Text)
                 Assert.Equal(before, f.mData.Tables("parcel").Rows(0)(k(0)))
             Next
@@ -152,7 +141,7 @@ Public Class EditTests
             Ui.Answer(Sub() Raise(f.lstKoord, "OnDoubleClick", EventArgs.Empty), Ui.Click("Button1"))
             Assert.Equal(20000, CDbl(f.mData.Tables("parcel").Rows(0)("area")), 3)
             Ui.Answer(Sub() Raise(f.lstKoord, "OnDoubleClick", EventArgs.Empty),
-                      Safe(Ui.Fill(Sub(d) Ui.Find(d, "tX").Text = "541200", "bOk")), Ui.Click("Yes"))
+                      Ui.Fill(Sub(d) Ui.Find(d, "tX").Text = "541200", "bOk"), Ui.Click("Yes"))
             Assert.Equal("541200", f.lstKoord.Items(1).SubItems(1).Text)
             Assert.Equal(541200, CDbl(f.mData.Tables("pkt").Select("id=" & CStr(f.lstKoord.Items(1).Tag))(0)("x")), 3)
             Assert.Equal(30000, CDbl(f.mData.Tables("parcel").Rows(0)("area")), 3)

@@ -20,7 +20,16 @@ Module Ui
                                        If pending.Count > 0 Then
                                            known.Add(fo)
                                            Dim act As Action(Of Form) = pending.Dequeue()
-                                           fo.BeginInvoke(Sub() act(fo))
+                                           ' An answer that throws closes its dialog, so that the test fails
+                                           ' instead of waiting.
+                                           fo.BeginInvoke(Sub()
+                                                              Try
+                                                                  act(fo)
+                                                              Catch ex As Exception
+                                                                  unexpected.Add(fo.Text & ": " & ex.Message)
+                                                                  fo.Close()
+                                                              End Try
+                                                          End Sub)
                                            since = Date.Now
                                        ElseIf (Date.Now - since).TotalSeconds > 3 Then
                                            known.Add(fo)
