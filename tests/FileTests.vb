@@ -215,8 +215,17 @@ Public Class FileTests
                   Ui.Fill(Sub(p) CType(p, frmPage).rbAdd.Checked = False, "bOk"))
     End Sub
 
-    ' J2: one parcel per ART file, its owner from line 1, its 4 points as the boundary, listed in
-    ' lstKoord once the parcel is selected.
+    ''' <summary>Файл → Записати in the trial: the lines that frmLst lists.</summary>
+    Private Shared Function Saved(ByVal f As frmMain) As List(Of String)
+        f.mnuFSave.PerformClick()
+        Dim l As frmLst = Application.OpenForms.OfType(Of frmLst)().Single()
+        l.Close()
+        Return (From i As ListViewItem In l.lstFile.Items Select i.Text).ToList()
+    End Function
+
+    ' J2: one parcel per ART file, its owner from line 1, its 4 named points as the boundary,
+    ' listed in lstKoord once the parcel is selected; Записати in the Район view that the import
+    ' leaves, then in ДЗК once the parcel is in work, where its SC "1" gives BC "001".
     <Fact>
     Public Sub ImportArtMakesParcelWithBoundary()
         Using f As New frmMain
@@ -230,6 +239,12 @@ Public Class FileTests
             Assert.False(f.prBar.Visible)
             f.lstDil.Items(0).Selected = True
             Assert.Equal({"541000", "541100", "541100", "541000"}, From i As ListViewItem In f.lstKoord.Items Select i.SubItems(1).Text)
+            Assert.Equal({"1", "2", "3", "5"}, Col(f.mData, "pkt", "", "pn"))
+            Assert.True(f.cMnuR.Checked)
+            Assert.Contains("N=2,NP=""2"",X=541100.00,Y=375000.00,MX=0.00,MY=0.00,", Saved(f))
+            MainWindowTests.Press(f.tbInfo, f.tbDzk)
+            MainWindowTests.Press(f.tbServ, f.bIn)
+            Assert.Contains("BC=""001"",", Saved(f))
         End Using
     End Sub
 End Class

@@ -9,7 +9,7 @@ Public Class MainWindowTests
     End Function
 
     ' Presses a toolbar button as a click does: a toggle button flips first, then ButtonClick.
-    Private Shared Sub Press(ByVal bar As ToolBar, ByVal b As ToolBarButton)
+    Friend Shared Sub Press(ByVal bar As ToolBar, ByVal b As ToolBarButton)
         If b.Style = ToolBarButtonStyle.ToggleButton Then b.Pushed = Not b.Pushed
         Raise(bar, "OnButtonClick", New ToolBarButtonClickEventArgs(b))
     End Sub

@@ -51,8 +51,9 @@ Partial Public Class frmMain
             ' zn is padded to two digits. For example, 5 becomes "05".
             AddListItem("SD=" & Chr(34) & Format(rowParcel.Item("zn"), "00") & Chr(34) & ",", fDZK.lstFile, cBackColor)
             sSc = rowParcel.Item("sc")
-            ' The code needs at least three characters here, or Substring throws. Only the first
-            ' three characters of sc go into BC, while SC below gets the full value.
+            ' As in the registered writer, a code shorter than 7 characters gives BC "001". Only the
+            ' first three characters of sc go into BC, while SC below gets the full value.
+            If sSc.Length < 7 Then sSc = "0010000"
             AddListItem("BC=" & Chr(34) & sSc.Substring(0, 3).ToString & Chr(34) & ",", fDZK.lstFile, cBackColor)
             AddListItem("SZ=" & Chr(34) & "га." & Chr(34) & ",", fDZK.lstFile, cBackColor)
 

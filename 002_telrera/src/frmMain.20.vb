@@ -355,8 +355,10 @@ Partial Public Class frmMain
             lstKoord.Items.Clear()
             tbInfo.Buttons(3).Pushed = True
             tbInfo.Buttons(4).Pushed = False
+            cMnuR.Checked = True
+            cMnuDzk.Checked = False
             stBar.Panels(1).Text = "РАЙОН"
-            CurrentButton = 2
+            CurrentButton = 1
             For Each FileName As String In OpenFileDialog1.FileNames
                 GetFileAttrArt(FileName, Me)
             Next
@@ -378,8 +380,8 @@ Partial Public Class frmMain
     ''' Collapses runs of spaces so Split gives one field per value, then pads the array to seven
     ''' slots so indexes 1 to 3 always exist on short lines. When fields 1 and 2 are positive and
     ''' field 3 is zero, X and Y are fields 1 and 2; when all three are positive, X and Y are fields
-    ''' 2 and 3. Otherwise both codes stay 0 and field 0 is returned. Example: "12 5432100.50
-    ''' 1234567.25" gives X = 5432100.50 and Y = 1234567.25.
+    ''' 2 and 3. Otherwise both codes stay 0 and field 0 is returned. The name is always field 0.
+    ''' Example: "12 5432100.50 1234567.25" gives name "12", X = 5432100.50 and Y = 1234567.25.
     ''' </summary>
     Private Function GetPoints(ByVal MyStr As String, ByVal [Operator] As PointsSpliter) As String
         Do Until InStr(MyStr, "  ") = 0
@@ -403,6 +405,8 @@ Partial Public Class frmMain
             CodeY = 3
         End If
         Select Case [Operator]
+            Case PointsSpliter.PointName
+                ResultString = MassS(0)
             Case PointsSpliter.PointX
                 ResultString = MassS(CodeX)
             Case PointsSpliter.PointY
