@@ -28,6 +28,20 @@ Public Class OptionsTests
         End Using
     End Sub
 
+    ' J7, Відміна on a file with no КОАТУ (DS=""): the empty code is shown padded, as at a start.
+    <Fact>
+    Public Sub TerraCancelledOnEmptyKoatuShowsZeros()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "no_koatu.in4")
+        Dim enc As Text.Encoding = Text.Encoding.GetEncoding(1251)
+        IO.File.WriteAllText(file, IO.File.ReadAllText(Ui.Data("a_mode2_dzk.in4"), enc).Replace("DS=""3221410100"",", "DS="""","), enc)
+        Using f As New frmMain
+            f.Show()
+            FileTests.Open(f, file)
+            Ui.Answer(Sub() f.mnuTerra.PerformClick(), Ui.Click("bNo"))
+            Assert.Equal("КОАТУ: 0000000000", f.lKoatu.Text)
+        End Using
+    End Sub
+
     ' J8: what is typed in Необхідні дані lands in the globals that the writers use.
     <Fact>
     Public Sub OrganStoresDataAndSystems()

@@ -98,9 +98,9 @@ Partial Public Class frmMain
         Dim Terra As New frmTerra
         Terra.iOper = 1
         Terra.ShowDialog(Me)
-        ' The code is padded to ten digits, so 510100000 becomes "0510100000". CLng throws if
-        ' koatu is not numeric at this point.
-        koatu = CLng(koatu).ToString("0000000000")
+        ' The code is padded to ten digits, so 510100000 becomes "0510100000", and an empty code
+        ' becomes "0000000000".
+        koatu = Val(koatu).ToString("0000000000")
         lKoatu.Text = "КОАТУ: " & koatu
     End Sub
 
