@@ -132,10 +132,7 @@ Public Class FileTests
             f.Show()
             Open(f, "b_mode1_district.in4")
             CurrentButton = view
-            f.mnuFSave.PerformClick()
-            Dim l As frmLst = Application.OpenForms.OfType(Of frmLst)().Single()
-            Dim lines As List(Of String) = (From i As ListViewItem In l.lstFile.Items Select i.Text).ToList()
-            l.Close()
+            Dim lines As List(Of String) = Saved(f)
             Assert.Contains("NM=""Іваненко Іван Іванович"",", lines)
             Assert.Contains("AS=2.0000,", lines)
             Assert.Contains("KF=""2345678901"",", lines)
@@ -219,8 +216,8 @@ Public Class FileTests
     Private Shared Function Saved(ByVal f As frmMain) As List(Of String)
         f.mnuFSave.PerformClick()
         Dim l As frmLst = Application.OpenForms.OfType(Of frmLst)().Single()
+        Saved = (From i As ListViewItem In l.lstFile.Items Select i.Text).ToList()
         l.Close()
-        Return (From i As ListViewItem In l.lstFile.Items Select i.Text).ToList()
     End Function
 
     ' J2: one parcel per ART file, its owner from line 1, its 4 named points as the boundary,
