@@ -45,10 +45,15 @@ Public Class EditTests
     End Sub
 
     ' Each dialog kind opens filled from the value, and OK writes the fields back to the row of
-    ' its table and to the list: DopInfoLib editors of a parcel (TM) and an owner (PP), PV's own
-    ' branch, frmTD, and in the Район view frmPidst, frmSvid and frmPasp.
+    ' its table and to the list: DopInfoLib editors of a parcel (TM, LS, LE, SL, LM) and an owner
+    ' (PP), PV's own branch, frmTD, and in the Район view frmPidst, frmSvid and frmPasp. A decimal
+    ' comma is written as a point and a comma in text as a space, so the fields keep their places.
     <Theory>
-    <InlineData(False, "tm", "tDate=18/10/1999", "tEval=1000", "", "parcel", "Н,18/10/1999,1000,-")>
+    <InlineData(False, "tm", "tDate=18/10/1999", "tEval=1000,5;tPib=Петренко,П.", "", "parcel", "Н,18/10/1999,1000.5,Петренко П.")>
+    <InlineData(False, "ls", "tTermin=-", "tTermin=1,5", "", "parcel", "1.1,З,1.5,18/10/1999,-,-")>
+    <InlineData(False, "le", "tArea=-", "tRisDate=01/02/2003;tRegDate=01/02/2003;tArea=1,5;tEval=1200,50", "", "parcel", "Іваненко Іван Іванович,2345678901,-,01/02/2003,-,01/02/2003,-,кв.м,1.5,1200.50,-,-,-")>
+    <InlineData(False, "sl", "tArea=-", "tRegDate=01/02/2003;tRegNum=12,3;tArea=0,5;tEval=10,5", "", "parcel", "Іваненко Іван Іванович,2345678901,01/02/2003,12 3,кв.м,0.5,10.5,-,-,-")>
+    <InlineData(False, "lm", "tEval=-", "tEval=250,75", "", "parcel", "-,П,Д,18/10/1999,-,-,250.75")>
     <InlineData(False, "pv", "tKode=В", "tStrok=5", "", "parcel", "В,5")>
     <InlineData(False, "pp", "tStart=804,ПВ,СН 123456", "tNum=АБ 1", "bAdd", "ownship", "804|804,ПВ|-,СН 123456|АБ 1")>
     <InlineData(False, "td", "tDate=20.02.2007", "tOrgan=РВЗР;tVuk=Іванов", "", "parcel", "ДР,20.02.2007,РВЗР,Іванов")>

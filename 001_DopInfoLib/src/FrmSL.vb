@@ -31,11 +31,12 @@ Public Class frmSL
         If tEvalI.Text.Trim.Length = 0 Then tEvalI.Text = "-"
 
         ' Field order is fixed: owner, code, date, number, area unit, area, valuation, then
-        ' tEvalN, tEvalV, tEvalI.
-        sValue = tUser.Text & "," & tUserKode.Text & "," & _
-                        tRegDate.Text & "," & tRegNum.Text & "," & _
-                        SetAreaUnit(rGa.Checked) & "," & tArea.Text & "," & tEval.Text & "," & _
-                        tEvalN.Text & "," & tEvalV.Text & "," & tEvalI.Text
+        ' tEvalN, tEvalV, tEvalI. A decimal comma becomes a point and a comma in text a space, so
+        ' the fields stay ten.
+        sValue = tUser.Text.Replace(",", " ") & "," & tUserKode.Text.Replace(",", " ") & "," & _
+                        tRegDate.Text & "," & tRegNum.Text.Replace(",", " ") & "," & _
+                        SetAreaUnit(rGa.Checked) & "," & tArea.Text.Replace(",", ".") & "," & tEval.Text.Replace(",", ".") & "," & _
+                        tEvalN.Text.Replace(",", " ") & "," & tEvalV.Text.Replace(",", " ") & "," & tEvalI.Text.Replace(",", " ")
 
         Me.Close()
     End Sub
@@ -90,7 +91,7 @@ d1:
     End Sub
 
     ''' <summary>
-    ''' Digits, comma, period and backspace pass; either separator is kept as typed.
+    ''' Digits, comma, period and backspace pass; bOk writes either separator as a point.
     ''' </summary>
     Private Sub tPart_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tArea.KeyPress
         Select Case Asc(e.KeyChar)

@@ -59,10 +59,11 @@ Public Class frmLE
 
         ' Fields are positional, thirteen in all, with the area unit between the registration
         ' number and the area. For example, a blank form with rGa unchecked gives
-        ' "-,-,-,05/03/2024,-,05/03/2024,-,кв.м,0.0000,0.00,-,-,-" on 5 March 2024.
-        sValue = Me.tUser.Text & "," & Me.tUserKode.Text & "," & Me.tRisType.Text & "," & Me.tRisDate.Text & "," & _
-                    Me.tRisNum.Text & "," & Me.tRegDate.Text & "," & Me.tRegNum.Text & "," & SetAreaUnit(Me.rGa.Checked) & "," & _
-                    Me.tArea.Text & "," & Me.tEval.Text & "," & Me.tEvalN.Text & "," & Me.tEvalV.Text & "," & Me.tEvalI.Text
+        ' "-,-,-,05/03/2024,-,05/03/2024,-,кв.м,0.0000,0.00,-,-,-" on 5 March 2024. A decimal comma
+        ' becomes a point and a comma in text a space, so the fields stay thirteen.
+        sValue = Me.tUser.Text.Replace(",", " ") & "," & Me.tUserKode.Text.Replace(",", " ") & "," & Me.tRisType.Text.Replace(",", " ") & "," & Me.tRisDate.Text.Replace(",", " ") & "," & _
+                    Me.tRisNum.Text.Replace(",", " ") & "," & Me.tRegDate.Text & "," & Me.tRegNum.Text.Replace(",", " ") & "," & SetAreaUnit(Me.rGa.Checked) & "," & _
+                    Me.tArea.Text.Replace(",", ".") & "," & Me.tEval.Text.Replace(",", ".") & "," & Me.tEvalN.Text.Replace(",", " ") & "," & Me.tEvalV.Text.Replace(",", " ") & "," & Me.tEvalI.Text.Replace(",", " ")
 
         Me.Close()
     End Sub

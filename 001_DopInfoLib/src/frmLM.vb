@@ -32,9 +32,9 @@ Private Sub bOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs
     Else : chrPidst = "Р"
     End If
     ' Fields go out in this order: code, type letter, basis letter, date, registration number,
-    ' identifier, amount.
-    sValue = tKode.Text & "," & chrType & "," & chrPidst & "," & _
-    tDate.Text & "," & tRegNum.Text & "," & tIdent.Text & "," & tEval.Text
+    ' identifier, amount. A decimal comma becomes a point and a comma in text a space.
+    sValue = tKode.Text.Replace(",", " ") & "," & chrType & "," & chrPidst & "," & _
+    tDate.Text & "," & tRegNum.Text.Replace(",", " ") & "," & tIdent.Text & "," & tEval.Text.Replace(",", ".")
     Me.Close()
 End Sub
 

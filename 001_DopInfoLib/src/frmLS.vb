@@ -68,11 +68,11 @@ Public Class frmLS
         sTmp(1) = ","
         sTmp(2) = chrTypeObm
         sTmp(3) = ","
-        sTmp(4) = Me.tTermin.Text
+        sTmp(4) = Me.tTermin.Text.Replace(",", ".")
         sTmp(5) = ","
         sTmp(6) = Me.tDate.Text
         sTmp(7) = ","
-        sTmp(8) = Me.tNum.Text
+        sTmp(8) = Me.tNum.Text.Replace(",", " ")
         sTmp(9) = ","
         sTmp(10) = Me.tIdent.Text
         sValue = String.Concat(sTmp)

@@ -62,8 +62,8 @@ Public Class frmTM
         Else
             iRez = "Е"
         End If
-        ' A comma typed into tEval or tPib also splits into this list.
-        sValue = iRez & "," & tDate.Text & "," & tEval.Text & "," & tPib.Text
+        ' A decimal comma in tEval becomes a point and a comma in tPib a space, so the fields stay four.
+        sValue = iRez & "," & tDate.Text & "," & tEval.Text.Replace(",", ".") & "," & tPib.Text.Replace(",", " ")
         Me.Close()
     End Sub
 
