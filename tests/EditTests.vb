@@ -121,6 +121,24 @@ Public Class EditTests
         End Using
     End Sub
 
+    ' Editing an owner's address in frmAU (Редагувати, then Додати) keeps the dots of the settlement
+    ' and street abbreviations.
+    <Fact>
+    Public Sub AddressEditKeepsAbbreviationDots()
+        Using f As New frmMain
+            Load(f)
+            Row(f, "au")
+            Ui.Answer(Sub() Raise(f.lstInfo, "OnDoubleClick", EventArgs.Empty),
+                      Sub(d)
+                          CType(Ui.Find(d, "lstVal"), ListView).Items(0).Selected = True
+                          Ui.Click("bEdit")(d)
+                          Ui.Click("bAdd")(d)
+                          Ui.Click("bOk")(d)
+                      End Sub)
+            Assert.Equal("804,-,Київська,Васильківський,с. Мала Вільшанка,вул. Шевченка,12,-,-", f.mData.Tables("ownship").Rows(0)("au"))
+        End Using
+    End Sub
+
     ' Cancel leaves the value in a DopInfoLib editor, the classifier list and the text dialog.
     <Fact>
     Public Sub CancelKeepsValue()

@@ -81,8 +81,8 @@ Public Class frmAU
 
         '«Вид населеного пункту.Назва населеного пункту»
         If tMType.Text.Length > 0 And tNPName.Text.Length > 0 Then
-            ' The abbreviation ends with a dot, so "м." and "Київ" give "м.Київ". bEdit splits on
-            ' that dot to get the parts back.
+            ' The abbreviation ends with a dot, so "м." and "Київ" give "м.Київ". bEdit splits at
+            ' the first dot and leaves it on the abbreviation to get the parts back.
             sTmp &= "," & tMType.Text & tNPName.Text
         Else
             sTmp &= ",-"
@@ -144,19 +144,19 @@ Public Class frmAU
                 tPostIndex.Text = t(1).ToString
                 tObl.Text = t(2).ToString & "," & t(3).ToString
 
-                Dim d() As String = t(4).ToString.Split("."c)
+                Dim d() As String = t(4).ToString.Split(New Char() {"."c}, 2)
                 If d.Length <> 2 Then
                     ' Makes d(1) exist when the value has no dot.
                     ReDim Preserve d(2)
                 End If
-                tMType.Text = d(0)
+                tMType.Text = d(0) & If(d.Length = 2, ".", "")
                 tNPName.Text = d(1)
 
-                d = t(5).ToString.Split("."c)
+                d = t(5).ToString.Split(New Char() {"."c}, 2)
                 If d.Length <> 2 Then
                     ReDim Preserve d(2)
                 End If
-                tRType.Text = d(0)
+                tRType.Text = d(0) & If(d.Length = 2, ".", "")
                 tRName.Text = d(1)
 
                 tHouse.Text = t(6)
