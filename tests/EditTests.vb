@@ -154,7 +154,8 @@ Public Class EditTests
         End Using
     End Sub
 
-    ' J34: Cancel keeps the point; a new X, confirmed, goes into the point and the list, and the
+    ' J34: Cancel keeps the point, and so does Cancel after a Y that is no number, which the dialog
+    ' reports and stays open for; a new X, confirmed, goes into the point and the list, and the
     ' parcel's area is recomputed (point 2 moved 100 m east: 2.0 ha becomes 3.0 ha).
     <Fact>
     Public Sub EditPointRecomputesArea()
@@ -162,6 +163,14 @@ Public Class EditTests
             Load(f)
             f.lstKoord.Items(1).Selected = True
             Ui.Answer(Sub() Raise(f.lstKoord, "OnDoubleClick", EventArgs.Empty), Ui.Click("Button1"))
+            Ui.Answer(Sub() Raise(f.lstKoord, "OnDoubleClick", EventArgs.Empty),
+                      Sub(d)
+                          Ui.Find(d, "tX").Text = "541200"
+                          Ui.Find(d, "tY").Text = "y"
+                          Ui.Click("bOk")(d)
+                          d.BeginInvoke(Sub() Ui.Click("Button1")(d))
+                      End Sub, Ui.Click("OK"))
+            Assert.Equal("541100", f.lstKoord.Items(1).SubItems(1).Text)
             Assert.Equal(20000, CDbl(f.mData.Tables("parcel").Rows(0)("area")), 3)
             Ui.Answer(Sub() Raise(f.lstKoord, "OnDoubleClick", EventArgs.Empty),
                       Ui.Fill(Sub(d) Ui.Find(d, "tX").Text = "541200", "bOk"), Ui.Click("Yes"))

@@ -2,12 +2,14 @@ Public Class frmEditKoord
 
     Private Sub bOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bOk.Click
         Try
-            ' On a parse error the form still closes, and nx may already hold the new X while ny
-            ' stays unchanged.
+            ' On a parse error the form stays open, and nx goes back to the old X, so the caller
+            ' never sees only one of the two new values.
             nx = CDbl(tX.Text)
             ny = CDbl(tY.Text)
         Catch
+            nx = ddx
             MsgBox(Err.Description, MsgBoxStyle.Critical, "Обмінний файл")
+            Exit Sub
         End Try
 
         Me.Close()
