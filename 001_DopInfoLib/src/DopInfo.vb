@@ -254,9 +254,9 @@ Public Class DopInfo
                     ' Trims or pads every field to the row count, so extra parts in later fields
                     ' are dropped.
                     ReDim Preserve strVal(stTmp.Length - 1)
-                    For Each strItem As String In strVal
-                        If strItem = Nothing Then
-                            strItem = "-"
+                    For K As Int16 = 0 To strVal.Length - 1
+                        If strVal(K) = Nothing Then
+                            strVal(K) = "-"
                         End If
                     Next
                     res(I) &= strVal(I) & ","
@@ -565,9 +565,9 @@ Public Class DopInfo
                     strTmp = strBuf(J)
                     strVal = strTmp.Split("|")
                     ReDim Preserve strVal(stTmp.Length - 1)
-                    For Each strItem As String In strVal
-                        If strItem = Nothing Then
-                            strItem = "-"
+                    For K As Int16 = 0 To strVal.Length - 1
+                        If strVal(K) = Nothing Then
+                            strVal(K) = "-"
                         End If
                     Next
                     res(I) &= strVal(I) & ","

@@ -3,6 +3,7 @@ Public Class frmAU
     Private iOperand As Byte
     Private iSel As Short
     Private kls As New in4lib.MyLib
+    Private ttInput As New ToolTip
 
 #Region " Windows Form Designer generated code "
 
@@ -20,7 +21,7 @@ Public Class frmAU
     End Sub
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
-        If GetMyStr.ToString.Length > 0 Then
+        If GetMyStr.ToString <> "-,-,-,-,-,-,-,-,-" Then
             ' iOperand 1 appends a new address; 2 replaces the item chosen in bEdit and leaves
             ' edit mode.
             Select Case iOperand
@@ -302,12 +303,10 @@ Public Class frmAU
     End Sub
 
     Private Sub bAdd_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.MouseEnter
-        Dim ttInput As New ToolTip
         ttInput.SetToolTip(bAdd, "Додати адресу")
     End Sub
 
     Private Sub bEdit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bEdit.MouseEnter
-        Dim ttInput As New ToolTip
         If iOperand = 1 Then
             ttInput.SetToolTip(bEdit, "Редагувати адресу")
         Else
@@ -316,7 +315,6 @@ Public Class frmAU
     End Sub
 
     Private Sub bDel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bDel.MouseEnter
-        Dim ttInput As New ToolTip
         ttInput.SetToolTip(bDel, "Видалити адресу")
     End Sub
 

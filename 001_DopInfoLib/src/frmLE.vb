@@ -174,6 +174,7 @@ Public Class frmLE
         frmk.oldKey = Me.tRisType.Text
         frmk.key = "le"
         frmk.ShowDialog(Me)
+        frmk.Dispose()
         ' An empty tmpValue keeps the current decision type.
         If (tmpValue.Length > 0) Then Me.tRisType.Text = tmpValue
     End Sub

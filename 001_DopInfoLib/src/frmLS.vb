@@ -94,6 +94,7 @@ Public Class frmLS
         Dim Obj As New in4lib.MyLib
         Obj.FillCmbCls(frmCmb1.lstKls, "lm", Me.tKode.Text)
         frmCmb1.ShowDialog(Me)
+        frmCmb1.Dispose()
         ' An empty tmpValue keeps the current code.
         If tmpValue.Length > 0 Then
             Me.tKode.Text = tmpValue

@@ -24,6 +24,7 @@ Partial Public Class frmPP
         Dim kls As New in4lib.MyLib
         kls.FillCmbCls(frm.lstKls, "gr", Me.tCountryKode.Text)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If tmpValue.Length > 0 Then Me.tCountryKode.Text = tmpValue
     End Sub
 
@@ -167,6 +168,7 @@ Partial Public Class frmPP
         frm.oldKey = Me.tKode.Text
         frm.key = "pp"
         frm.ShowDialog(Me)
+        frm.Dispose()
         If tmpValue.Length > 0 Then Me.tKode.Text = tmpValue
     End Sub
 End Class
