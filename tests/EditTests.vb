@@ -45,10 +45,15 @@ Public Class EditTests
     End Sub
 
     ' Each dialog kind opens filled from the value, and OK writes the fields back to the row of
-    ' its table and to the list: DopInfoLib editors of a parcel (TM) and an owner (PP), PV's own
-    ' branch, frmTD, and in the Район view frmPidst, frmSvid and frmPasp.
+    ' its table and to the list: DopInfoLib editors of a parcel (TM, LS, LE, SL, LM) and an owner
+    ' (PP), PV's own branch, frmTD, and in the Район view frmPidst, frmSvid and frmPasp. A decimal
+    ' comma is written as a point and a comma in text as a space, so the fields keep their places.
     <Theory>
-    <InlineData(False, "tm", "tDate=18/10/1999", "tEval=1000", "", "parcel", "Н,18/10/1999,1000,-")>
+    <InlineData(False, "tm", "tDate=18/10/1999", "tEval=1000,5;tPib=Петренко,П.", "", "parcel", "Н,18/10/1999,1000.5,Петренко П.")>
+    <InlineData(False, "ls", "tTermin=-", "tTermin=1,5", "", "parcel", "1.1,З,1.5,18/10/1999,-,-")>
+    <InlineData(False, "le", "tArea=-", "tRisDate=01/02/2003;tRegDate=01/02/2003;tArea=1,5;tEval=1200,50", "", "parcel", "Іваненко Іван Іванович,2345678901,-,01/02/2003,-,01/02/2003,-,кв.м,1.5,1200.50,-,-,-")>
+    <InlineData(False, "sl", "tArea=-", "tRegDate=01/02/2003;tRegNum=12,3;tArea=0,5;tEval=10,5", "", "parcel", "Іваненко Іван Іванович,2345678901,01/02/2003,12 3,кв.м,0.5,10.5,-,-,-")>
+    <InlineData(False, "lm", "tEval=-", "tEval=250,75", "", "parcel", "-,П,Д,18/10/1999,-,-,250.75")>
     <InlineData(False, "pv", "tKode=В", "tStrok=5", "", "parcel", "В,5")>
     <InlineData(False, "pp", "tStart=804,ПВ,СН 123456", "tNum=АБ 1", "bAdd", "ownship", "804|804,ПВ|-,СН 123456|АБ 1")>
     <InlineData(False, "td", "tDate=20.02.2007", "tOrgan=РВЗР;tVuk=Іванов", "", "parcel", "ДР,20.02.2007,РВЗР,Іванов")>
@@ -116,6 +121,24 @@ Public Class EditTests
         End Using
     End Sub
 
+    ' Editing an owner's address in frmAU (Редагувати, then Додати) keeps the dots of the settlement
+    ' and street abbreviations.
+    <Fact>
+    Public Sub AddressEditKeepsAbbreviationDots()
+        Using f As New frmMain
+            Load(f)
+            Row(f, "au")
+            Ui.Answer(Sub() Raise(f.lstInfo, "OnDoubleClick", EventArgs.Empty),
+                      Sub(d)
+                          CType(Ui.Find(d, "lstVal"), ListView).Items(0).Selected = True
+                          Ui.Click("bEdit")(d)
+                          Ui.Click("bAdd")(d)
+                          Ui.Click("bOk")(d)
+                      End Sub)
+            Assert.Equal("804,-,Київська,Васильківський,с. Мала Вільшанка,вул. Шевченка,12,-,-", f.mData.Tables("ownship").Rows(0)("au"))
+        End Using
+    End Sub
+
     ' Cancel leaves the value in a DopInfoLib editor, the classifier list and the text dialog.
     <Fact>
     Public Sub CancelKeepsValue()
@@ -131,7 +154,8 @@ Public Class EditTests
         End Using
     End Sub
 
-    ' J34: Cancel keeps the point; a new X, confirmed, goes into the point and the list, and the
+    ' J34: Cancel keeps the point, and so does Cancel after a Y that is no number, which the dialog
+    ' reports and stays open for; a new X, confirmed, goes into the point and the list, and the
     ' parcel's area is recomputed (point 2 moved 100 m east: 2.0 ha becomes 3.0 ha).
     <Fact>
     Public Sub EditPointRecomputesArea()
@@ -139,6 +163,14 @@ Public Class EditTests
             Load(f)
             f.lstKoord.Items(1).Selected = True
             Ui.Answer(Sub() Raise(f.lstKoord, "OnDoubleClick", EventArgs.Empty), Ui.Click("Button1"))
+            Ui.Answer(Sub() Raise(f.lstKoord, "OnDoubleClick", EventArgs.Empty),
+                      Sub(d)
+                          Ui.Find(d, "tX").Text = "541200"
+                          Ui.Find(d, "tY").Text = "y"
+                          Ui.Click("bOk")(d)
+                          d.BeginInvoke(Sub() Ui.Click("Button1")(d))
+                      End Sub, Ui.Click("OK"))
+            Assert.Equal("541100", f.lstKoord.Items(1).SubItems(1).Text)
             Assert.Equal(20000, CDbl(f.mData.Tables("parcel").Rows(0)("area")), 3)
             Ui.Answer(Sub() Raise(f.lstKoord, "OnDoubleClick", EventArgs.Empty),
                       Ui.Fill(Sub(d) Ui.Find(d, "tX").Text = "541200", "bOk"), Ui.Click("Yes"))

@@ -3,6 +3,7 @@ Public Class frmAU
     Private iOperand As Byte
     Private iSel As Short
     Private kls As New in4lib.MyLib
+    Private ttInput As New ToolTip
 
 #Region " Windows Form Designer generated code "
 
@@ -20,7 +21,7 @@ Public Class frmAU
     End Sub
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
-        If GetMyStr.ToString.Length > 0 Then
+        If GetMyStr.ToString <> "-,-,-,-,-,-,-,-,-" Then
             ' iOperand 1 appends a new address; 2 replaces the item chosen in bEdit and leaves
             ' edit mode.
             Select Case iOperand
@@ -81,8 +82,8 @@ Public Class frmAU
 
         '«Вид населеного пункту.Назва населеного пункту»
         If tMType.Text.Length > 0 And tNPName.Text.Length > 0 Then
-            ' The abbreviation ends with a dot, so "м." and "Київ" give "м.Київ". bEdit splits on
-            ' that dot to get the parts back.
+            ' The abbreviation ends with a dot, so "м." and "Київ" give "м.Київ". bEdit splits at
+            ' the first dot and leaves it on the abbreviation to get the parts back.
             sTmp &= "," & tMType.Text & tNPName.Text
         Else
             sTmp &= ",-"
@@ -144,19 +145,19 @@ Public Class frmAU
                 tPostIndex.Text = t(1).ToString
                 tObl.Text = t(2).ToString & "," & t(3).ToString
 
-                Dim d() As String = t(4).ToString.Split("."c)
+                Dim d() As String = t(4).ToString.Split(New Char() {"."c}, 2)
                 If d.Length <> 2 Then
                     ' Makes d(1) exist when the value has no dot.
                     ReDim Preserve d(2)
                 End If
-                tMType.Text = d(0)
+                tMType.Text = d(0) & If(d.Length = 2, ".", "")
                 tNPName.Text = d(1)
 
-                d = t(5).ToString.Split("."c)
+                d = t(5).ToString.Split(New Char() {"."c}, 2)
                 If d.Length <> 2 Then
                     ReDim Preserve d(2)
                 End If
-                tRType.Text = d(0)
+                tRType.Text = d(0) & If(d.Length = 2, ".", "")
                 tRName.Text = d(1)
 
                 tHouse.Text = t(6)
@@ -302,12 +303,10 @@ Public Class frmAU
     End Sub
 
     Private Sub bAdd_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.MouseEnter
-        Dim ttInput As New ToolTip
         ttInput.SetToolTip(bAdd, "Додати адресу")
     End Sub
 
     Private Sub bEdit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bEdit.MouseEnter
-        Dim ttInput As New ToolTip
         If iOperand = 1 Then
             ttInput.SetToolTip(bEdit, "Редагувати адресу")
         Else
@@ -316,7 +315,6 @@ Public Class frmAU
     End Sub
 
     Private Sub bDel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bDel.MouseEnter
-        Dim ttInput As New ToolTip
         ttInput.SetToolTip(bDel, "Видалити адресу")
     End Sub
 
