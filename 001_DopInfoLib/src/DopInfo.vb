@@ -330,7 +330,6 @@ Public Class DopInfo
         Dim fEV As New frmEV()
         Dim strTmp As String
         Dim strBuf As String() = {}
-        Dim I As String
 
         ' Any failure while filling the form, including a Nothing input, is swallowed, so the
         ' dialog still opens.
@@ -338,9 +337,9 @@ Public Class DopInfo
             strTmp = strIn
             strBuf = strTmp.Split(",")
             ReDim Preserve strBuf(7)
-            For Each I In strBuf
-                If I = Nothing Then
-                    I = "-"
+            For K As Int16 = 0 To strBuf.Length - 1
+                If strBuf(K) = Nothing Then
+                    strBuf(K) = "-"
                 End If
             Next
             ' Only "Р" selects pt2 and only "М" selects pr2; every other value, including a
