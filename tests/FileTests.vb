@@ -88,9 +88,7 @@ Public Class FileTests
             Assert.Equal(f.mData.Tables("parcel").Select("sc='0010045'")(0)("id"), o("parcel_id"))
             Assert.Equal({"ТОВ Агрофірма Колос", "34567890", "ДОГ,01.02.2008,5 років"}, {o("nm"), o("kf"), o("pp")})
             Assert.StartsWith("804,-,Київська обл.,Васильківський р-н,м. Васильків", CStr(o("au")))
-            sMainPathFiles = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
-            Ui.Answer(Sub() Write(f, "SaveFileRegion"), Ui.Click("No"))
-            Dim lines() As String = IO.File.ReadAllLines(IO.Directory.GetFiles(sMainPathFiles).Single(), Text.Encoding.GetEncoding(1251))
+            Dim lines() As String = Written(f, "SaveFileRegion").ToArray()
             Assert.Equal({"ON=""ТОВ Агрофірма Колос"",", "OA=""" & CStr(o("au")) & """,", "OP=""ДОГ,01.02.2008,5 років"",", "OK=""34567890"","},
                          lines.SkipWhile(Function(l) Not l.StartsWith("ON=")).Take(4))
             Assert.Equal(1, lines.Count(Function(l) l.StartsWith("ON=")))
@@ -104,12 +102,7 @@ Public Class FileTests
         Using f As New frmMain
             f.Show()
             Open(f, "a_mode2_dzk.in4")
-            sMainPathFiles = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
-            If writer = "SaveFile" Then
-                Ui.Answer(Sub() Write(f, writer, IO.Path.Combine(sMainPathFiles, "out.in4")), Ui.Click("No"))
-            Else
-                Ui.Answer(Sub() Write(f, writer), If(writer = "SaveFileRegion", {Ui.Click("No")}, {}))
-            End If
+            Written(f, writer)
             Dim back As DataSet = f.mData.Clone()
             For Each file As String In IO.Directory.GetFiles(sMainPathFiles)
                 If Not file.EndsWith("_sm.in4") Then GetFileAttr(back, file, f, 2)
@@ -121,6 +114,37 @@ Public Class FileTests
                 Assert.Equal(Col(f.mData, "part", "parcel_id=" & p("id"), "area"), Col(back, "part", "parcel_id=" & b("id"), "area"))
                 Assert.Equal(5, Rows(back, "point", "obj_type=1 And obj_id=" & b("id")).Length)
             Next
+        End Using
+    End Sub
+
+    ' J3, a parcel without points (its boundary points and land parts removed), the first or a
+    ' later one, in work or out: each writer and trial listing gives it no point lines, neither
+    ' the previous object's points nor a stop, so its point lines are those written without it.
+    <Theory,
+        InlineData("SaveFile", "a_mode2_dzk.in4", "0010046", ""),
+        InlineData("SaveFileSm", "b_mode1_district.in4", "0010046", ""),
+        InlineData("SaveFileSm", "b_mode1_district.in4", "0010046", "0010045"),
+        InlineData("SaveFileRegion", "a_mode2_dzk.in4", "0010046", ""),
+        InlineData("SaveFileRegion", "b_mode1_district.in4", "0010046", ""),
+        InlineData("SaveFileDZK", "a_mode2_dzk.in4", "0010046", ""),
+        InlineData("SaveFileTr", "a_mode2_dzk.in4", "0010046", ""),
+        InlineData("SaveFileDZKtr", "a_mode2_dzk.in4", "0010045", ""),
+        InlineData("SaveFileDZKtr", "a_mode2_dzk.in4", "0010046", "")>
+    Public Sub ParcelWithoutPointsGetsNoPointLines(ByVal writer As String, ByVal file As String, ByVal sc As String, ByVal outOfWork As String)
+        Using f As New frmMain
+            f.Show()
+            Open(f, file)
+            For Each p As DataRow In Rows(f.mData, "parcel", "sc='" & outOfWork & "'")
+                p("actual") = False
+            Next
+            Dim parcel As DataRow = Rows(f.mData, "parcel", "sc='" & sc & "'").Single()
+            For Each r As DataRow In Rows(f.mData, "point", "obj_type=1 And obj_id=" & parcel("id")).Concat(Rows(f.mData, "part", "parcel_id=" & parcel("id")))
+                r.Delete()
+            Next
+            Dim points As Func(Of List(Of String)) = Function() Written(f, writer).FindAll(Function(l) l.StartsWith("N="))
+            Dim withIt As List(Of String) = points()
+            parcel.Delete()
+            Assert.Equal(points(), withIt)
         End Using
     End Sub
 
@@ -218,6 +242,20 @@ Public Class FileTests
         Dim l As frmLst = Application.OpenForms.OfType(Of frmLst)().Single()
         Saved = (From i As ListViewItem In l.lstFile.Items Select i.Text).ToList()
         l.Close()
+    End Function
+
+    ''' <summary>The lines that a writer gives: those of the files that it writes into a new folder
+    ''' (SaveFile and SaveFileSm as out.in4 there), its question answered No; in the trial those
+    ''' that Записати lists in the Район view (SaveFileTr) or the ДЗК view (SaveFileDZKtr).</summary>
+    Private Shared Function Written(ByVal f As frmMain, ByVal writer As String) As List(Of String)
+        If writer = "SaveFileTr" Or writer = "SaveFileDZKtr" Then
+            CurrentButton = If(writer = "SaveFileTr", 1, 2)
+            Return Saved(f)
+        End If
+        sMainPathFiles = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        Dim path() As Object = If(writer = "SaveFile" Or writer = "SaveFileSm", {IO.Path.Combine(sMainPathFiles, "out.in4")}, {})
+        Ui.Answer(Sub() Write(f, writer, path), If(writer = "SaveFile" Or writer = "SaveFileRegion", {Ui.Click("No")}, {}))
+        Return (From p In IO.Directory.GetFiles(sMainPathFiles) Order By p From l In IO.File.ReadAllLines(p, Text.Encoding.GetEncoding(1251)) Select l).ToList()
     End Function
 
     ' J2: one parcel per ART file, its owner from line 1, its 4 named points as the boundary,

@@ -104,6 +104,7 @@ Partial Public Class frmMain
                     ' point_id is looked up in pkt, and x, y and pn are gathered in that order.
                     rows_point = mData.Tables("point").Select("obj_id=" & row("id") & " And obj_type=1")
                     iCountPkt = 0
+                    ReDim doubleX(-1), doubleY(-1), sC(-1)
 
                     For Each rowP In rows_point
                         rows_pkt = mData.Tables("pkt").Select("id=" & rowP("point_id"))
@@ -124,7 +125,7 @@ Partial Public Class frmMain
                         sw.WriteLine("N=" & (i + 1).ToString & ",NP=" & """" & sC(i) & """" & ",X=" & Format(doubleX(i), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,")
                     Next
                     iCountPkt = doubleX.Length - 1
-                    sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
+                    If iCountPkt >= 0 Then sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
 
                     iCount += 1
                     sw.WriteLine("SR,")
@@ -325,6 +326,7 @@ Partial Public Class frmMain
                     ' using the same query as above.
                     rows_point = mData.Tables("point").Select("obj_id=" & row("id") & " And obj_type=1")
                     iCountPkt = 0
+                    ReDim doubleX(-1), doubleY(-1), sC(-1)
                     For Each rowP In rows_point
                         rows_pkt = mData.Tables("pkt").Select("id=" & rowP("point_id"))
                         For Each rowPN In rows_pkt
@@ -342,7 +344,7 @@ Partial Public Class frmMain
                         sw.WriteLine("N=" & (i + 1).ToString & ",NP=" & """" & sC(i) & """" & ",X=" & Format(doubleX(i), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,")
                     Next
                     iCountPkt = doubleX.Length - 1
-                    sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
+                    If iCountPkt >= 0 Then sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
 
                     rows_part = mData.Tables("part").Select("parcel_id=" & row("id"))
                     ' CI numbers the parts from 1 in the order Select returns them.
@@ -374,10 +376,9 @@ Partial Public Class frmMain
 
                         rows_point = mData.Tables("point").Select("obj_id=" & rowPart("id") & " And obj_type=2")
                         iCountPkt = 0
-                        ' The arrays are reset to one element before each part. A part without
-                        ' points therefore still writes one N=1 line with zero coordinates and an
-                        ' empty NP.
-                        ReDim doubleX(0), doubleY(0), sC(0)
+                        ' The arrays are emptied before each part, so a part without points
+                        ' gets no point lines.
+                        ReDim doubleX(-1), doubleY(-1), sC(-1)
                         For Each rowP In rows_point
                             rows_pkt = mData.Tables("pkt").Select("id=" & rowP("point_id"))
                             For Each rowPN In rows_pkt
@@ -395,7 +396,7 @@ Partial Public Class frmMain
                             sw.WriteLine("N=" & (i + 1).ToString & ",NP=" & """" & sC(i) & """" & ",X=" & Format(doubleX(i), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,")
                         Next
                         iCountPkt = doubleX.Length - 1
-                        sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
+                        If iCountPkt >= 0 Then sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
 
                     Next
 

@@ -182,9 +182,9 @@ Partial Public Class frmMain
                     ' obj_type 1 links a point to a parcel and 2 links it to a part. Each link is
                     ' resolved to coordinates in "pkt" by id, in the order Select returns them.
                     DRSExtent = mData.Tables("point").Select("obj_id=" & DRParcel("id") & " And obj_type=1")
-                    ' Restarting the index at 0 means the first ReDim Preserve shrinks the arrays
-                    ' to one slot, so earlier data only stays where this object adds no points.
+                    ' The arrays are emptied, so a parcel without points gets no point lines.
                     iPointCount = 0
+                    ReDim dX(-1), dY(-1), mXCoords(-1)
 
                     For Each DRExtent In DRSExtent 'point -parcel
                         DRSPoint = mData.Tables("pkt").Select("id=" & DRExtent("point_id")) 'pt
@@ -208,7 +208,7 @@ Partial Public Class frmMain
                     ' For example, with 4 points, lines N=1..3 come from the loop and N=4 comes
                     ' from here.
                     iPointCount = dX.Length - 1
-                    sw.WriteLine("N=" & (iPointCount + 1).ToString & ",NP=" & """" & mXCoords(iPointCount) & """" & ",X=" & _
+                    If iPointCount >= 0 Then sw.WriteLine("N=" & (iPointCount + 1).ToString & ",NP=" & """" & mXCoords(iPointCount) & """" & ",X=" & _
                                            Format(dX(iPointCount), "0.00").Replace(",", ".") & ",Y=" & _
                                            Format(dY(iPointCount), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
                     DRSPart = mData.Tables("part").Select("parcel_id=" & DRParcel("id"))
@@ -226,11 +226,11 @@ Partial Public Class frmMain
 
                         DRSExtent = mData.Tables("point").Select("obj_id=" & DRPart("id") & " And obj_type=2")
                         iPointCount = 0
-                        ' The arrays are reset to a single slot before each part, so its points
-                        ' start fresh.
-                        ReDim dX(0)
-                        ReDim dY(0)
-                        ReDim mXCoords(0)
+                        ' The arrays are emptied before each part, so its points start fresh and
+                        ' a part without points gets no point lines.
+                        ReDim dX(-1)
+                        ReDim dY(-1)
+                        ReDim mXCoords(-1)
                         For Each DRExtent In DRSExtent
                             DRSPoint = mData.Tables("pkt").Select("id=" & DRExtent("point_id"))
                             For Each DRPoint In DRSPoint
@@ -249,7 +249,7 @@ Partial Public Class frmMain
                                   Format(dY(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,")
                         Next
                         iPointCount = dX.Length - 1
-                        sw.WriteLine("N=" & (iPointCount + 1).ToString & ",NP=" & """" & mXCoords(iPointCount) & """" & ",X=" & _
+                        If iPointCount >= 0 Then sw.WriteLine("N=" & (iPointCount + 1).ToString & ",NP=" & """" & mXCoords(iPointCount) & """" & ",X=" & _
                                   Format(dX(iPointCount), "0.00").Replace(",", ".") & ",Y=" & _
                                   Format(dY(iPointCount), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
 
@@ -274,6 +274,7 @@ Partial Public Class frmMain
                     Next
                     DRSExtent = mData.Tables("point").Select("obj_id=" & DRParcel("id") & " And obj_type=1")
                     iPointCount = 0
+                    ReDim dX(-1), dY(-1), mXCoords(-1)
 
                     For Each DRExtent In DRSExtent
                         DRSPoint = mData.Tables("pkt").Select("id=" & DRExtent("point_id"))
@@ -293,7 +294,7 @@ Partial Public Class frmMain
                                            Format(dY(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,")
                     Next
                     iPointCount = dX.Length - 1
-                    sw.WriteLine("N=" & (iPointCount + 1).ToString & ",NP=" & """" & mXCoords(iPointCount) & """" & ",X=" & _
+                    If iPointCount >= 0 Then sw.WriteLine("N=" & (iPointCount + 1).ToString & ",NP=" & """" & mXCoords(iPointCount) & """" & ",X=" & _
                                            Format(dX(iPointCount), "0.00").Replace(",", ".") & ",Y=" & _
                                            Format(dY(iPointCount), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
                 End If

@@ -70,14 +70,15 @@ Partial Public Class frmMain
             '********Контур угідь*********
             rowPointArr = mData.Tables("point").Select("obj_id=" & rowParcel.Item("id") & " And obj_type=1")
             i = 0
+            ReDim X(-1), Y(-1), sNP(-1)
             For Each rowPoint In rowPointArr
                 '********Точки в об'єкті*********
                 rowObjectArr = mData.Tables("pkt").Select("id=" & rowPoint("point_id"))
                 'Дістаю з таблиці БД координати контура
                 For Each rowPart In rowObjectArr
-                    ' The arrays grow by one element per point read, and i counts points across
-                    ' every point row. With at least one point, the arrays end up holding exactly
-                    ' the points of this contour, in the order Select returned them.
+                    ' The arrays, emptied above, grow by one element per point read, and i counts
+                    ' points across every point row, so the arrays hold exactly the points of this
+                    ' contour (none if it has none), in the order Select returned them.
                     ReDim Preserve X(i), Y(i)
                     ReDim Preserve sNP(i)
                     X(i) = rowPart.Item("x")
@@ -92,7 +93,7 @@ Partial Public Class frmMain
                 AddListItem("N=" & (k + 1).ToString & ",NP=" & Chr(34) & sNP(k) & Chr(34) & ",X=" & Format(X(k), "0.00").Replace(",", ".") & ",Y=" & Format(Y(k), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,", fDZK.lstFile, cBackColor)
             Next
             i = X.Length - 1
-            AddListItem("N=" & (i + 1).ToString & ",NP=" & Chr(34) & sNP(i) & Chr(34) & ",X=" & Format(X(i), "0.00").Replace(",", ".") & ",Y=" & Format(Y(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00", fDZK.lstFile, cBackColor)
+            If i >= 0 Then AddListItem("N=" & (i + 1).ToString & ",NP=" & Chr(34) & sNP(i) & Chr(34) & ",X=" & Format(X(i), "0.00").Replace(",", ".") & ",Y=" & Format(Y(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00", fDZK.lstFile, cBackColor)
             iCount = iCount + 1
 
             '*******Контур угідь********
@@ -145,6 +146,7 @@ Partial Public Class frmMain
             ' the owner attributes.
             rowPointArr = mData.Tables("point").Select("obj_id=" & rowParcel.Item("id") & " And obj_type=1")
             i = 0
+            ReDim X(-1), Y(-1), sNP(-1)
             For Each rowPoint In rowPointArr
                 '********Точки в об'єкті*********
                 rowObjectArr = mData.Tables("pkt").Select("id=" & rowPoint("point_id"))
@@ -162,7 +164,7 @@ Partial Public Class frmMain
                 AddListItem("N=" & (k + 1).ToString & ",NP=" & Chr(34) & sNP(k) & Chr(34) & ",X=" & Format(X(k), "0.00").Replace(",", ".") & ",Y=" & Format(Y(k), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,", fDZK.lstFile, cBackColor)
             Next
             i = X.Length - 1
-            AddListItem("N=" & (i + 1).ToString & ",NP=" & Chr(34) & sNP(i) & Chr(34) & ",X=" & Format(X(i), "0.00").Replace(",", ".") & ",Y=" & Format(Y(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00", fDZK.lstFile, cBackColor)
+            If i >= 0 Then AddListItem("N=" & (i + 1).ToString & ",NP=" & Chr(34) & sNP(i) & Chr(34) & ",X=" & Format(X(i), "0.00").Replace(",", ".") & ",Y=" & Format(Y(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00", fDZK.lstFile, cBackColor)
             '*******Контур угідь********
             '********** Записую ділянки угідь ********
             rowPartArr = mData.Tables("part").Select("parcel_id=" & rowParcel.Item("id"))
@@ -178,11 +180,10 @@ Partial Public Class frmMain
                 AddListItem("ML=0.0000,", fDZK.lstFile, cBackColor)
                 rowPointArr = mData.Tables("point").Select("obj_id=" & rowSection.Item("id") & " And obj_type=2")
                 i = 0
-                ' The section arrays start at one element. A section with no points still writes
-                ' one line, N=1 with empty NP and X=0.00, Y=0.00.
-                X = New Double(0) {}
-                Y = New Double(0) {}
-                sNP = New String(0) {}
+                ' The section arrays start empty, so a section with no points gets no point lines.
+                X = New Double(-1) {}
+                Y = New Double(-1) {}
+                sNP = New String(-1) {}
                 For Each rowPoint In rowPointArr
                     '********Точки в об'єкті*********
                     rowObjectArr = mData.Tables("pkt").Select("id=" & rowPoint("point_id"))
@@ -200,7 +201,7 @@ Partial Public Class frmMain
                     AddListItem("N=" & (k + 1).ToString & ",NP=" & Chr(34) & sNP(k) & Chr(34) & ",X=" & Format(X(k), "0.00").Replace(",", ".") & ",Y=" & Format(Y(k), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,", fDZK.lstFile, cBackColor)
                 Next
                 i = X.Length - 1
-                AddListItem("N=" & (i + 1).ToString & ",NP=" & Chr(34) & sNP(i) & Chr(34) & ",X=" & Format(X(i), "0.00").Replace(",", ".") & ",Y=" & Format(Y(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00", fDZK.lstFile, cBackColor)
+                If i >= 0 Then AddListItem("N=" & (i + 1).ToString & ",NP=" & Chr(34) & sNP(i) & Chr(34) & ",X=" & Format(X(i), "0.00").Replace(",", ".") & ",Y=" & Format(Y(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00", fDZK.lstFile, cBackColor)
             Next rowSection
             '*************************************
             '********* Будівельні об'єкти*********

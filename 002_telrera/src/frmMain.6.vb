@@ -144,6 +144,7 @@ Partial Public Class frmMain
             'начинаем писать в файл секцию границ участка
             'получаем из коллекции элементы точек контура
             j = 0
+            ReDim arrX(-1), arrY(-1), arrPN(-1)
             For Each irowContour In arrContour
                 'получаем указатель на элемент пкт в БД. Всегда он будет один
                 arrPkt = mData.Tables("pkt").Select("id=" & irowContour("point_id"))
@@ -160,7 +161,7 @@ Partial Public Class frmMain
                 sr.WriteLine("N=" + (k + 1).ToString + ",NP=" + """" + arrPN(k) + """" + ",X=" + Format(arrX(k), "0.00").Replace(",", ".") + ",Y=" + Format(arrY(k), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00,")
             Next
             j = arrX.Length - 1
-            sr.WriteLine("N=" + (j + 1).ToString + ",NP=" + """" + arrPN(j) + """" + ",X=" + Format(arrX(j), "0.00").Replace(",", ".") + ",Y=" + Format(arrY(j), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00")
+            If j >= 0 Then sr.WriteLine("N=" + (j + 1).ToString + ",NP=" + """" + arrPN(j) + """" + ",X=" + Format(arrX(j), "0.00").Replace(",", ".") + ",Y=" + Format(arrY(j), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00")
 
             '-----
             'выбираем коллекцию частей участка
@@ -183,9 +184,10 @@ Partial Public Class frmMain
                 arrContour = mData.Tables("point").Select("obj_id=" & irowPart("id") & " And obj_type=2")
                 'получаем из коллекции элементы точек контура
                 j = 0
-                ' Resets the buffers so points from the previous contour are not carried into this
-                ' one. ReDim Preserve below then grows them one point at a time.
-                ReDim arrX(0), arrY(0), arrPN(0)
+                ' Empties the buffers so points from the previous contour are not carried into this
+                ' one, and a contour without points gets no point lines. ReDim Preserve below then
+                ' grows them one point at a time.
+                ReDim arrX(-1), arrY(-1), arrPN(-1)
                 For Each irowContour In arrContour
                     'получаем указатель на элемент пкт в БД. Всегда он будет один
                     arrPkt = mData.Tables("pkt").Select("id=" & irowContour("point_id"))
@@ -202,7 +204,7 @@ Partial Public Class frmMain
                     sr.WriteLine("N=" + (k + 1).ToString + ",NP=" + """" + arrPN(k) + """" + ",X=" + Format(arrX(k), "0.00").Replace(",", ".") + ",Y=" + Format(arrY(k), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00,")
                 Next
                 j = arrX.Length - 1
-                sr.WriteLine("N=" + (j + 1).ToString + ",NP=" + """" + arrPN(j) + """" + ",X=" + Format(arrX(j), "0.00").Replace(",", ".") + ",Y=" + Format(arrY(j), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00")
+                If j >= 0 Then sr.WriteLine("N=" + (j + 1).ToString + ",NP=" + """" + arrPN(j) + """" + ",X=" + Format(arrX(j), "0.00").Replace(",", ".") + ",Y=" + Format(arrY(j), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00")
 
             Next
         Next

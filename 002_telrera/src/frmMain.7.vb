@@ -107,6 +107,7 @@ Partial Public Class frmMain
                 Next dr_o1
                 dr_p = mData.Tables("point").Select("obj_id=" & dr_t1.Item("id") & " And obj_type=1")
                 pCountR = 0
+                ReDim mX(-1), mY(-1), mHead(-1)
                 For Each dr_p1 In dr_p
                     dr_pkt = mData.Tables("pkt").Select("id=" & dr_p1.Item("point_id"))
                     For Each dr_pkt1 In dr_pkt
@@ -125,7 +126,7 @@ Partial Public Class frmMain
                     sw.WriteLine("N=" & (i + 1).ToString & ",NP=" & """" & mHead(i) & """" & ",X=" & Format(mX(i), "0.00").Replace(",", ".") & ",Y=" & Format(mY(i), "0.00").Replace(",", ".") & "," & "MX=0.00,MY=0.00,")
                 Next i
                 pCountR = mX.Length - 1
-                sw.WriteLine("N=" & (pCountR + 1).ToString & ",NP=" & """" & mHead(pCountR) & """" & ",X=" & Format(mX(pCountR), "0.00").Replace(",", ".") & ",Y=" & Format(mY(pCountR), "0.00").Replace(",", ".") & "," & "MX=0.00,MY=0.00")
+                If pCountR >= 0 Then sw.WriteLine("N=" & (pCountR + 1).ToString & ",NP=" & """" & mHead(pCountR) & """" & ",X=" & Format(mX(pCountR), "0.00").Replace(",", ".") & ",Y=" & Format(mY(pCountR), "0.00").Replace(",", ".") & "," & "MX=0.00,MY=0.00")
             End If
         Next dr_t1
 

@@ -126,12 +126,12 @@ Partial Public Class frmMain
                 ' obj_type=1 selects parcel boundary points and obj_type=2 selects plot points. No
                 ' sort order is given, so points are written in the row order Select returns.
                 substr = 0
+                ReDim priXarr(-1), priYarr(-1), pntarr(-1)
                 For Each DRPoint In DR3
                     DR4 = mData.Tables("pkt").Select("id=" & DRPoint.Item("point_id")) 'Point_id
                     For Each DRPkt In DR4
-                        ' The arrays grow by one per point. Because substr restarts at 0, the
-                        ' first ReDim for a new parcel shrinks them to one element, dropping the
-                        ' previous parcel's points.
+                        ' The arrays, emptied above, grow by one per point, so a parcel without
+                        ' points gets no point lines.
                         ReDim Preserve priXarr(substr), priYarr(substr), pntarr(substr)
                         priXarr(substr) = DRPkt.Item("x")
                         priYarr(substr) = DRPkt.Item("y")
@@ -145,7 +145,7 @@ Partial Public Class frmMain
                     AddListItem("N=" + (CurrentPoint + 1).ToString + ",NP=" + """" + pntarr(CurrentPoint) + """" + ",X=" + Format(priXarr(CurrentPoint), "0.00").Replace(",", ".") + ",Y=" + Format(priYarr(CurrentPoint), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00,", newFrmLst.lstFile, lECL)
                 Next
                 substr = priXarr.Length - 1
-                AddListItem("N=" + (substr + 1).ToString + ",NP=" + """" + pntarr(substr) + """" + ",X=" + Format(priXarr(substr), "0.00").Replace(",", ".") + ",Y=" + Format(priYarr(substr), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00", newFrmLst.lstFile, lECL)
+                If substr >= 0 Then AddListItem("N=" + (substr + 1).ToString + ",NP=" + """" + pntarr(substr) + """" + ",X=" + Format(priXarr(substr), "0.00").Replace(",", ".") + ",Y=" + Format(priYarr(substr), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00", newFrmLst.lstFile, lECL)
 
                 'Это угодья
                 DR5 = mData.Tables("part").Select("parcel_id=" & DRParcel.Item("id"))
@@ -164,9 +164,8 @@ Partial Public Class frmMain
 
                     DR3 = mData.Tables("point").Select("obj_id=" & DRPart.Item("id") & " And obj_type=2")
                     substr = 0
-                    ' Resets to one empty element. With no plot points, a single line N=1 with
-                    ' empty NP and X=0.00,Y=0.00 is still written.
-                    ReDim priXarr(0), priYarr(0), pntarr(0)
+                    ' Empties the arrays, so a plot without points gets no point lines.
+                    ReDim priXarr(-1), priYarr(-1), pntarr(-1)
                     For Each DRPoint In DR3
                         DR4 = mData.Tables("pkt").Select("id=" & DRPoint.Item("point_id")) 'Point_id
                         For Each DRPkt In DR4
@@ -181,7 +180,7 @@ Partial Public Class frmMain
                         AddListItem("N=" + (CurrentPoint + 1).ToString + ",NP=" + """" + pntarr(CurrentPoint) + """" + ",X=" + Format(priXarr(CurrentPoint), "0.00").Replace(",", ".") + ",Y=" + Format(priYarr(CurrentPoint), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00,", newFrmLst.lstFile, lECL)
                     Next
                     substr = priXarr.Length - 1
-                    AddListItem("N=" + (substr + 1).ToString + ",NP=" + """" + pntarr(substr) + """" + ",X=" + Format(priXarr(substr), "0.00").Replace(",", ".") + ",Y=" + Format(priYarr(substr), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00", newFrmLst.lstFile, lECL)
+                    If substr >= 0 Then AddListItem("N=" + (substr + 1).ToString + ",NP=" + """" + pntarr(substr) + """" + ",X=" + Format(priXarr(substr), "0.00").Replace(",", ".") + ",Y=" + Format(priYarr(substr), "0.00").Replace(",", ".") + ",MX=0.00,MY=0.00", newFrmLst.lstFile, lECL)
                 Next
             Next
             newFrmLst.Show()
