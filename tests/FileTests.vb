@@ -148,6 +148,20 @@ Public Class FileTests
         End Using
     End Sub
 
+    ' J3, SaveFileDZK: a neighbour's points (NB) start where it leaves the run that it shares with
+    ' the parcel's boundary, not with the parcel's last land part; with point 8 moved off the grid
+    ' that is point 8.
+    <Fact>
+    Public Sub DZKNeighbourStartsFromParcelBoundary()
+        Using f As New frmMain
+            f.Show()
+            Open(f, "a_mode2_dzk.in4")
+            Rows(f.mData, "pkt", "pn='8'").Single()("x") = 540990.0
+            Dim lines As List(Of String) = Written(f, "SaveFileDZK")
+            Assert.StartsWith("N=1,NP=""8"",", lines.Skip(lines.IndexOf("NB,")).First(Function(l) l.StartsWith("N=")))
+        End Using
+    End Sub
+
     ' J3, the trial: Записати writes nothing but lists the lines in frmLst, in the ДЗК view
     ' (SaveFileDZKtr) the parcels in work only, in the Район view (SaveFileTr) all of them.
     <Theory, InlineData(2, False), InlineData(1, True)>

@@ -44,6 +44,7 @@ Partial Public Class frmMain
 
         Dim doubleX1na() As Double
         Dim doubleY1na() As Double
+        Dim doubleXb(), doubleYb() As Double
 
         ' With no parcel rows, no file is created and only the message is shown.
         If mData.Tables("parcel").Rows.Count > 0 Then
@@ -346,6 +347,9 @@ Partial Public Class frmMain
                     iCountPkt = doubleX.Length - 1
                     If iCountPkt >= 0 Then sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
 
+                    ' The parts below reuse doubleX and doubleY, so the neighbours are matched
+                    ' against this copy of the parcel boundary.
+                    doubleXb = doubleX : doubleYb = doubleY
                     rows_part = mData.Tables("part").Select("parcel_id=" & row("id"))
                     ' CI numbers the parts from 1 in the order Select returns them.
                     iZemNeighb = 0
@@ -431,7 +435,7 @@ Partial Public Class frmMain
                         ' GetFirstPointForSm, wrapping round to the start. With 5 points and ii =
                         ' 2 the order is 2, 3, 4, 0, 1. Point 1, at index ii - 1, is written last
                         ' without a trailing comma. N restarts at 1 for each neighbour.
-                        ii = GetFirstPointForSm(doubleX, doubleY, doubleX1na, doubleY1na)
+                        ii = GetFirstPointForSm(doubleXb, doubleYb, doubleX1na, doubleY1na)
                         i = 0
                         If ii = 0 Then
                             For ii2 = 0 To doubleX1na.Length - 2
