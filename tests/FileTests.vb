@@ -162,6 +162,19 @@ Public Class FileTests
         End Using
     End Sub
 
+    ' J3: a writer that cannot write its file (the folder chosen is gone) passes the error on to
+    ' Записати, which then does not report the files as saved.
+    <Theory, InlineData("SaveFileRegion"), InlineData("SaveFileDZK")>
+    Public Sub WriterPassesFailureOn(ByVal writer As String)
+        Using f As New frmMain
+            f.Show()
+            Open(f, "a_mode2_dzk.in4")
+            sMainPathFiles = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+            Dim e As Exception = Assert.ThrowsAny(Of Exception)(Sub() Ui.Answer(Sub() Write(f, writer), If(writer = "SaveFileRegion", {Ui.Click("No")}, {})))
+            Assert.IsAssignableFrom(Of IO.IOException)(e.InnerException)
+        End Using
+    End Sub
+
     ' J3, the trial: Записати writes nothing but lists the lines in frmLst, in the ДЗК view
     ' (SaveFileDZKtr) the parcels in work only, in the Район view (SaveFileTr) all of them.
     <Theory, InlineData(2, False), InlineData(1, True)>

@@ -9,9 +9,9 @@ Partial Public Class frmMain
     ''' owners, registration fields, land parts and neighbours, in that order.
     ''' </summary>
     Private Sub SaveFileDZK()
-        ' A failing statement is skipped and the next one runs. A bad row then yields a partial
-        ' file instead of stopping the export, and the Close calls are still reached.
-        On Error Resume Next
+        ' A failing statement stops the export: the open file is closed and the error goes on to
+        ' the caller, so that a partial file is not reported as written.
+        On Error GoTo CloseFile
         Dim boolAboutRight As Boolean = False
         Dim fs As IO.FileStream
         Dim sw As IO.StreamWriter
@@ -134,14 +134,15 @@ Partial Public Class frmMain
 
 
                     rowsO = mData.Tables("ownship").Select("parcel_id=" & row("id"))
+                    s = "" : ss = ""
                     For Each rowO In rowsO
                         sw.WriteLine("NM=""" & rowO("nm") & """" & ",")
                         s = rowO("nm")
                     Next
 
-                    ' s holds the name of the last owner row. If the name contains "|", VP lists
-                    ' one equal share per part, rounded to whole percent, so three parts give
-                    ' "33%|33%|33%".
+                    ' s holds the name of the last owner row, empty without owners. If the name
+                    ' contains "|", VP lists one equal share per part, rounded to whole percent, so
+                    ' three parts give "33%|33%|33%".
                     ss3 = s.Split("|")
                     iCorrect = ss3.Length
                     If iCorrect > 1 Then
@@ -280,8 +281,8 @@ Partial Public Class frmMain
                         End If
                         sw.WriteLine("AU=""" & rowO("au") & """" & ",")
                     Next
-                    ' ss keeps kf of the last owner row, and its first "|" segment replaces
-                    ' element 5 in both LM and LS.
+                    ' ss keeps kf of the last owner row (empty without owners), and its first "|"
+                    ' segment replaces element 5 in both LM and LS.
                     ss3 = ss.Split("|")
                     ss = ss3(0)
 
@@ -475,6 +476,9 @@ Partial Public Class frmMain
             MsgBox("Немає даних для запису", MsgBoxStyle.OkOnly, "Не мудруй...")
 
         End If
-
+        Exit Sub
+CloseFile:
+        If Not fs Is Nothing Then fs.Close()
+        Throw Err.GetException()
     End Sub
 End Class

@@ -18,9 +18,9 @@ Partial Public Class frmMain
 #Region "Форматтвання та запис у файли"
 
     Private Sub SaveFileRegion()
-        ' Any failing statement is skipped and the export carries on, so a bad row leaves missing
-        ' or partial lines instead of stopping the run, and the writer below is still closed.
-        On Error Resume Next
+        ' A failing statement stops the export: the file is closed and the error goes on to the
+        ' caller, so that a partial file is not reported as written.
+        On Error GoTo CloseFile
         Dim fs As FileStream
         Dim iParcelCount As Integer = 0
         Dim iPartCount As Integer = 0
@@ -307,6 +307,10 @@ Partial Public Class frmMain
             ' No file is created when the parcel table is empty.
             MsgBox("Немає даних для запису", MsgBoxStyle.OKOnly, "Не мудруй...")
         End If
+        Exit Sub
+CloseFile:
+        If Not fs Is Nothing Then fs.Close()
+        Throw Err.GetException()
     End Sub
 
 

@@ -36,6 +36,7 @@ Partial Public Class frmMain
         ni = 0 : nu = 0
 
         'open file
+        On Error GoTo CloseFile
         sfile = New FileStream(fPath, FileMode.Create)
 
         ' Only iCodePage = 1 selects DOS code page 866. Any other value writes Windows-1251.
@@ -214,5 +215,10 @@ Partial Public Class frmMain
 
         'запись файла file_sm
         SaveFileSm(fPathSm)
+        Exit Sub
+CloseFile:
+        ' A failed write still closes the file, and the error goes on to the caller.
+        If Not sfile Is Nothing Then sfile.Close()
+        Throw Err.GetException()
     End Sub
 End Class

@@ -43,6 +43,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
+        On Error GoTo CloseFile
         fstream = New System.IO.FileStream(fPath, IO.FileMode.Create)
         'Writing lines
         If iCodePage = 1 Then
@@ -134,6 +135,11 @@ Partial Public Class frmMain
         ' Closing the writer flushes the buffered text.
         sw.Close()
         fstream.Close()
+        Exit Sub
+CloseFile:
+        ' A failed write still closes the file, and the error goes on to the caller.
+        If Not fstream Is Nothing Then fstream.Close()
+        Throw Err.GetException()
     End Sub
 
 #End Region
