@@ -9,9 +9,9 @@ Partial Public Class frmMain
     ''' owners, registration fields, land parts and neighbours, in that order.
     ''' </summary>
     Private Sub SaveFileDZK()
-        ' A failing statement is skipped and the next one runs. A bad row then yields a partial
-        ' file instead of stopping the export, and the Close calls are still reached.
-        On Error Resume Next
+        ' A failing statement stops the export: the open file is closed and the error goes on to
+        ' the caller, so that a partial file is not reported as written.
+        On Error GoTo CloseFile
         Dim boolAboutRight As Boolean = False
         Dim fs As IO.FileStream
         Dim sw As IO.StreamWriter
@@ -44,6 +44,7 @@ Partial Public Class frmMain
 
         Dim doubleX1na() As Double
         Dim doubleY1na() As Double
+        Dim doubleXb(), doubleYb() As Double
 
         ' With no parcel rows, no file is created and only the message is shown.
         If mData.Tables("parcel").Rows.Count > 0 Then
@@ -104,6 +105,7 @@ Partial Public Class frmMain
                     ' point_id is looked up in pkt, and x, y and pn are gathered in that order.
                     rows_point = mData.Tables("point").Select("obj_id=" & row("id") & " And obj_type=1")
                     iCountPkt = 0
+                    ReDim doubleX(-1), doubleY(-1), sC(-1)
 
                     For Each rowP In rows_point
                         rows_pkt = mData.Tables("pkt").Select("id=" & rowP("point_id"))
@@ -124,7 +126,7 @@ Partial Public Class frmMain
                         sw.WriteLine("N=" & (i + 1).ToString & ",NP=" & """" & sC(i) & """" & ",X=" & Format(doubleX(i), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,")
                     Next
                     iCountPkt = doubleX.Length - 1
-                    sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
+                    If iCountPkt >= 0 Then sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
 
                     iCount += 1
                     sw.WriteLine("SR,")
@@ -132,14 +134,15 @@ Partial Public Class frmMain
 
 
                     rowsO = mData.Tables("ownship").Select("parcel_id=" & row("id"))
+                    s = "" : ss = ""
                     For Each rowO In rowsO
                         sw.WriteLine("NM=""" & rowO("nm") & """" & ",")
                         s = rowO("nm")
                     Next
 
-                    ' s holds the name of the last owner row. If the name contains "|", VP lists
-                    ' one equal share per part, rounded to whole percent, so three parts give
-                    ' "33%|33%|33%".
+                    ' s holds the name of the last owner row, empty without owners. If the name
+                    ' contains "|", VP lists one equal share per part, rounded to whole percent, so
+                    ' three parts give "33%|33%|33%".
                     ss3 = s.Split("|")
                     iCorrect = ss3.Length
                     If iCorrect > 1 Then
@@ -278,8 +281,8 @@ Partial Public Class frmMain
                         End If
                         sw.WriteLine("AU=""" & rowO("au") & """" & ",")
                     Next
-                    ' ss keeps kf of the last owner row, and its first "|" segment replaces
-                    ' element 5 in both LM and LS.
+                    ' ss keeps kf of the last owner row (empty without owners), and its first "|"
+                    ' segment replaces element 5 in both LM and LS.
                     ss3 = ss.Split("|")
                     ss = ss3(0)
 
@@ -325,6 +328,7 @@ Partial Public Class frmMain
                     ' using the same query as above.
                     rows_point = mData.Tables("point").Select("obj_id=" & row("id") & " And obj_type=1")
                     iCountPkt = 0
+                    ReDim doubleX(-1), doubleY(-1), sC(-1)
                     For Each rowP In rows_point
                         rows_pkt = mData.Tables("pkt").Select("id=" & rowP("point_id"))
                         For Each rowPN In rows_pkt
@@ -342,8 +346,11 @@ Partial Public Class frmMain
                         sw.WriteLine("N=" & (i + 1).ToString & ",NP=" & """" & sC(i) & """" & ",X=" & Format(doubleX(i), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,")
                     Next
                     iCountPkt = doubleX.Length - 1
-                    sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
+                    If iCountPkt >= 0 Then sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
 
+                    ' The parts below reuse doubleX and doubleY, so the neighbours are matched
+                    ' against this copy of the parcel boundary.
+                    doubleXb = doubleX : doubleYb = doubleY
                     rows_part = mData.Tables("part").Select("parcel_id=" & row("id"))
                     ' CI numbers the parts from 1 in the order Select returns them.
                     iZemNeighb = 0
@@ -374,10 +381,9 @@ Partial Public Class frmMain
 
                         rows_point = mData.Tables("point").Select("obj_id=" & rowPart("id") & " And obj_type=2")
                         iCountPkt = 0
-                        ' The arrays are reset to one element before each part. A part without
-                        ' points therefore still writes one N=1 line with zero coordinates and an
-                        ' empty NP.
-                        ReDim doubleX(0), doubleY(0), sC(0)
+                        ' The arrays are emptied before each part, so a part without points
+                        ' gets no point lines.
+                        ReDim doubleX(-1), doubleY(-1), sC(-1)
                         For Each rowP In rows_point
                             rows_pkt = mData.Tables("pkt").Select("id=" & rowP("point_id"))
                             For Each rowPN In rows_pkt
@@ -395,7 +401,7 @@ Partial Public Class frmMain
                             sw.WriteLine("N=" & (i + 1).ToString & ",NP=" & """" & sC(i) & """" & ",X=" & Format(doubleX(i), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(i), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00,")
                         Next
                         iCountPkt = doubleX.Length - 1
-                        sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
+                        If iCountPkt >= 0 Then sw.WriteLine("N=" & (iCountPkt + 1).ToString & ",NP=" & """" & sC(iCountPkt) & """" & ",X=" & Format(doubleX(iCountPkt), "0.00").Replace(",", ".") & ",Y=" & Format(doubleY(iCountPkt), "0.00").Replace(",", ".") & ",MX=0.00,MY=0.00")
 
                     Next
 
@@ -430,7 +436,7 @@ Partial Public Class frmMain
                         ' GetFirstPointForSm, wrapping round to the start. With 5 points and ii =
                         ' 2 the order is 2, 3, 4, 0, 1. Point 1, at index ii - 1, is written last
                         ' without a trailing comma. N restarts at 1 for each neighbour.
-                        ii = GetFirstPointForSm(doubleX, doubleY, doubleX1na, doubleY1na)
+                        ii = GetFirstPointForSm(doubleXb, doubleYb, doubleX1na, doubleY1na)
                         i = 0
                         If ii = 0 Then
                             For ii2 = 0 To doubleX1na.Length - 2
@@ -470,6 +476,9 @@ Partial Public Class frmMain
             MsgBox("Немає даних для запису", MsgBoxStyle.OkOnly, "Не мудруй...")
 
         End If
-
+        Exit Sub
+CloseFile:
+        If Not fs Is Nothing Then fs.Close()
+        Throw Err.GetException()
     End Sub
 End Class
