@@ -15,16 +15,24 @@ Public Class ServiceTests
         Return String.Join(";", From r As DataRow In f.mData.Tables("ownship").Rows Select CStr(r(col)))
     End Function
 
-    ''' <summary>Fills the selection panel (mode, key, value) and presses "Провести виборку".</summary>
+    ''' <summary>Fills the selection panel (mode, key, value) and presses "Провести виборку" in the
+    ''' users' culture (uk-UA, with a decimal comma); a message it shows fails the test.</summary>
     Private Shared Sub Filter(ByVal f As frmMain, ByVal mode As RadioButton, ByVal key As String, ByVal value As String)
         mode.Checked = True
         f.cmbValKey.SelectedIndex = f.cmbValKey.Items.IndexOf(key)
         f.tSelVal.Text = value
-        f.bOk.PerformClick()
+        Dim was As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("uk-UA")
+        Try
+            Ui.Answer(Sub() f.bOk.PerformClick())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = was
+        End Try
     End Sub
 
     ' J13: "Провести виборку" takes parcels out of work by a parcel key and by an owner key, and
-    ' back into work by a part key; the list shows the new state.
+    ' back into work by a part key; the list shows the new state. An area typed with a decimal
+    ' point takes its parcel out again.
     <Fact>
     Public Sub SelectionPanelTakesOutAndIn()
         Using f As New frmMain
@@ -40,21 +48,25 @@ Public Class ServiceTests
             Assert.Equal("1;0", Parcels(f, "fl"))
             Assert.Equal(System.Drawing.Color.LightYellow, f.lstDil.Items(0).BackColor)
             Assert.Contains("Ділянок для роботи - 1", f.stBar.Panels(0).Text)
+            f.cmbOper.Text = ">"
+            Filter(f, f.rNoGet, "AS", "17000.5")
+            Assert.Equal("False;False", Parcels(f, "actual"))
         End Using
     End Sub
 
     ' J13 rules: the key's place in the list picks the table (parcel, owner, part, none after a
     ' "---"); AS, KZ and AL compare as numbers with the operator, the rest as text: contains,
-    ' does not contain, equals. Вибрати selects the matching parcels in the list.
+    ' does not contain, equals; a number keeps the decimal point it is typed with. Вибрати selects
+    ' the matching parcels in the list.
     <Theory>
     <InlineData("SC", 0, ">", "0046", "0010046")>
     <InlineData("AD", 1, ">", "Садова", "0010045")>
     <InlineData("KK", 2, ">", "3221410100:01:001:0045", "0010045")>
-    <InlineData("AS", 0, ">", "17000", "0010045")>
+    <InlineData("AS", 0, ">", "17000.5", "0010045")>
     <InlineData("KZ", 0, "<=", "5", "0010045")>
     <InlineData("NM", 0, ">", "Світанок", "0010046")>
     <InlineData("CN", 2, ">", "11,сіножаті", "0010045")>
-    <InlineData("AL", 0, "<", "9000", "0010046")>
+    <InlineData("AL", 0, "<", "9000.5", "0010046")>
     <InlineData("---", 0, ">", "1", "")>
     Public Sub SelectionFilterRules(ByVal key As String, ByVal how As Integer, ByVal oper As String, ByVal value As String, ByVal selected As String)
         Using f As New frmMain

@@ -388,13 +388,13 @@ Partial Public Class frmMain
 
                                 ' AS, KZ and ZN are compared as numbers with the operator from
                                 ' cmbOper. A non-numeric value becomes 0 through Val.
-                                strFilter = "area " & cmbOper.Text & " " & Val(sVal)
+                                strFilter = "area " & cmbOper.Text & " " & Str(Val(sVal))
                             ElseIf key = "KZ" Then
 
-                                strFilter = "kz " & cmbOper.Text & " " & Val(sVal)
+                                strFilter = "kz " & cmbOper.Text & " " & Str(Val(sVal))
                             ElseIf key = "ZN" Then
 
-                                strFilter = "zn " & cmbOper.Text & " " & Val(sVal)
+                                strFilter = "zn " & cmbOper.Text & " " & Str(Val(sVal))
                             Else
                                 If bHow = "=" Then
                                     ' The lower-cased key is used as the column name.
@@ -451,7 +451,7 @@ Partial Public Class frmMain
                             If key = "AL" Then
                                 ' AL is compared as a number on the part area. Other keys use a
                                 ' text match on the part table.
-                                strFilter = "area " & cmbOper.Text & " " & Val(sVal)
+                                strFilter = "area " & cmbOper.Text & " " & Str(Val(sVal))
                             Else
                                 If bHow = "=" Then
                                     strFilter = key.ToLower & " ='" & sVal & "'"

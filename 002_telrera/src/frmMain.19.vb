@@ -44,11 +44,11 @@ Partial Public Class frmMain
 							' These keys compare numerically with the operator picked in cmbOper.
 							' Val turns text that is not a number into 0.
 							If key = "AS" Then
-								sFind = "area " & cmbOper.Text & " " & Val(sVal)
+								sFind = "area " & cmbOper.Text & " " & Str(Val(sVal))
 							ElseIf key = "KZ" Then
-								sFind = "kz " & cmbOper.Text & " " & Val(sVal)
+								sFind = "kz " & cmbOper.Text & " " & Str(Val(sVal))
 							ElseIf key = "ZN" Then
-								sFind = "zn " & cmbOper.Text & " " & Val(sVal)
+								sFind = "zn " & cmbOper.Text & " " & Str(Val(sVal))
 							Else
 								If bHow = "=" Then
 									sFind = key.ToLower & " ='" & sVal & "'"
@@ -85,7 +85,7 @@ Partial Public Class frmMain
 
 						Case 3 'from part
 							If key = "AL" Then
-								sFind = "area " & cmbOper.Text & " " & Val(sVal)
+								sFind = "area " & cmbOper.Text & " " & Str(Val(sVal))
 							Else
 								If bHow = "=" Then
 									sFind = key.ToLower & " ='" & sVal & "'"
