@@ -349,7 +349,11 @@ Partial Public Class frmMain
             End If
 
             fPage.ShowDialog(Me)
-            If iCodePage = 3 Then Exit Sub
+            ' On a cancel, parcels cleared above are first taken off the list, counts and toolbar.
+            If iCodePage = 3 Then
+                If fOpenBool = 2 Then FillLstDil() : ReCount() : tbServ.Enabled = False
+                Exit Sub
+            End If
             Me.Cursor = Cursors.WaitCursor
             lstInfo.Items.Clear()
             lstKoord.Items.Clear()

@@ -60,8 +60,12 @@ Partial Public Class frmMain
 			End If
 
 			nFormPage.ShowDialog(Me)
-			' A code page value of 3 stops here, before the cursor changes or any file is read.
-			If iCodePage = 3 Then Exit Sub
+			' A code page value of 3 stops here, before the cursor changes or any file is read;
+			' parcels cleared above are first taken off the list, the counts and the toolbar.
+			If iCodePage = 3 Then
+				If fOpenBool = 2 Then FillLstDil() : ReCount() : tbServ.Enabled = False
+				Exit Sub
+			End If
 			Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 			lstInfo.Items.Clear()
 			lstKoord.Items.Clear()
