@@ -230,12 +230,14 @@ Partial Public Class frmMain
                         .Visible = True
                     End With
                 Else
+                    ixl.Quit()
                     MsgBox("Немає даних для здійснення операції...", _
                          MsgBoxStyle.Information + MsgBoxStyle.OKOnly, _
                          "Додаткова інформація")
                     Exit Sub
                 End If
             Catch ex As Exception
+                ixl.Quit()
                 MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Додаткова інформація")
             End Try
 

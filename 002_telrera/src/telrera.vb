@@ -96,9 +96,11 @@ Partial Public Class frmMain
                 xl.Visible = True
                 Cursor = System.Windows.Forms.Cursors.Default
             Else
+                xl.Quit()
                 MsgBox("Немає даних для здійснення операції...", MsgBoxStyle.Information, "Додаткова інформація") : Exit Sub
             End If
         Catch ex As Exception
+            Cursor = System.Windows.Forms.Cursors.Default
             MsgBox(ex.Message, vbCritical, "Додаткова інформація")
         End Try
     End Sub

@@ -30,6 +30,10 @@ Public Class Application
             End If
         End Set
     End Property
+
+    ' Ends Excel; the stand-in has no process to end.
+    Public Sub Quit()
+    End Sub
 End Class
 
 Public Class Workbooks
