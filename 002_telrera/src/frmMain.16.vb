@@ -104,7 +104,7 @@ Partial Public Class frmMain
                             ' copied key in none of the lists below is skipped without notice.
                             For i = 0 To sBuffer.Length - 1
                                 Select Case sBuffer(i).key.ToLower
-                                    Case "ad", "tx", "pv", "fl", "pf", "cv", "cp", "lm", "pz", "kz", "td", "ls", "le", "tm", "zn", "sl", "ev"
+                                    Case "sc", "ad", "tx", "pv", "fl", "pf", "cv", "cp", "lm", "pz", "kz", "td", "ls", "le", "tm", "zn", "sl", "ev"
                                         For Each itm In lstDil.SelectedItems
                                             ' Only the first row returned by Select is changed
                                             ' (Exit For). For ownship and part, a parcel with

@@ -23,13 +23,14 @@ Partial Public Class frmMain
                     For Each itm In lstInfo.SelectedItems
                         str = itm.Tag
                         ' The last two characters of the Tag are used as the key, so every Tag
-                        ' here needs at least two characters. A shorter one throws, and the empty
-                        ' Catch ends the loop silently.
+                        ' here needs at least two characters. A shorter one throws, and the Catch
+                        ' ends the loop and reports it.
                         FillAllForAll(str.Substring(str.Length - 2, 2).ToString, itm.SubItems(1).Text)
                     Next
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Додаткова інформація")
         End Try
     End Sub
     Private Sub cMnuR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMnuR.Click

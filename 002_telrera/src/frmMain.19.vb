@@ -186,6 +186,10 @@ Partial Public Class frmMain
 								'delete part
 								RowFind = mData.Tables("part").Select("parcel_id=" & lstItem.Tag)
 								For Each oRow In RowFind
+									' the part's own points go with it
+									For Each oRow01 In mData.Tables("point").Select("obj_type=2 And obj_id=" & oRow.Item("id"))
+										oRow01.Delete()
+									Next
 									oRow.Delete()
 								Next
 								'delete point
