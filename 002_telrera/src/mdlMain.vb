@@ -980,8 +980,8 @@ Module mdlMain
                                     DilRow("le") = SetNewValueForLE("nm", DilRow("le"), NewValue)
                                     DilRow("sl") = SetNewValueForSL("nm", DilRow("sl"), NewValue)
                                     For Each Item In Lst.Items
-                                        If Item.Tag = ObjId & "sl" Then Item.SubItems(1).Text = DilRow("sl")
-                                        If Item.Tag = ObjId & "le" Then Item.SubItems(1).Text = DilRow("le")
+                                        If Item.Tag = ownParId & "sl" Then Item.SubItems(1).Text = DilRow("sl")
+                                        If Item.Tag = ownParId & "le" Then Item.SubItems(1).Text = DilRow("le")
                                     Next
                                     Exit For
                                 Next
@@ -992,14 +992,14 @@ Module mdlMain
                         ' code, so DN stays derived from KF.
                         If sKey = "kf" Then
                             For Each SomatRow In rowInfo
-                                SomatRow("dn") = SetBirthDay(NewValue)
+                                SomatRow("dn") = Join(Array.ConvertAll(NewValue.Split("|"), AddressOf SetBirthDay), "|")
                                 rowInfo = BD.Tables("parcel").Select("id=" & ownParId)
                                 For Each DilRow In rowInfo
                                     DilRow("le") = SetNewValueForLE("kf", DilRow("le"), NewValue)
                                     DilRow("sl") = SetNewValueForSL("kf", DilRow("sl"), NewValue)
                                     For Each Item In Lst.Items
-                                        If Item.Tag = ObjId & "sl" Then Item.SubItems(1).Text = DilRow("sl")
-                                        If Item.Tag = ObjId & "le" Then Item.SubItems(1).Text = DilRow("le")
+                                        If Item.Tag = ownParId & "sl" Then Item.SubItems(1).Text = DilRow("sl")
+                                        If Item.Tag = ownParId & "le" Then Item.SubItems(1).Text = DilRow("le")
                                     Next
                                     Exit For
                                 Next
@@ -1007,7 +1007,7 @@ Module mdlMain
                             Next
 
                             For Each Item In Lst.Items
-                                If Item.Tag = ObjId & "dn" Then Item.SubItems(1).Text = SetBirthDay(NewValue)
+                                If Item.Tag = ObjId & "dn" Then Item.SubItems(1).Text = Join(Array.ConvertAll(NewValue.Split("|"), AddressOf SetBirthDay), "|")
                             Next
                         End If
                         ' On the second tab, lstDL lists entries by parcel id, so renaming an
@@ -1281,6 +1281,7 @@ Module mdlMain
             Dim regKey As Microsoft.Win32.RegistryKey
             regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\LandLord\gsTelreRa", True)
             regKey.SetValue(pName, pValue)
+            regKey.Close()
         Catch ex As Exception
 
         End Try
@@ -1480,7 +1481,7 @@ Module mdlMain
                 fr.mProgr.Value = i
                 i = i + 1
                 If parcelRow("actual") = True Then
-                    rowPkt = bd.Tables("point").Select("obj_id=" & parcelRow("id"))
+                    rowPkt = bd.Tables("point").Select("obj_id=" & parcelRow("id") & " And obj_type=1")
                     True1 = True
                     For Each pointRow In rowPkt
                         rowInfo = bd.Tables("pkt").Select("id=" & pointRow("point_id"))
