@@ -143,6 +143,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Function GetMap(ByVal PBox As PictureBox) As Graphics
         Dim bm As Bitmap = New Bitmap(PBox.Width, PBox.Height)
+        If Not PBox.Image Is Nothing Then PBox.Image.Dispose()
         PBox.Image() = bm
         Dim gra As Graphics
         gra = Graphics.FromImage(bm)
@@ -362,9 +363,12 @@ Partial Public Class frmMain
             RedBrush = New SolidBrush(Color.LightBlue)
             g.FillPath(RedBrush, path)
             g.DrawPath(RedPen, path)
+            RedBrush.Dispose()
 
         Catch
         End Try
+        If Not g Is Nothing Then g.Dispose()
+        path.Dispose() : RedPen.Dispose()
     End Sub
 
 End Class
