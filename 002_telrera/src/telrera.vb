@@ -152,6 +152,7 @@ Partial Public Class frmMain
                 fOrenda.tKF.Text = oKF : fOrenda.tPP.Text = oPP
                 'Відкриємо вікно...
                 fOrenda.ShowDialog(Me)
+                fOrenda.Dispose()
                 'Перевіримо змінна CurrOrenda - чи здійснені зміни у вікні frmOrenda....
                 If CurrOrenda = True Then
                     'Проведено зміни у вікні frmOrenda....
@@ -178,6 +179,7 @@ Partial Public Class frmMain
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Додаткова інформація")
         End Try
     End Sub
 
