@@ -23,13 +23,14 @@ Partial Public Class frmMain
                     For Each itm In lstInfo.SelectedItems
                         str = itm.Tag
                         ' The last two characters of the Tag are used as the key, so every Tag
-                        ' here needs at least two characters. A shorter one throws, and the empty
-                        ' Catch ends the loop silently.
+                        ' here needs at least two characters. A shorter one throws, and the Catch
+                        ' ends the loop and reports it.
                         FillAllForAll(str.Substring(str.Length - 2, 2).ToString, itm.SubItems(1).Text)
                     Next
                 End If
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Додаткова інформація")
         End Try
     End Sub
     Private Sub cMnuR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMnuR.Click
@@ -230,12 +231,14 @@ Partial Public Class frmMain
                         .Visible = True
                     End With
                 Else
+                    ixl.Quit()
                     MsgBox("Немає даних для здійснення операції...", _
                          MsgBoxStyle.Information + MsgBoxStyle.OKOnly, _
                          "Додаткова інформація")
                     Exit Sub
                 End If
             Catch ex As Exception
+                ixl.Quit()
                 MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Додаткова інформація")
             End Try
 
@@ -388,13 +391,13 @@ Partial Public Class frmMain
 
                                 ' AS, KZ and ZN are compared as numbers with the operator from
                                 ' cmbOper. A non-numeric value becomes 0 through Val.
-                                strFilter = "area " & cmbOper.Text & " " & Val(sVal)
+                                strFilter = "area " & cmbOper.Text & " " & Str(Val(sVal))
                             ElseIf key = "KZ" Then
 
-                                strFilter = "kz " & cmbOper.Text & " " & Val(sVal)
+                                strFilter = "kz " & cmbOper.Text & " " & Str(Val(sVal))
                             ElseIf key = "ZN" Then
 
-                                strFilter = "zn " & cmbOper.Text & " " & Val(sVal)
+                                strFilter = "zn " & cmbOper.Text & " " & Str(Val(sVal))
                             Else
                                 If bHow = "=" Then
                                     ' The lower-cased key is used as the column name.
@@ -451,7 +454,7 @@ Partial Public Class frmMain
                             If key = "AL" Then
                                 ' AL is compared as a number on the part area. Other keys use a
                                 ' text match on the part table.
-                                strFilter = "area " & cmbOper.Text & " " & Val(sVal)
+                                strFilter = "area " & cmbOper.Text & " " & Str(Val(sVal))
                             Else
                                 If bHow = "=" Then
                                     strFilter = key.ToLower & " ='" & sVal & "'"

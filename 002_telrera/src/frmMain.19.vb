@@ -44,11 +44,11 @@ Partial Public Class frmMain
 							' These keys compare numerically with the operator picked in cmbOper.
 							' Val turns text that is not a number into 0.
 							If key = "AS" Then
-								sFind = "area " & cmbOper.Text & " " & Val(sVal)
+								sFind = "area " & cmbOper.Text & " " & Str(Val(sVal))
 							ElseIf key = "KZ" Then
-								sFind = "kz " & cmbOper.Text & " " & Val(sVal)
+								sFind = "kz " & cmbOper.Text & " " & Str(Val(sVal))
 							ElseIf key = "ZN" Then
-								sFind = "zn " & cmbOper.Text & " " & Val(sVal)
+								sFind = "zn " & cmbOper.Text & " " & Str(Val(sVal))
 							Else
 								If bHow = "=" Then
 									sFind = key.ToLower & " ='" & sVal & "'"
@@ -85,7 +85,7 @@ Partial Public Class frmMain
 
 						Case 3 'from part
 							If key = "AL" Then
-								sFind = "area " & cmbOper.Text & " " & Val(sVal)
+								sFind = "area " & cmbOper.Text & " " & Str(Val(sVal))
 							Else
 								If bHow = "=" Then
 									sFind = key.ToLower & " ='" & sVal & "'"
@@ -186,6 +186,10 @@ Partial Public Class frmMain
 								'delete part
 								RowFind = mData.Tables("part").Select("parcel_id=" & lstItem.Tag)
 								For Each oRow In RowFind
+									' the part's own points go with it
+									For Each oRow01 In mData.Tables("point").Select("obj_type=2 And obj_id=" & oRow.Item("id"))
+										oRow01.Delete()
+									Next
 									oRow.Delete()
 								Next
 								'delete point

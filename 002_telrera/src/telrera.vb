@@ -96,9 +96,11 @@ Partial Public Class frmMain
                 xl.Visible = True
                 Cursor = System.Windows.Forms.Cursors.Default
             Else
+                xl.Quit()
                 MsgBox("Немає даних для здійснення операції...", MsgBoxStyle.Information, "Додаткова інформація") : Exit Sub
             End If
         Catch ex As Exception
+            Cursor = System.Windows.Forms.Cursors.Default
             MsgBox(ex.Message, vbCritical, "Додаткова інформація")
         End Try
     End Sub
@@ -150,6 +152,7 @@ Partial Public Class frmMain
                 fOrenda.tKF.Text = oKF : fOrenda.tPP.Text = oPP
                 'Відкриємо вікно...
                 fOrenda.ShowDialog(Me)
+                fOrenda.Dispose()
                 'Перевіримо змінна CurrOrenda - чи здійснені зміни у вікні frmOrenda....
                 If CurrOrenda = True Then
                     'Проведено зміни у вікні frmOrenda....
@@ -176,6 +179,7 @@ Partial Public Class frmMain
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Додаткова інформація")
         End Try
     End Sub
 
