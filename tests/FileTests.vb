@@ -273,9 +273,9 @@ Public Class FileTests
         End Using
     End Sub
 
-    ''' <summary>Файл → Імпорт → *.ART with parcel.art, as WIN.</summary>
-    Private Shared Sub Art(ByVal f As frmMain)
-        Ui.Answer(Sub() f.mnuArt.PerformClick(), Ui.FileName(Ui.Data("parcel.art")),
+    ''' <summary>Файл → Імпорт → *.ART with parcel.art (or the file given), as WIN.</summary>
+    Private Shared Sub Art(ByVal f As frmMain, Optional ByVal file As String = Nothing)
+        Ui.Answer(Sub() f.mnuArt.PerformClick(), Ui.FileName(If(file, Ui.Data("parcel.art"))),
                   Ui.Fill(Sub(p) CType(p, frmPage).rbAdd.Checked = False, "bOk"))
     End Sub
 
@@ -303,12 +303,16 @@ Public Class FileTests
 
     ' J2: one parcel per ART file, its owner from line 1, its 4 named points as the boundary,
     ' listed in lstKoord once the parcel is selected; Записати in the Район view that the import
-    ' leaves, then in ДЗК once the parcel is in work, where its SC "1" gives BC "001".
-    <Fact>
-    Public Sub ImportArtMakesParcelWithBoundary()
+    ' leaves, then in ДЗК once the parcel is in work, where its SC "1" gives BC "001". The same
+    ' with CR LF line ends: the "///" marker still ends the points.
+    <Theory, InlineData(vbLf), InlineData(vbCrLf)>
+    Public Sub ImportArtMakesParcelWithBoundary(ByVal lineEnd As String)
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "parcel_eol.art")
+        Dim enc As Text.Encoding = Text.Encoding.GetEncoding(1251)
+        IO.File.WriteAllText(file, IO.File.ReadAllText(Ui.Data("parcel.art"), enc).Replace(vbLf, lineEnd), enc)
         Using f As New frmMain
             f.Show()
-            Art(f)
+            Art(f, file)
             Assert.Equal(1, f.mData.Tables("parcel").Rows.Count)
             Assert.Equal(4, f.mData.Tables("pkt").Rows.Count)
             Assert.Equal(4, f.mData.Tables("point").Rows.Count)

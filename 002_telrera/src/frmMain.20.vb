@@ -434,9 +434,9 @@ Partial Public Class frmMain
 
         Dim st As String = myStream.ReadToEnd()
         Dim ii As Integer
-        ' Lines end in LF, so each element may keep a trailing CR; Val stops at it. The loops stop
-        ' at Length - 2 to skip the piece after the final newline.
-        Dim lines() As String = st.Split(Chr(10))
+        ' Lines end in LF or CR LF; the CRs are dropped, so the "///" marker and the owner name
+        ' match in both. The loops stop at Length - 2 to skip the piece after the final newline.
+        Dim lines() As String = st.Replace(Chr(13), "").Split(Chr(10))
 
         myStream.Close()
         ff.Close()
