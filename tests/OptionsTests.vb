@@ -25,6 +25,18 @@ Public Class OptionsTests
                 End Sub, "bOk"))
             Assert.Equal({"1 Київська область", "1 Васильківський район", "1 Мало-Вільшанська сільська рада", "3 с. Мала Вільшанка"}, seen)
             Assert.Equal("КОАТУ: 3221410102", f.lKoatu.Text)
+            ' Opened again: a settlement, then the district picked anew, gives the district's code.
+            Ui.Answer(Sub() f.mnuTerra.PerformClick(), Ui.Fill(
+                Sub(d)
+                    Dim t As frmTerra = d
+                    For Each l As ListView In {t.lstObl, t.lstReg, t.lstRada}
+                        l.Items(0).Selected = True
+                    Next
+                    t.lstSelo.Items(1).Selected = True
+                    t.lstReg.Items(0).Selected = False
+                    t.lstReg.Items(0).Selected = True
+                End Sub, "bOk"))
+            Assert.Equal("КОАТУ: 3221400000", f.lKoatu.Text)
         End Using
     End Sub
 

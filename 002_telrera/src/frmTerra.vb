@@ -24,6 +24,7 @@ Public Class frmTerra
             CurrRadaId = CInt(Val(lstObl.SelectedItems(0).Tag))
             lstRada.Items.Clear()
             lstSelo.Items.Clear()
+            lSelo = "00"
         End If
     End Sub
 
@@ -32,6 +33,7 @@ Public Class frmTerra
             kls.FillTerra(lstRada, 3, CInt(Val(lstReg.SelectedItems(0).Tag)))
 
             lstSelo.Items.Clear()
+            lSelo = "00"
             CurrRadaId = CInt(Val(lstReg.SelectedItems(0).Tag))
         End If
     End Sub
@@ -39,6 +41,7 @@ Public Class frmTerra
     Private Sub lstRada_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstRada.SelectedIndexChanged
         If lstRada.SelectedItems.Count > 0 Then
             kls.FillTerra(lstSelo, 4, CInt(Val(lstRada.SelectedItems(0).Tag)))
+            lSelo = "00"
             CurrRadaId = CInt(Val(lstRada.SelectedItems(0).Tag))
         End If
     End Sub
