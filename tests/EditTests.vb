@@ -105,6 +105,22 @@ Public Class EditTests
         End Using
     End Sub
 
+    ' Редагувати on two rows selected together (the owner's NM and NS, Район view) writes each
+    ' value into the owner row.
+    <Fact>
+    Public Sub EditMenuWritesEachSelectedRow()
+        Using f As New frmMain
+            Load(f, True)
+            Dim ns As ListViewItem = Row(f, "ns")
+            Row(f, "nm")
+            ns.Selected = True
+            Ui.Answer(Sub() f.cMnuEdit.PerformClick(),
+                      Ui.Fill(Sub(d) Ui.Find(d, "tVal").Text = "Петренко Петро", "bOk"), Ui.Click("Yes"),
+                      Ui.Fill(Sub(d) Ui.Find(d, "tVal").Text = "ПП", "bOk"), Ui.Click("Yes"))
+            Assert.Equal({"Петренко Петро", "ПП"}, {f.mData.Tables("ownship").Rows(0)("nm"), f.mData.Tables("ownship").Rows(0)("ns")})
+        End Using
+    End Sub
+
     ' The toolbar's edit button on an owner's KF: the owner row, its DN and field 1 of the
     ' parcel's LE follow.
     <Fact>

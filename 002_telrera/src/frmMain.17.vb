@@ -560,8 +560,8 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' Every selected item is edited with the mainId left by the last double-click, not with an id
-    ''' read from that item's own Tag.
+    ''' Every selected item is edited with the id of its own row, read from its Tag as
+    ''' lstInfo_DoubleClick reads it for one row.
     ''' </summary>
     Private Sub cMnuEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMnuEdit.Click
         Dim vid As String
@@ -571,7 +571,7 @@ Partial Public Class frmMain
                     vid = CType(it.Tag, String)
                     ' The field key is the last two characters of the Tag, following the same
                     ' format as in lstInfo_DoubleClick.
-                    EditInfo(mData, vid.Substring(vid.Length - 2, 2).ToString, mainId, it.SubItems(1).Text, _
+                    EditInfo(mData, vid.Substring(vid.Length - 2, 2).ToString, Val(vid), it.SubItems(1).Text, _
                     Me, lstInfo, parcelId, myComment, lstDil)
                     mainVal = NewValue
                 Next
