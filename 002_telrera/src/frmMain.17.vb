@@ -228,7 +228,7 @@ Partial Public Class frmMain
                     End If
                     SaveFileDialog1.InitialDirectory = sSavePath
                     If SaveFileDialog1.ShowDialog = DialogResult.OK Then
-                        sSavePath = SaveFileDialog1.InitialDirectory
+                        sSavePath = Path.GetDirectoryName(SaveFileDialog1.FileName)
                         ' A trailing backslash is kept so that file names can be appended to the
                         ' stored path directly. Substring throws on an empty path.
                         If sSavePath.Substring(sSavePath.Length - 1, 1) <> "\" Then
@@ -238,7 +238,7 @@ Partial Public Class frmMain
                         frmSaver.rbAdd.Checked = True
                         frmSaver.rbNew.Checked = False
                         frmSaver.rbAdd.Enabled = True
-                        frmSaver.ShowDialog(Me)
+                        If frmSaver.ShowDialog(Me) = DialogResult.Cancel Then Exit Sub
                         Me.Cursor = Cursors.WaitCursor
                         SaveFile(SaveFileDialog1.FileName)
                         Me.Cursor = Cursors.Default
@@ -273,7 +273,7 @@ Partial Public Class frmMain
                             SetNewParameter("LastPath", sSavePath)
                         End If
                         fDir.SelectedPath = sSavePath
-                        fDir.ShowDialog()
+                        If fDir.ShowDialog() <> DialogResult.OK Then Exit Sub
                         sSavePath = fDir.SelectedPath
                         If sSavePath.Substring(sSavePath.Length - 1, 1) <> "\" Then
                             sSavePath = sSavePath & "\"
