@@ -165,14 +165,14 @@ Public Class FileTests
     End Sub
 
     ' J3, SaveFileDZK: a neighbour's points (NB) start where it leaves the run that it shares with
-    ' the parcel's boundary, not with the parcel's last land part; with point 8 moved off the grid
-    ' that is point 8.
-    <Fact>
-    Public Sub DZKNeighbourStartsFromParcelBoundary()
+    ' the parcel's boundary, not with the parcel's last land part: at point 8, moved off the grid
+    ' or left on it, where the two outlines meet along an axis.
+    <Theory, InlineData(540990.0), InlineData(541000.0)>
+    Public Sub DZKNeighbourStartsFromParcelBoundary(ByVal x8 As Double)
         Using f As New frmMain
             f.Show()
             Open(f, "a_mode2_dzk.in4")
-            Rows(f.mData, "pkt", "pn='8'").Single()("x") = 540990.0
+            Rows(f.mData, "pkt", "pn='8'").Single()("x") = x8
             Dim lines As List(Of String) = Written(f, "SaveFileDZK")
             Assert.StartsWith("N=1,NP=""8"",", lines.Skip(lines.IndexOf("NB,")).First(Function(l) l.StartsWith("N=")))
         End Using

@@ -24,13 +24,13 @@ Partial Public Class frmMain
                     If i > 0 Then
                         If k < mX.Length - 1 Then
                             ' The previous s vertex is tested against the next m vertex, and the
-                            ' test passes only when both X and Y differ.
-                            If sX(i - 1) <> mX(k + 1) And sY(i - 1) <> mY(k + 1) Then
+                            ' test passes when they differ in X or in Y.
+                            If sX(i - 1) <> mX(k + 1) Or sY(i - 1) <> mY(k + 1) Then
                                 ret = i - 1
                                 Return ret
                             End If
                         Else
-                            If sX(i - 1) <> mX(0) And sY(i - 1) <> mY(0) Then
+                            If sX(i - 1) <> mX(0) Or sY(i - 1) <> mY(0) Then
                                 ret = i - 1
                                 Return ret
                             End If
@@ -39,13 +39,13 @@ Partial Public Class frmMain
                         ' With i = 0 the previous vertex wraps to the last one; for 5 points,
                         ' index 4 is tested and returned.
                         If k < mX.Length - 1 Then
-                            If sX(sX.Length - 1) <> mX(k + 1) And sY(sX.Length - 1) <> mY(k + 1) Then
+                            If sX(sX.Length - 1) <> mX(k + 1) Or sY(sX.Length - 1) <> mY(k + 1) Then
                                 ret = sX.Length - 1
                                 Return ret
                             End If
                         Else
                             ' For the last m vertex the next vertex wraps to index 0.
-                            If sX(sX.Length - 1) <> mX(0) And sY(sX.Length - 1) <> mY(0) Then
+                            If sX(sX.Length - 1) <> mX(0) Or sY(sX.Length - 1) <> mY(0) Then
                                 ret = sX.Length - 1
                                 Return ret
                             End If
