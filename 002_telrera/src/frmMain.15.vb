@@ -420,7 +420,7 @@ Partial Public Class frmMain
             Item.SubItems.Add(Format(CurrentRow.Item("area") / 10000, "0.0000") & " га.")
             Item.SubItems.Add("Площа угіддя")
             Item.BackColor = System.Drawing.Color.White
-            Item.Tag = mdlMain.parcelId & "al"
+            Item.Tag = CurrentRow.Item("id") & "al"
 			lstInfo.Items.Add(Item)
 			
 		Next CurrentRow
