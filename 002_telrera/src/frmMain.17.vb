@@ -161,14 +161,14 @@ Partial Public Class frmMain
                     Select Case kChar
                         Case "x"c
                             For Each lstItem In lstKoord.Items
-                                ' The list text is parsed again with Val instead of being reread
-                                ' from the table, so the list keeps matching the table only while
-                                ' it shows the same values.
-                                lstItem.SubItems(1).Text = (Val(lstItem.SubItems(1).Text) + mVal).ToString
+                                ' The list text is parsed again instead of being reread from the
+                                ' table; CDbl reads it in the culture that wrote it, so a fraction
+                                ' after a decimal comma is kept.
+                                lstItem.SubItems(1).Text = (CDbl(lstItem.SubItems(1).Text) + mVal).ToString
                             Next
                         Case "y"c
                             For Each lstItem In lstKoord.Items
-                                lstItem.SubItems(2).Text = (Val(lstItem.SubItems(2).Text) + mVal).ToString
+                                lstItem.SubItems(2).Text = (CDbl(lstItem.SubItems(2).Text) + mVal).ToString
                             Next
                     End Select
                 Case "-"c
@@ -178,11 +178,11 @@ Partial Public Class frmMain
                     Select Case kChar
                         Case "x"c
                             For Each lstItem In lstKoord.Items
-                                lstItem.SubItems(1).Text = (Val(lstItem.SubItems(1).Text) - mVal).ToString
+                                lstItem.SubItems(1).Text = (CDbl(lstItem.SubItems(1).Text) - mVal).ToString
                             Next
                         Case "y"c
                             For Each lstItem In lstKoord.Items
-                                lstItem.SubItems(2).Text = (Val(lstItem.SubItems(2).Text) - mVal).ToString
+                                lstItem.SubItems(2).Text = (CDbl(lstItem.SubItems(2).Text) - mVal).ToString
                             Next
                     End Select
             End Select
