@@ -467,10 +467,10 @@ Partial Public Class frmMain
                     Next
                 End If
             Next
-            ' The empty Catch below means that any error leaves the form unshown and gives no
-            ' message.
+            ' Any error leaves the form unshown, and the Catch below tells of it.
             rlError.Show()
         Catch
+            MsgBox(Err.Description, 16, "Обмінний файл")
         End Try
     End Sub
 
@@ -536,8 +536,8 @@ Partial Public Class frmMain
             Next
             Return fSumm
         Catch
-            ' Any error also returns 0, so a result of 0 does not tell an empty sum apart from a
-            ' failure.
+            ' Any error is shown, and 0 is returned.
+            MsgBox(Err.Description, 16, "Обмінний файл")
             Return 0
         End Try
     End Function

@@ -57,6 +57,7 @@ Partial Public Class frmMain
             Me.ReCount()
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Додаткова інформація")
             GetOrendaId(parcelId)
         End Try
 
@@ -244,6 +245,7 @@ Partial Public Class frmMain
                 MsgBox("Для початку скористайтесь пунктом меню: Файл->Завантажити файл з кад.номерами", vbInformation, "Додаткова інформація")
             End If
         Catch
+            MsgBox(Err.Description, vbCritical, "Додаткова інформація")
         End Try
 
     End Sub
@@ -575,6 +577,7 @@ Partial Public Class frmMain
             End If
 
         Catch ew As Exception
+            MsgBox(ew.Message, vbCritical, "Додаткова інформація")
         End Try
 
 
