@@ -165,14 +165,14 @@ Public Class FileTests
     End Sub
 
     ' J3, SaveFileDZK: a neighbour's points (NB) start where it leaves the run that it shares with
-    ' the parcel's boundary, not with the parcel's last land part; with point 8 moved off the grid
-    ' that is point 8.
-    <Fact>
-    Public Sub DZKNeighbourStartsFromParcelBoundary()
+    ' the parcel's boundary, not with the parcel's last land part: at point 8, moved off the grid
+    ' or left on it, where the two outlines meet along an axis.
+    <Theory, InlineData(540990.0), InlineData(541000.0)>
+    Public Sub DZKNeighbourStartsFromParcelBoundary(ByVal x8 As Double)
         Using f As New frmMain
             f.Show()
             Open(f, "a_mode2_dzk.in4")
-            Rows(f.mData, "pkt", "pn='8'").Single()("x") = 540990.0
+            Rows(f.mData, "pkt", "pn='8'").Single()("x") = x8
             Dim lines As List(Of String) = Written(f, "SaveFileDZK")
             Assert.StartsWith("N=1,NP=""8"",", lines.Skip(lines.IndexOf("NB,")).First(Function(l) l.StartsWith("N=")))
         End Using
@@ -273,9 +273,9 @@ Public Class FileTests
         End Using
     End Sub
 
-    ''' <summary>Файл → Імпорт → *.ART with parcel.art, as WIN.</summary>
-    Private Shared Sub Art(ByVal f As frmMain)
-        Ui.Answer(Sub() f.mnuArt.PerformClick(), Ui.FileName(Ui.Data("parcel.art")),
+    ''' <summary>Файл → Імпорт → *.ART with parcel.art (or the file given), as WIN.</summary>
+    Private Shared Sub Art(ByVal f As frmMain, Optional ByVal file As String = Nothing)
+        Ui.Answer(Sub() f.mnuArt.PerformClick(), Ui.FileName(If(file, Ui.Data("parcel.art"))),
                   Ui.Fill(Sub(p) CType(p, frmPage).rbAdd.Checked = False, "bOk"))
     End Sub
 
@@ -303,12 +303,16 @@ Public Class FileTests
 
     ' J2: one parcel per ART file, its owner from line 1, its 4 named points as the boundary,
     ' listed in lstKoord once the parcel is selected; Записати in the Район view that the import
-    ' leaves, then in ДЗК once the parcel is in work, where its SC "1" gives BC "001".
-    <Fact>
-    Public Sub ImportArtMakesParcelWithBoundary()
+    ' leaves, then in ДЗК once the parcel is in work, where its SC "1" gives BC "001". The same
+    ' with CR LF line ends: the "///" marker still ends the points.
+    <Theory, InlineData(vbLf), InlineData(vbCrLf)>
+    Public Sub ImportArtMakesParcelWithBoundary(ByVal lineEnd As String)
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "parcel_eol.art")
+        Dim enc As Text.Encoding = Text.Encoding.GetEncoding(1251)
+        IO.File.WriteAllText(file, IO.File.ReadAllText(Ui.Data("parcel.art"), enc).Replace(vbLf, lineEnd), enc)
         Using f As New frmMain
             f.Show()
-            Art(f)
+            Art(f, file)
             Assert.Equal(1, f.mData.Tables("parcel").Rows.Count)
             Assert.Equal(4, f.mData.Tables("pkt").Rows.Count)
             Assert.Equal(4, f.mData.Tables("point").Rows.Count)

@@ -161,14 +161,14 @@ Partial Public Class frmMain
                     Select Case kChar
                         Case "x"c
                             For Each lstItem In lstKoord.Items
-                                ' The list text is parsed again with Val instead of being reread
-                                ' from the table, so the list keeps matching the table only while
-                                ' it shows the same values.
-                                lstItem.SubItems(1).Text = (Val(lstItem.SubItems(1).Text) + mVal).ToString
+                                ' The list text is parsed again instead of being reread from the
+                                ' table; CDbl reads it in the culture that wrote it, so a fraction
+                                ' after a decimal comma is kept.
+                                lstItem.SubItems(1).Text = (CDbl(lstItem.SubItems(1).Text) + mVal).ToString
                             Next
                         Case "y"c
                             For Each lstItem In lstKoord.Items
-                                lstItem.SubItems(2).Text = (Val(lstItem.SubItems(2).Text) + mVal).ToString
+                                lstItem.SubItems(2).Text = (CDbl(lstItem.SubItems(2).Text) + mVal).ToString
                             Next
                     End Select
                 Case "-"c
@@ -178,11 +178,11 @@ Partial Public Class frmMain
                     Select Case kChar
                         Case "x"c
                             For Each lstItem In lstKoord.Items
-                                lstItem.SubItems(1).Text = (Val(lstItem.SubItems(1).Text) - mVal).ToString
+                                lstItem.SubItems(1).Text = (CDbl(lstItem.SubItems(1).Text) - mVal).ToString
                             Next
                         Case "y"c
                             For Each lstItem In lstKoord.Items
-                                lstItem.SubItems(2).Text = (Val(lstItem.SubItems(2).Text) - mVal).ToString
+                                lstItem.SubItems(2).Text = (CDbl(lstItem.SubItems(2).Text) - mVal).ToString
                             Next
                     End Select
             End Select
@@ -228,7 +228,7 @@ Partial Public Class frmMain
                     End If
                     SaveFileDialog1.InitialDirectory = sSavePath
                     If SaveFileDialog1.ShowDialog = DialogResult.OK Then
-                        sSavePath = SaveFileDialog1.InitialDirectory
+                        sSavePath = Path.GetDirectoryName(SaveFileDialog1.FileName)
                         ' A trailing backslash is kept so that file names can be appended to the
                         ' stored path directly. Substring throws on an empty path.
                         If sSavePath.Substring(sSavePath.Length - 1, 1) <> "\" Then
@@ -238,7 +238,7 @@ Partial Public Class frmMain
                         frmSaver.rbAdd.Checked = True
                         frmSaver.rbNew.Checked = False
                         frmSaver.rbAdd.Enabled = True
-                        frmSaver.ShowDialog(Me)
+                        If frmSaver.ShowDialog(Me) = DialogResult.Cancel Then Exit Sub
                         Me.Cursor = Cursors.WaitCursor
                         SaveFile(SaveFileDialog1.FileName)
                         Me.Cursor = Cursors.Default
@@ -273,7 +273,7 @@ Partial Public Class frmMain
                             SetNewParameter("LastPath", sSavePath)
                         End If
                         fDir.SelectedPath = sSavePath
-                        fDir.ShowDialog()
+                        If fDir.ShowDialog() <> DialogResult.OK Then Exit Sub
                         sSavePath = fDir.SelectedPath
                         If sSavePath.Substring(sSavePath.Length - 1, 1) <> "\" Then
                             sSavePath = sSavePath & "\"
@@ -467,10 +467,10 @@ Partial Public Class frmMain
                     Next
                 End If
             Next
-            ' The empty Catch below means that any error leaves the form unshown and gives no
-            ' message.
+            ' Any error leaves the form unshown, and the Catch below tells of it.
             rlError.Show()
         Catch
+            MsgBox(Err.Description, 16, "Обмінний файл")
         End Try
     End Sub
 
@@ -536,8 +536,8 @@ Partial Public Class frmMain
             Next
             Return fSumm
         Catch
-            ' Any error also returns 0, so a result of 0 does not tell an empty sum apart from a
-            ' failure.
+            ' Any error is shown, and 0 is returned.
+            MsgBox(Err.Description, 16, "Обмінний файл")
             Return 0
         End Try
     End Function
@@ -560,8 +560,8 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' Every selected item is edited with the mainId left by the last double-click, not with an id
-    ''' read from that item's own Tag.
+    ''' Every selected item is edited with the id of its own row, read from its Tag as
+    ''' lstInfo_DoubleClick reads it for one row.
     ''' </summary>
     Private Sub cMnuEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMnuEdit.Click
         Dim vid As String
@@ -571,7 +571,7 @@ Partial Public Class frmMain
                     vid = CType(it.Tag, String)
                     ' The field key is the last two characters of the Tag, following the same
                     ' format as in lstInfo_DoubleClick.
-                    EditInfo(mData, vid.Substring(vid.Length - 2, 2).ToString, mainId, it.SubItems(1).Text, _
+                    EditInfo(mData, vid.Substring(vid.Length - 2, 2).ToString, Val(vid), it.SubItems(1).Text, _
                     Me, lstInfo, parcelId, myComment, lstDil)
                     mainVal = NewValue
                 Next

@@ -57,6 +57,7 @@ Partial Public Class frmMain
             Me.ReCount()
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Додаткова інформація")
             GetOrendaId(parcelId)
         End Try
 
@@ -244,6 +245,7 @@ Partial Public Class frmMain
                 MsgBox("Для початку скористайтесь пунктом меню: Файл->Завантажити файл з кад.номерами", vbInformation, "Додаткова інформація")
             End If
         Catch
+            MsgBox(Err.Description, vbCritical, "Додаткова інформація")
         End Try
 
     End Sub
@@ -434,9 +436,9 @@ Partial Public Class frmMain
 
         Dim st As String = myStream.ReadToEnd()
         Dim ii As Integer
-        ' Lines end in LF, so each element may keep a trailing CR; Val stops at it. The loops stop
-        ' at Length - 2 to skip the piece after the final newline.
-        Dim lines() As String = st.Split(Chr(10))
+        ' Lines end in LF or CR LF; the CRs are dropped, so the "///" marker and the owner name
+        ' match in both. The loops stop at Length - 2 to skip the piece after the final newline.
+        Dim lines() As String = st.Replace(Chr(13), "").Split(Chr(10))
 
         myStream.Close()
         ff.Close()
@@ -575,6 +577,7 @@ Partial Public Class frmMain
             End If
 
         Catch ew As Exception
+            MsgBox(ew.Message, vbCritical, "Додаткова інформація")
         End Try
 
 
