@@ -105,16 +105,20 @@ Public Class EditTests
         End Using
     End Sub
 
-    ' Редагувати on two rows selected together (the owner's NM and NS, Район view) writes each
-    ' value into the owner row.
-    <Fact>
-    Public Sub EditMenuWritesEachSelectedRow()
+    ' Редагувати, or the toolbar's edit button, on two rows selected together (the owner's NM and
+    ' NS, Район view) writes each value into the owner row.
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub EditMenuWritesEachSelectedRow(ByVal toolbar As Boolean)
         Using f As New frmMain
             Load(f, True)
             Dim ns As ListViewItem = Row(f, "ns")
             Row(f, "nm")
             ns.Selected = True
-            Ui.Answer(Sub() f.cMnuEdit.PerformClick(),
+            Ui.Answer(Sub()
+                          If toolbar Then Raise(f.tbInfo, "OnButtonClick", New ToolBarButtonClickEventArgs(f.bEditInfo)) Else f.cMnuEdit.PerformClick()
+                      End Sub,
                       Ui.Fill(Sub(d) Ui.Find(d, "tVal").Text = "Петренко Петро", "bOk"), Ui.Click("Yes"),
                       Ui.Fill(Sub(d) Ui.Find(d, "tVal").Text = "ПП", "bOk"), Ui.Click("Yes"))
             Assert.Equal({"Петренко Петро", "ПП"}, {f.mData.Tables("ownship").Rows(0)("nm"), f.mData.Tables("ownship").Rows(0)("ns")})
