@@ -45,19 +45,22 @@ Public Class EditTests
     End Sub
 
     ' Each dialog kind opens filled from the value, and OK writes the fields back to the row of
-    ' its table and to the list: DopInfoLib editors of a parcel (TM, LS, LE, SL, LM) and an owner
-    ' (PP), PV's own branch, frmTD, and in the Район view frmPidst, frmSvid and frmPasp. A decimal
-    ' comma is written as a point and a comma in text as a space, so the fields keep their places.
+    ' its table and to the list: DopInfoLib editors of a parcel (TM, LS, LE, SL, LM, PZ, EV) and an
+    ' owner (PP), PV's own branch, frmTD, and in the Район view frmPidst, frmSvid and frmPasp. A
+    ' decimal comma is written as a point and a comma in text as a space, so the fields keep their
+    ' places.
     <Theory>
     <InlineData(False, "tm", "tDate=18/10/1999", "tEval=1000,5;tPib=Петренко,П.", "", "parcel", "Н,18/10/1999,1000.5,Петренко П.")>
     <InlineData(False, "ls", "tTermin=-", "tTermin=1,5", "", "parcel", "1.1,З,1.5,18/10/1999,-,-")>
     <InlineData(False, "le", "tArea=-", "tRisDate=01/02/2003;tRegDate=01/02/2003;tArea=1,5;tEval=1200,50", "", "parcel", "Іваненко Іван Іванович,2345678901,-,01/02/2003,-,01/02/2003,-,кв.м,1.5,1200.50,-,-,-")>
     <InlineData(False, "sl", "tArea=-", "tRegDate=01/02/2003;tRegNum=12,3;tArea=0,5;tEval=10,5", "", "parcel", "Іваненко Іван Іванович,2345678901,01/02/2003,12 3,кв.м,0.5,10.5,-,-,-")>
     <InlineData(False, "lm", "tEval=-", "tEval=250,75", "", "parcel", "-,П,Д,18/10/1999,-,-,250.75")>
+    <InlineData(False, "pz", "tSes=125", "tSes=12,5;tNumBl=Б,1", "", "parcel", "РВ,15/03/2007,12 5,Б 1")>
+    <InlineData(False, "ev", "tRegNum=-", "tRegNum=12,3;tPart=0,5", "", "parcel", "З,-,12 3,З,0.5,-,-")>
     <InlineData(False, "pv", "tKode=В", "tStrok=5", "", "parcel", "В,5")>
     <InlineData(False, "pp", "tStart=804,ПВ,СН 123456", "tNum=АБ 1", "bAdd", "ownship", "804|804,ПВ|-,СН 123456|АБ 1")>
     <InlineData(False, "td", "tDate=20.02.2007", "tOrgan=РВЗР;tVuk=Іванов", "", "parcel", "ДР,20.02.2007,РВЗР,Іванов")>
-    <InlineData(True, "pz", "tRadaKode=РВ", "tRadaKode=3221410100;tRType=Р;tDate=01/02/2003;tNum=5;tSes=2;tSkl=24", "", "parcel", "3221410100,Р,01/02/2003,5,2,24")>
+    <InlineData(True, "pz", "tRadaKode=РВ", "tRadaKode=3221410100;tRType=Р;tDate=01/02/2003;tNum=5,1;tSes=2;tSkl=24", "", "parcel", "3221410100,Р,01/02/2003,5 1,2,24")>
     <InlineData(True, "rs", "tNum=-", "tNum=R1;tDate=01/02/2003;tWho=РДА", "", "ownship", "R1,01/02/2003,РДА")>
     <InlineData(True, "pp", "tSer=ПВ", "tPType=У;tSer=СН;tNum=1;tWho=РВ;tDate=01/02/2003", "bAdd", "ownship", "804,ПВ,СН 123456|У,СН,1,РВ,01/02/2003")>
     Public Sub DialogWritesBack(ByVal district As Boolean, ByVal key As String, ByVal shown As String, ByVal fields As String,

@@ -37,7 +37,8 @@ Public Class frmEV
         If tPart.Text.Trim.Length = 0 Then tPart.Text = "-"
         If tStartDate.Text.Trim.Length = 0 Then tStartDate.Text = "-"
         If tEndDate.Text.Trim.Length = 0 Then tEndDate.Text = "-"
-        sValue = r1 & "," & tRegtDate.Text & "," & tRegNum.Text & "," & r2 & "," & tPart.Text & "," & tStartDate.Text & "," & tEndDate.Text
+        ' A decimal comma in tPart becomes a point and a comma in tRegNum a space, so the fields stay seven.
+        sValue = r1 & "," & tRegtDate.Text & "," & tRegNum.Text.Replace(",", " ") & "," & r2 & "," & tPart.Text.Replace(",", ".") & "," & tStartDate.Text & "," & tEndDate.Text
 
         Me.Close()
     End Sub

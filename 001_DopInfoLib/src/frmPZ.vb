@@ -10,7 +10,8 @@ Public Class frmPZ
         If tDate.Text.Length < 9 Then tDate.Text = Format(Now.Day, "00") & "/" & Format(Now.Month, "00") & "/" & Format(Now.Year, "0000")
         If tSes.Text.Trim.Length = 0 Then tSes.Text = "-"
         If tNumBl.Text.Trim.Length = 0 Then tNumBl.Text = "-"
-        sValue = tKode.Text & "," & tDate.Text & "," & tSes.Text & "," & tNumBl.Text
+        ' A comma in tSes or tNumBl becomes a space, so the fields stay four.
+        sValue = tKode.Text & "," & tDate.Text & "," & tSes.Text.Replace(",", " ") & "," & tNumBl.Text.Replace(",", " ")
         Me.Close()
 
     End Sub

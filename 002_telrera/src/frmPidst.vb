@@ -40,8 +40,9 @@ Public Class frmPidst
         If tNum.Text.Length = 0 Then tNum.Text = "0"
 
         ' Produces six comma-separated fields in this fixed order: code, type, date, number,
-        ' session, convocation. A comma typed into any field would shift every later field.
-        tStr = tRadaKode.Text & "," & tRType.Text & "," & tDate.Text.Replace(".", "/") & "," & tNum.Text & "," & tSes.Text & "," & tSkl.Text
+        ' session, convocation. A comma typed into the number, session or convocation becomes a
+        ' space, so it shifts no later field.
+        tStr = tRadaKode.Text & "," & tRType.Text & "," & tDate.Text.Replace(".", "/") & "," & tNum.Text.Replace(",", " ") & "," & tSes.Text.Replace(",", " ") & "," & tSkl.Text.Replace(",", " ")
         NewValue = tStr
         mainVal = NewValue
 
