@@ -109,7 +109,7 @@ Public Class EditTests
     End Sub
 
     ' Редагувати, or the toolbar's edit button, on two rows selected together (the owner's NM and
-    ' NS, Район view) writes each value into the owner row.
+    ' NS, Район view) writes each value into the owner row, each dialog under its own row's comment.
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
@@ -119,12 +119,17 @@ Public Class EditTests
             Dim ns As ListViewItem = Row(f, "ns")
             Row(f, "nm")
             ns.Selected = True
+            Dim label As String = ""
             Ui.Answer(Sub()
                           If toolbar Then Raise(f.tbInfo, "OnButtonClick", New ToolBarButtonClickEventArgs(f.bEditInfo)) Else f.cMnuEdit.PerformClick()
                       End Sub,
                       Ui.Fill(Sub(d) Ui.Find(d, "tVal").Text = "Петренко Петро", "bOk"), Ui.Click("Yes"),
-                      Ui.Fill(Sub(d) Ui.Find(d, "tVal").Text = "ПП", "bOk"), Ui.Click("Yes"))
+                      Ui.Fill(Sub(d)
+                                  label = Ui.Find(d, "Label1").Text
+                                  Ui.Find(d, "tVal").Text = "ПП"
+                              End Sub, "bOk"), Ui.Click("Yes"))
             Assert.Equal({"Петренко Петро", "ПП"}, {f.mData.Tables("ownship").Rows(0)("nm"), f.mData.Tables("ownship").Rows(0)("ns")})
+            Assert.Equal(ns.SubItems(2).Text, label)
         End Using
     End Sub
 

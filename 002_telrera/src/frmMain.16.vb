@@ -20,7 +20,7 @@ Partial Public Class frmMain
                             ' The last two characters of the item's Tag are the field key passed
                             ' to EditInfo. A Tag shorter than two characters makes Substring
                             ' throw, and the Catch below reports it.
-                            EditInfo(mData, a.Substring(a.Length - 2, 2).ToString, Val(a), itm.SubItems(1).Text, Me, lstInfo, parcelId, myComment, lstDil)
+                            EditInfo(mData, a.Substring(a.Length - 2, 2).ToString, Val(a), itm.SubItems(1).Text, Me, lstInfo, parcelId, itm.SubItems(2).Text, lstDil)
                             mainVal = NewValue
                         Next
                     End If

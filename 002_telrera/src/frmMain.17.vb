@@ -572,7 +572,7 @@ Partial Public Class frmMain
                     ' The field key is the last two characters of the Tag, following the same
                     ' format as in lstInfo_DoubleClick.
                     EditInfo(mData, vid.Substring(vid.Length - 2, 2).ToString, Val(vid), it.SubItems(1).Text, _
-                    Me, lstInfo, parcelId, myComment, lstDil)
+                    Me, lstInfo, parcelId, it.SubItems(2).Text, lstDil)
                     mainVal = NewValue
                 Next
             End If

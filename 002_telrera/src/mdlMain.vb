@@ -882,7 +882,7 @@ Module mdlMain
                 Case "sc", "tx", "fl", "kk", "zn"
                     frmT.lKey.Text = "Ключ " & sKey.ToUpper
                     frmT.tVal.Text = myValue
-                    frmT.Label1.Text = myComment
+                    frmT.Label1.Text = mComment
                     frmT.ShowDialog(mFrm)
                     SetNewValueForParcel(BD, parId, sKey, Lst, lstDL)
                 Case "td"
@@ -958,7 +958,7 @@ Module mdlMain
                 Case "nm", "kf", "dn", "ns"
                     frmT.lKey.Text = "Ключ " & sKey.ToUpper
                     frmT.tVal.Text = myValue
-                    frmT.Label1.Text = myComment
+                    frmT.Label1.Text = mComment
                     frmT.ShowDialog(mFrm)
                     If NewValue.Length > 0 Then
                         rowInfo = BD.Tables("ownship").Select("id=" & ObjId)
