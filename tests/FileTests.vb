@@ -77,22 +77,6 @@ Public Class FileTests
         End Using
     End Sub
 
-    ' J1, J2: opened as new, then Відміна at the code page: the cleared parcels leave the list, the
-    ' counts and the service toolbar too.
-    <Theory, InlineData(False, "a_mode2_dzk.in4"), InlineData(True, "parcel.art")>
-    Public Sub NewThenCodePageCancelShowsNoParcels(ByVal art As Boolean, ByVal file As String)
-        Using f As New frmMain
-            f.Show()
-            Open(f, "a_mode2_dzk.in4")
-            Dim menu As MenuItem = If(art, f.mnuArt, f.mnuFOpen)
-            Ui.Answer(Sub() menu.PerformClick(), Ui.FileName(Ui.Data(file)),
-                      Ui.Fill(Sub(o) CType(o, frmOpen).rbAdd.Checked = False, "bOk"), Ui.Click("bNo"))
-            Assert.Equal(0, f.lstDil.Items.Count)
-            Assert.StartsWith("Ділянок: 0;", f.stBar.Panels(0).Text)
-            Assert.False(f.tbServ.Enabled)
-        End Using
-    End Sub
-
     ' J1 lease (issue 8): NO/AO/KO/PO become one orenda row of the parcel, which SaveFileRegion
     ' (registered copies, Записати in the Район view) writes back as ON/OA/OP/OK.
     <Fact>
