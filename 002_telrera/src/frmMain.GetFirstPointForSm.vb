@@ -1,10 +1,3 @@
-Imports telrera.in4lib
-Imports DopInfoLib
-Imports telrera.XMLDataSets
-Imports telrera.Regs.Reg321
-Imports System.Math
-Imports IniFiles
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,9 +1,4 @@
-Imports Microsoft.Office.Interop
-Imports myProgress.frmProgress
-Imports System.ComponentModel
 Imports VB = Microsoft.VisualBasic
-Imports Dopinfolib.cDopInfo
-Imports Microsoft.Vbe.Interop
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

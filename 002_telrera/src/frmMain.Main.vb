@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On 
-Imports System.Math
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

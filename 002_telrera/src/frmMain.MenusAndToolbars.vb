@@ -1,9 +1,4 @@
 Imports System.IO
-Imports Microsoft.Win32
-Imports in4lib.clsConvUTM
-Imports in4lib.clsConvGEO
-Imports in4lib.clsConvMSK
-Imports in4lib.clsDzk
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

@@ -1,9 +1,6 @@
 Option Strict Off
 Option Explicit On 
 Imports System.IO
-Imports System.Data.SqlClient
-Imports myProgress.clsProgress
-
 
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form

@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Text
-Imports telrera.mdlMain
 
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form

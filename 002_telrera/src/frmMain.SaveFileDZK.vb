@@ -1,6 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-Imports in4
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,9 +1,5 @@
 Option Strict Off
 Option Explicit On 
-Imports Microsoft.VisualBasic.Compatibility
-Imports VB = Microsoft.VisualBasic
-Imports System.Data
-Imports System.Data.OleDb
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 #Region "Зміні"

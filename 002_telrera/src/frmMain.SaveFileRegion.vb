@@ -1,14 +1,4 @@
-Imports System.Data.OleDb
-Imports System.Data.SqlClient
-Imports System.Data.SqlTypes
-Imports System.Text
-Imports System.Math
 Imports System.IO
-Imports System.Runtime.InteropServices
-Imports in4lib.mdlconfig
-Imports in4lib.mdlarcap
-Imports in4lib.mdlfunc
-Imports myProgress
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

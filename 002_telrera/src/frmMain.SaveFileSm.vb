@@ -1,16 +1,4 @@
 Imports VB = Microsoft.VisualBasic
-Imports System.Runtime.InteropServices
-Imports System.Windows.Forms
-
-Imports System.DirectoryServices
-Imports in4lib
-
-Imports telrera.DopInfoLib
-Imports telrera.Requests
-
-Imports System.Data
-Imports System.Data.Odbc
-Imports System.Data.OleDb
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

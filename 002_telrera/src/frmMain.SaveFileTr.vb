@@ -1,8 +1,3 @@
-Imports MyProgressBar.ProgressBars
-Imports Microsoft.Office.Interop
-Imports Microsoft.Office.Interop.Word
-Imports DopInfoLib
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 #Region " Windows Form Designer generated code "

@@ -1,11 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports in4lib.IN4Base
-Imports in4lib.DBUtils
-Imports in4lib.Strings
-Imports in4lib.IOFiles
-Imports myProgress.myProgress
-Imports System.DirectoryServices
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 

@@ -1,8 +1,3 @@
-Imports DopInfoLib
-Imports System.DirectoryServices
-Imports in4lib.Vector
-Imports in4lib.DZK_ROUT
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

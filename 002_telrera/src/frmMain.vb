@@ -1,5 +1,3 @@
-Imports System.io
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 #Region " Windows Form Designer generated code "

@@ -1,10 +1,4 @@
-Imports System.Data
-Imports System.Math
 Imports System.IO
-Imports System.Text
-Imports in4lib.MyLib
-Imports DopInfoLib.DopInfo
-Imports System.Windows.Forms.Form
 
 Module mdlMain
     Public kls As New in4lib.MyLib
