@@ -550,10 +550,6 @@ Partial Public Class frmMain
     Private Sub pict_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pict.Click
     End Sub
 
-    Private Function DrawPict()
-        Dim XX As Graphics
-    End Function
-
     ''' <summary>
     ''' Every selected item is edited with the id of its own row, read from its Tag as
     ''' lstInfo_DoubleClick reads it for one row.

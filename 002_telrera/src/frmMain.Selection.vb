@@ -258,7 +258,6 @@ Partial Public Class frmMain
 
 	Private Sub ReBilds(ByVal newReg As Byte)
 		Dim oNewRow, oNewRow_pp As DataRow
-		Dim RowFind, RowFind_pp() As DataRow
 
 		Try
 			' Only included parcels are converted. An error stops the loop, but rows already
@@ -295,7 +294,6 @@ Partial Public Class frmMain
 						Case 1 'otrimannya pz
 							Dim a() As String
 							Dim b() As String
-							Dim pos As Byte
 
 							a = oldVal.Split(",")
 							' The third comma field is split on spaces, and the token count
@@ -372,7 +370,6 @@ Partial Public Class frmMain
 
 	Private Sub MakeUgd()
 		Dim oNewRow, oNewRow03 As DataRow
-		Dim RowFind() As DataRow
 		Dim oNewPoint, oPoint As DataRow
 		Dim SaveId As Integer
 

@@ -120,8 +120,6 @@ Partial Public Class frmMain
                     rr = mData.Tables("ownship").Select()
                     Dim str As String
                     Dim sar(), tmp() As String
-                    Dim ix As Integer
-                    Dim sr As DataRow()
 
                     Select Case servKey
                         Case "KF"

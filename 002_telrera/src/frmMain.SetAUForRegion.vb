@@ -10,7 +10,6 @@ Partial Public Class frmMain
         Dim ssc As String
         Dim k1, k2 As Short
         Dim str1, strOut As String
-        Dim tmp(), ttm() As String
         Try
             str1 = strIn
             Dim c(0) As Char

@@ -189,22 +189,13 @@ Partial Public Class frmMain
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            Dim oRow As DataRow, pRow As DataRow, oRows() As DataRow, pRows() As DataRow
+            Dim oRow As DataRow, pRow As DataRow, pRows() As DataRow
             For Each oRow In DataReg.Tables("ownship").Rows
                 pRows = DataReg.Tables("parcel").Select("id=" & oRow.Item("parcel_id"))
                 For Each pRow In pRows
 
                 Next
             Next
-        Catch ex As Exception
-
-        End Try
-    End Sub
-
-    Private Sub mnuWorkWhithKeys_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim sBuf As String
-        Try
-
         Catch ex As Exception
 
         End Try
