@@ -4,19 +4,9 @@ Partial Public Class frmMain
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
-    ''' <summary>
-    ''' These WithEvents fields link to any Handles clause that names them. Assigning a new instance
-    ''' moves those handlers to it, and assigning Nothing detaches them. Friend makes each one
-    ''' reachable from anywhere in the assembly, so renaming a field also means renaming every
-    ''' Handles clause and outside reference to it.
-    ''' </summary>
     Friend WithEvents DataColumn48 As System.Data.DataColumn
     Friend WithEvents DataColumn47 As System.Data.DataColumn
     Friend WithEvents DataColumn46 As System.Data.DataColumn
-    ''' <summary>
-    ''' Each DataColumn belongs to at most one DataTable at a time, and adding it to a second table
-    ''' throws. Keep every column field tied to the one table it was built for.
-    ''' </summary>
     Friend WithEvents DataTable8 As System.Data.DataTable
     Friend WithEvents DataColumn45 As System.Data.DataColumn
     Friend WithEvents DataColumn44 As System.Data.DataColumn
@@ -27,29 +17,14 @@ Partial Public Class frmMain
     Friend WithEvents mnuUgd As System.Windows.Forms.MenuItem
     Friend WithEvents ContextMenu2 As System.Windows.Forms.ContextMenu
     Friend WithEvents lInf As System.Windows.Forms.Label
-    ''' <summary>
-    ''' A Windows Forms Timer raises Tick on the UI thread, so its handler can touch controls
-    ''' directly. A long handler freezes the form while it runs.
-    ''' </summary>
     Friend WithEvents tmr As System.Windows.Forms.Timer
     Friend WithEvents DataColumn41 As System.Data.DataColumn
-    ''' <summary>
-    ''' Radio buttons with AutoCheck on clear each other only inside the same parent container. The
-    ''' GroupBox or Panel holding each one decides which of these exclude one another.
-    ''' </summary>
     Friend WithEvents rSel As System.Windows.Forms.RadioButton
     Friend WithEvents tbPaste As System.Windows.Forms.ToolBarButton
     Friend WithEvents tbCopy As System.Windows.Forms.ToolBarButton
     Friend WithEvents dilNum As System.Windows.Forms.ColumnHeader
-    ''' <summary>
-    ''' Column headers such as dilNum are only drawn when the ListView is in Details view.
-    ''' </summary>
     Friend WithEvents lstDil As System.Windows.Forms.ListView
     Friend WithEvents Panel12 As System.Windows.Forms.Panel
-    ''' <summary>
-    ''' A Splitter resizes the control docked just ahead of it on the same edge. The docking order
-    ''' in the parent's Controls collection therefore decides which panel each splitter moves.
-    ''' </summary>
     Friend WithEvents Splitter8 As System.Windows.Forms.Splitter
     Friend WithEvents vD As System.Windows.Forms.RadioButton
     Friend WithEvents vV As System.Windows.Forms.RadioButton
@@ -87,10 +62,6 @@ Partial Public Class frmMain
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ToolBarButton8 As System.Windows.Forms.ToolBarButton
     Friend WithEvents bOk As System.Windows.Forms.Button
-    ''' <summary>
-    ''' mData and DataReg are separate DataSets. A table can belong to only one DataSet, so moving
-    ''' rows between them means copying or importing them, not re-parenting the table.
-    ''' </summary>
     Friend WithEvents mData As System.Data.DataSet
     Friend WithEvents DataTable1 As System.Data.DataTable
     Friend WithEvents DataColumn1 As System.Data.DataColumn
@@ -102,10 +73,6 @@ Partial Public Class frmMain
     Friend WithEvents DataColumn8 As System.Data.DataColumn
     Friend WithEvents DataColumn9 As System.Data.DataColumn
     Friend WithEvents DataColumn7 As System.Data.DataColumn
-    ''' <summary>
-    ''' A ToolBar raises a single ButtonClick event for all its buttons. Handlers can tell buttons
-    ''' apart by comparing e.Button with the ToolBarButton fields declared here.
-    ''' </summary>
     Friend WithEvents tbServ As System.Windows.Forms.ToolBar
     Friend WithEvents DataColumn16 As System.Data.DataColumn
     Friend WithEvents DataTable3 As System.Data.DataTable
@@ -138,10 +105,6 @@ Partial Public Class frmMain
     Friend WithEvents DataColumn34 As System.Data.DataColumn
     Friend WithEvents DataColumn35 As System.Data.DataColumn
     Friend WithEvents stBar As System.Windows.Forms.StatusBar
-    ''' <summary>
-    ''' StatusBarPanel text shows only while the StatusBar's ShowPanels is True. Otherwise only
-    ''' StatusBar.Text is drawn and pStr and pStatus stay hidden.
-    ''' </summary>
     Friend WithEvents pStr As System.Windows.Forms.StatusBarPanel
     Friend WithEvents Splitter2 As System.Windows.Forms.Splitter
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
@@ -153,10 +116,6 @@ Partial Public Class frmMain
     Friend WithEvents ToolBar2 As System.Windows.Forms.ToolBar
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
-    ''' <summary>
-    ''' lstKoord and lstInfo need Details view to show the n_pp, pX, pY, sKey, sValue and sComm
-    ''' columns. Sub-item order follows the order of the ColumnHeaders.
-    ''' </summary>
     Friend WithEvents lstKoord As System.Windows.Forms.ListView
     Friend WithEvents tKoordValue As System.Windows.Forms.TextBox
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
@@ -335,28 +294,11 @@ Partial Public Class frmMain
 #End Region
 
 #Region " Variables "
-    ''' <summary>
-    ''' A Public Int32 field starts at 0. Until code assigns it, 0 cannot be told apart from a real
-    ''' value of 0.
-    ''' </summary>
     Public idKoord As Int32
-    ''' <summary>
-    ''' zn is declared without bounds, so it is Nothing until a ReDim or assignment. Reading
-    ''' zn.Length or any element before then throws NullReferenceException.
-    ''' </summary>
     Public zn() As Integer
-    ''' <summary>
-    ''' These three Booleans start as False each time the form is created, because Visual Basic
-    ''' zero-initialises class fields.
-    ''' </summary>
     Private bSort As Boolean
     Private bCheker As Boolean
     Private blic As Boolean
-    ''' <summary>
-    ''' iArt and iPkt are both Integer and start at 0. Incrementing either past Int32.MaxValue
-    ''' throws OverflowException when integer overflow checks are on, which is the Visual Basic
-    ''' default.
-    ''' </summary>
     Private iArt, iPkt As Integer
 #End Region
 
