@@ -21,8 +21,7 @@ Partial Public Class frmMain
                     End If
                 Case "bFillForAll"
                     If lstInfo.SelectedItems.Count > 0 Then
-                        ' MsgBox returns 6 (vbYes) when Yes is pressed.
-                        If MsgBox("Присвоїти дане значення всім ?", vbYesNo, "Увага") = 6 Then
+                        If MsgBox("Присвоїти дане значення всім ?", vbYesNo, "Увага") = MsgBoxResult.Yes Then
                             Dim itm As ListViewItem
                             Dim a As String
                             For Each itm In lstInfo.SelectedItems
@@ -90,7 +89,7 @@ Partial Public Class frmMain
                     End If
                 Case "tbPaste"
                     If lstDil.SelectedItems.Count > 0 Then
-                        If MsgBox("Ви дійсно бажаєте вибраним ділянкам присвоїти значення буферу обміну ?", vbYesNo, "Додаткова Інформація") = 6 Then
+                        If MsgBox("Ви дійсно бажаєте вибраним ділянкам присвоїти значення буферу обміну ?", vbYesNo, "Додаткова Інформація") = MsgBoxResult.Yes Then
                             Dim itm As ListViewItem
                             Dim r As DataRow
                             Dim rr() As DataRow

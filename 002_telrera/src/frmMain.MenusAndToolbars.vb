@@ -135,7 +135,7 @@ Partial Public Class frmMain
                     Next
             End Select
         Catch
-            MsgBox("Операцію не було здійснено", 16, "Обмінний файл")
+            MsgBox("Операцію не було здійснено", MsgBoxStyle.Critical, "Обмінний файл")
         End Try
     End Sub
 
@@ -182,7 +182,7 @@ Partial Public Class frmMain
                     End Select
             End Select
         Else
-            MsgBox("Значення не повинно дорівнювати 0 !!!", 16, "Обмінний файл")
+            MsgBox("Значення не повинно дорівнювати 0 !!!", MsgBoxStyle.Critical, "Обмінний файл")
         End If
     End Sub
 
@@ -237,7 +237,7 @@ Partial Public Class frmMain
                         Me.Cursor = Cursors.WaitCursor
                         SaveFile(SaveFileDialog1.FileName)
                         Me.Cursor = Cursors.Default
-                        MsgBox("Файл: " & SaveFileDialog1.FileName & Chr(13) & "було успішно записано", 0, "Мої вітання !!!")
+                        MsgBox("Файл: " & SaveFileDialog1.FileName & Chr(13) & "було успішно записано", MsgBoxStyle.OkOnly, "Мої вітання !!!")
                     End If
                 Else
                     ' Chr(10) & Chr(13) separate the lines. The button names in quotes match the
@@ -290,7 +290,7 @@ Partial Public Class frmMain
                                     SaveFileRegion()
                                 End If
                                 Me.Cursor = Cursors.Default
-                                MsgBox("Файли було збережено: " & sMainPathFiles, 0, "Мої вітання !!!")
+                                MsgBox("Файли було збережено: " & sMainPathFiles, MsgBoxStyle.OkOnly, "Мої вітання !!!")
                             End If
                         End If
                     End If
@@ -307,7 +307,7 @@ Partial Public Class frmMain
                 End If
             End If
         Else
-            MsgBox("Немає даних для запису", 16, "Обмінний файл")
+            MsgBox("Немає даних для запису", MsgBoxStyle.Critical, "Обмінний файл")
         End If
 
     End Sub
@@ -396,7 +396,7 @@ Partial Public Class frmMain
             RedrawLst()
             Me.Cursor = Cursors.Default
         Else
-            MsgBox("Немає даних для перевірки", 16, "Обмінний файл")
+            MsgBox("Немає даних для перевірки", MsgBoxStyle.Critical, "Обмінний файл")
         End If
     End Sub
 
@@ -465,12 +465,12 @@ Partial Public Class frmMain
             ' Any error leaves the form unshown, and the Catch below tells of it.
             rlError.Show()
         Catch
-            MsgBox(Err.Description, 16, "Обмінний файл")
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "Обмінний файл")
         End Try
     End Sub
 
     Private Sub mnuZmist_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuZmist.Click
-        MsgBox("Not Present", 0, "Обмінний файл")
+        MsgBox("Not Present", MsgBoxStyle.OkOnly, "Обмінний файл")
     End Sub
 
     ''' <summary>
@@ -490,7 +490,7 @@ Partial Public Class frmMain
                         ' number.
                         rr.Item("zn") = Val(sZone)
                     Next
-                    MsgBox("Значення зони успішно присвоєне всім ділянкам !", 0, "Обмінний файл")
+                    MsgBox("Значення зони успішно присвоєне всім ділянкам !", MsgBoxStyle.OkOnly, "Обмінний файл")
                 End If
             End If
         End If
@@ -532,7 +532,7 @@ Partial Public Class frmMain
             Return fSumm
         Catch
             ' Any error is shown, and 0 is returned.
-            MsgBox(Err.Description, 16, "Обмінний файл")
+            MsgBox(Err.Description, MsgBoxStyle.Critical, "Обмінний файл")
             Return 0
         End Try
     End Function

@@ -99,13 +99,13 @@ Partial Public Class frmMain
 					End Select
 					ReCount()
 				Else
-					MsgBox("Відсутнє значення фільтру...", 64, "Додаткова інформація")
+					MsgBox("Відсутнє значення фільтру...", MsgBoxStyle.Information, "Додаткова інформація")
 				End If
 			Else
-				MsgBox("Немає чого фільтрувати...", 64, "Додаткова інформація")
+				MsgBox("Немає чого фільтрувати...", MsgBoxStyle.Information, "Додаткова інформація")
 			End If
 		Catch
-			MsgBox(Err.Description, 16, "Додаткова інформація")
+			MsgBox(Err.Description, MsgBoxStyle.Critical, "Додаткова інформація")
 		End Try
 
 	End Sub
@@ -165,7 +165,7 @@ Partial Public Class frmMain
 			If lstDil.SelectedItems.Count > 0 Then
 				Select Case e.Button.Tag
 					Case "bDel"
-						If MsgBox("Ви дійсно бажаєте видалити " & lstDil.SelectedItems.Count & " ділянок ?...", 4, "Додаткова інформація") = MsgBoxResult.Yes Then
+						If MsgBox("Ви дійсно бажаєте видалити " & lstDil.SelectedItems.Count & " ділянок ?...", MsgBoxStyle.YesNo, "Додаткова інформація") = MsgBoxResult.Yes Then
 							For Each lstItem In lstDil.SelectedItems
 								RowFind = mData.Tables("parcel").Select("id=" & lstItem.Tag)
 								'delete parcel
@@ -273,10 +273,10 @@ Partial Public Class frmMain
 				Next
 			Next
 
-			MsgBox("Автоперпеведення здійснено успішно !", 64, "Додаткова Інформація")
+			MsgBox("Автоперпеведення здійснено успішно !", MsgBoxStyle.Information, "Додаткова Інформація")
 
 		Catch
-			MsgBox(Err.Description, 16, "Додаткова Інформація")
+			MsgBox(Err.Description, MsgBoxStyle.Critical, "Додаткова Інформація")
 		End Try
 	End Sub
 
@@ -409,13 +409,13 @@ Partial Public Class frmMain
 				ReArea()
 
 
-				MsgBox("Операцію успішно проведено !", 64, "Додаткова інформація")
+				MsgBox("Операцію успішно проведено !", MsgBoxStyle.Information, "Додаткова інформація")
 			Else
-				MsgBox("Немає даних для роботи...", 48, "Додаткова інформація")
+				MsgBox("Немає даних для роботи...", MsgBoxStyle.Exclamation, "Додаткова інформація")
 			End If
 
 		Catch
-			MsgBox(Err.Description, 16, "Додаткова інформація")
+			MsgBox(Err.Description, MsgBoxStyle.Critical, "Додаткова інформація")
 		End Try
 
 	End Sub

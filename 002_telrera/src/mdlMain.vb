@@ -2080,7 +2080,7 @@ Module mdlMain
             '------
             fr.Close()
         Catch ex As Exception
-            MsgBox(ex.Message, 48, "Додаткова інформація")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Додаткова інформація")
         End Try
     End Sub
 
