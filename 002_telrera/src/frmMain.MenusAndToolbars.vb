@@ -16,7 +16,6 @@ Partial Public Class frmMain
                 mnuFOpen_Click(sender, e)
             Case "bTerra"
                 mnuTerra_Click(sender, e)
-            ' End stops the process at once, and form closing events are not raised.
             Case "bExit"
                 End
             Case "bSaveFile"

@@ -464,7 +464,6 @@ Partial Public Class frmMain
 
                     Next
 
-                    ' Closing the writer first flushes its buffered text into the stream.
                     sw.Close()
                     fs.Close()
                 End If

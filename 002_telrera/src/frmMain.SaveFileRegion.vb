@@ -290,7 +290,6 @@ Partial Public Class frmMain
                 End If
             Next
 
-            ' Closing the writer flushes its buffered text to the file.
             sw.Close()
             fs.Close()
         Else

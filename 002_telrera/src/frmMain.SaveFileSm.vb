@@ -120,7 +120,6 @@ Partial Public Class frmMain
         Next dr_t1
 
 
-        ' Closing the writer flushes the buffered text.
         sw.Close()
         fstream.Close()
         Exit Sub

@@ -396,7 +396,6 @@ Partial Public Class frmMain
                                     ' The lower-cased key is used as the column name.
                                     strFilter = key.ToLower & " ='" & sVal & "'"
                                 Else
-                                    ' % on both sides makes like a substring match.
                                     strFilter = key.ToLower & " " & bHow & " '%" & sVal & "%'"
                                 End If
                             End If

@@ -1702,8 +1702,6 @@ Module mdlMain
                             'Test 19
                             tStr = ownerRow("nm")
                             iK = 0
-                            ' InStr is 1-based and returns 0 when there is no match, so any value
-                            ' above 0 means a double space was found.
                             iK = InStr(tStr, "  ")
                             If iK > 0 Then AddToError(bd, parcelRow("id"), "Ключ <NM> (назва власника) - Містить 2 пробіли...")
                             iK1 = tStr.TrimEnd.Length

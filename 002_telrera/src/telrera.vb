@@ -38,9 +38,6 @@ Partial Public Class frmMain
                     .Cells(cntRow, 13) = "Пасовища"
                     .Cells(cntRow, 14) = "Інші"
                     For Each pRow In pRows
-                        ' A Dim without an initializer inside a loop keeps its value from the
-                        ' previous pass in VB, so the reset on the next line is what stops areas
-                        ' carrying over from one parcel to the next.
                         Dim v As Double, rllvn As Double, ssd As Double, sniz As Double, buazn As Double, rest As Double
                         'Обнулимо змінні...
                         v = 0 : rllvn = 0 : ssd = 0 : sniz = 0 : buazn = 0 : rest = 0
