@@ -15,7 +15,7 @@ Partial Public Class frmMain
                             ' The last two characters of the item's Tag are the field key passed
                             ' to EditInfo. A Tag shorter than two characters makes Substring
                             ' throw, and the Catch below reports it.
-                            EditInfo(mData, a.Substring(a.Length - 2, 2).ToString, Val(a), itm.SubItems(1).Text, Me, lstInfo, parcelId, itm.SubItems(2).Text, lstDil)
+                            EditInfo(mData, a.Substring(a.Length - 2, 2), Val(a), itm.SubItems(1).Text, Me, lstInfo, parcelId, itm.SubItems(2).Text, lstDil)
                             mainVal = NewValue
                         Next
                     End If
@@ -26,7 +26,7 @@ Partial Public Class frmMain
                             Dim a As String
                             For Each itm In lstInfo.SelectedItems
                                 a = itm.Tag
-                                FillAllForAll(a.Substring(a.Length - 2, 2).ToString, itm.SubItems(1).Text)
+                                FillAllForAll(a.Substring(a.Length - 2, 2), itm.SubItems(1).Text)
                             Next
                         End If
                     End If

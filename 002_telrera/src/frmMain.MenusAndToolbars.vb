@@ -561,7 +561,7 @@ Partial Public Class frmMain
                     vid = CType(it.Tag, String)
                     ' The field key is the last two characters of the Tag, following the same
                     ' format as in lstInfo_DoubleClick.
-                    EditInfo(mData, vid.Substring(vid.Length - 2, 2).ToString, Val(vid), it.SubItems(1).Text, _
+                    EditInfo(mData, vid.Substring(vid.Length - 2, 2), Val(vid), it.SubItems(1).Text, _
                     Me, lstInfo, parcelId, it.SubItems(2).Text, lstDil)
                     mainVal = NewValue
                 Next

@@ -106,8 +106,8 @@ Partial Public Class frmMain
             ssc = irowParcel("sc")
             ' KV and KW both get the first three characters, and only when sc is longer than 3.
             If ssc.Length > 3 Then
-                sr.WriteLine("KV=""" + ssc.Substring(0, 3).ToString + """" + ",")
-                sr.WriteLine("KW=""" + ssc.Substring(0, 3).ToString + """" + ",")
+                sr.WriteLine("KV=""" + ssc.Substring(0, 3) + """" + ",")
+                sr.WriteLine("KW=""" + ssc.Substring(0, 3) + """" + ",")
             End If
 
             sr.WriteLine("ZN=""" & irowParcel("zn") & """" & ",")

@@ -81,7 +81,7 @@ Partial Public Class frmMain
                     If sSc.Length < 7 Then
                         sSc = "0010000"
                     End If
-                    sw.WriteLine("BC=""" & sSc.Substring(0, 3).ToString & """,")
+                    sw.WriteLine("BC=""" & sSc.Substring(0, 3) & """,")
 
                     sw.WriteLine("SZ=""га."",")
                     ' Latin X in sParametr is replaced by Cyrillic Х.
@@ -367,7 +367,7 @@ Partial Public Class frmMain
                             End If
                         Next
 
-                        ss4(0) = ss4(0).Trim.ToString
+                        ss4(0) = ss4(0).Trim
 
                         sw.WriteLine("CN=""" & Val(ss4(0)) & """" & ",")
                         sw.WriteLine("AL=" & Format(rowPart("area") / 10000, "0.0000").Replace(",", ".") & ",")

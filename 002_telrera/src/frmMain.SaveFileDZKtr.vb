@@ -50,7 +50,7 @@ Partial Public Class frmMain
             ' As in the registered writer, a code shorter than 7 characters gives BC "001". Only the
             ' first three characters of sc go into BC, while SC below gets the full value.
             If sSc.Length < 7 Then sSc = "0010000"
-            AddListItem("BC=" & Chr(34) & sSc.Substring(0, 3).ToString & Chr(34) & ",", fDZK.lstFile, cBackColor)
+            AddListItem("BC=" & Chr(34) & sSc.Substring(0, 3) & Chr(34) & ",", fDZK.lstFile, cBackColor)
             AddListItem("SZ=" & Chr(34) & "га." & Chr(34) & ",", fDZK.lstFile, cBackColor)
 
             AddListItem("ZM=" & Chr(34) & mdlMain.sRaiZem & Chr(34) & ",", fDZK.lstFile, cBackColor)

@@ -231,7 +231,7 @@ Partial Public Class frmMain
 
             If v(2) Is Nothing Then
             Else
-                vNew = v(2).ToString.Replace("-", "").Trim.ToString
+                vNew = v(2).ToString.Replace("-", "").Trim
                 If vNew.Length > 0 Then
                     If out.Length > 0 Then
                         out = out & " " & "буд." & " " & v(2).ToString
@@ -241,7 +241,7 @@ Partial Public Class frmMain
 
             If v(3) Is Nothing Then
             Else
-                vNew = v(3).ToString.Replace("-", "").Trim.ToString
+                vNew = v(3).ToString.Replace("-", "").Trim
                 If vNew.Length > 0 Then
                     If out.Length > 0 Then
                         out = out & " " & "корп." & " " & v(3).ToString
@@ -251,7 +251,7 @@ Partial Public Class frmMain
 
             If v(4) Is Nothing Then
             Else
-                vNew = v(4).ToString.Replace("-", "").Trim.ToString
+                vNew = v(4).ToString.Replace("-", "").Trim
                 If vNew.Length > 0 Then
                     If out.Length > 0 Then
                         out = out & " " & "кв." & " " & v(4).ToString
@@ -289,7 +289,7 @@ Partial Public Class frmMain
             Else
                 ' Dots are also ignored here, so a part holding only dots and dashes counts as
                 ' empty.
-                vNew = v(2).ToString.Replace("-", "").Replace(".", "").Trim.ToString
+                vNew = v(2).ToString.Replace("-", "").Replace(".", "").Trim
                 If vNew.Length > 0 Then
                     out = v(2).ToString
                 End If
@@ -297,7 +297,7 @@ Partial Public Class frmMain
 
             If v(3) Is Nothing Then
             Else
-                vNew = v(3).ToString.Replace("-", "").Trim.ToString
+                vNew = v(3).ToString.Replace("-", "").Trim
                 If vNew.Length > 0 Then
                     If out.Length > 0 Then
                         out = out & " " & v(3).ToString
@@ -315,7 +315,7 @@ Partial Public Class frmMain
                 End If
                 Exit Function
             Else
-                vNew = v(4).ToString.Replace("-", "").Trim.ToString
+                vNew = v(4).ToString.Replace("-", "").Trim
                 If vNew.Length > 0 Then
                     If out.Length > 0 Then
                         out = out & " " & v(4).ToString
@@ -339,7 +339,7 @@ Partial Public Class frmMain
                 End If
                 Exit Function
             Else
-                vNew = v(5).ToString.Replace("-", "").Trim.ToString
+                vNew = v(5).ToString.Replace("-", "").Trim
                 If vNew.Length > 0 Then
                     If out.Length > 0 Then
                         out = out & " " & v(5).ToString
@@ -357,7 +357,7 @@ Partial Public Class frmMain
             End If
             If v(6) Is Nothing Then
             Else
-                vNew = v(6).ToString.Replace("-", "").Trim.ToString
+                vNew = v(6).ToString.Replace("-", "").Trim
                 If vNew.Length > 0 Then
                     out = out & " " & "буд." & " " & v(6).ToString
                 End If
@@ -365,7 +365,7 @@ Partial Public Class frmMain
 
             If v(7) Is Nothing Then
             Else
-                vNew = v(7).ToString.Replace("-", "").Trim.ToString
+                vNew = v(7).ToString.Replace("-", "").Trim
                 If vNew.Length > 0 Then
                     out = out & " " & "корп." & " " & v(7).ToString
                 End If
@@ -373,7 +373,7 @@ Partial Public Class frmMain
 
             If v(8) Is Nothing Then
             Else
-                vNew = v(8).ToString.Replace("-", "").Trim.ToString
+                vNew = v(8).ToString.Replace("-", "").Trim
                 If vNew.Length > 0 Then
                     out = out & " " & "кв." & " " & v(8).ToString
                 End If
@@ -437,7 +437,7 @@ Partial Public Class frmMain
             Dim retPP As String = ""
 
             For topC = 0 To topp.Length - 1
-                topp(topC) = topp(topC).Substring(0, topp(topC).Length - 1).ToString
+                topp(topC) = topp(topC).Substring(0, topp(topC).Length - 1)
                 retPP = retPP + topp(topC) + "|"
             Next
 

@@ -302,13 +302,13 @@ Partial Public Class frmMain
 							' ",В,y,0,12,3".
 							b = a(2).Split(" ")
 							If b.Length = 4 Then
-								newVal = mdlMain.koatu.Substring(0, 8).ToString & ",В," & a(1) & ",0," & Val(b(0)) & "," & Val(b(2))
+								newVal = mdlMain.koatu.Substring(0, 8) & ",В," & a(1) & ",0," & Val(b(0)) & "," & Val(b(2))
 							ElseIf b.Length = 5 Then
-								newVal = mdlMain.koatu.Substring(0, 8).ToString & ",В," & a(1) & "," & b(4) & "," & Val(b(0)) & "," & Val(b(2))
+								newVal = mdlMain.koatu.Substring(0, 8) & ",В," & a(1) & "," & b(4) & "," & Val(b(0)) & "," & Val(b(2))
 							ElseIf b.Length = 6 Then
-								newVal = mdlMain.koatu.Substring(0, 8).ToString & ",В," & a(1) & "," & b(5) & "," & Val(b(0)) & "," & Val(b(2))
+								newVal = mdlMain.koatu.Substring(0, 8) & ",В," & a(1) & "," & b(5) & "," & Val(b(0)) & "," & Val(b(2))
 							Else
-								newVal = mdlMain.koatu.Substring(0, 8).ToString & ",В," & a(1) & "," & a(2) & ",0,0"
+								newVal = mdlMain.koatu.Substring(0, 8) & ",В," & a(1) & "," & a(2) & ",0,0"
 							End If
 
 						Case 2

@@ -20,7 +20,7 @@ Partial Public Class frmMain
                         ' The last two characters of the Tag are used as the key, so every Tag
                         ' here needs at least two characters. A shorter one throws, and the Catch
                         ' ends the loop and reports it.
-                        FillAllForAll(str.Substring(str.Length - 2, 2).ToString, itm.SubItems(1).Text)
+                        FillAllForAll(str.Substring(str.Length - 2, 2), itm.SubItems(1).Text)
                     Next
                 End If
             End If

@@ -57,7 +57,7 @@ Partial Public Class frmMain
 
             strOut = ""
             For i = 0 To ss.Length - 1
-                ss(i) = ss(i).Substring(0, ss(i).Length - 1).ToString
+                ss(i) = ss(i).Substring(0, ss(i).Length - 1)
                 strOut = strOut & ss(i) & "|"
             Next
             SetAUForRegion = strOut.Substring(0, strOut.Length - 1)

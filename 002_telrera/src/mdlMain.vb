@@ -99,7 +99,7 @@ Module mdlMain
         ' trimming gives mode 1, where parcels open at SR. Otherwise mode 2 applies, where parcels
         ' open at SC. A file with no SR keeps the iFilter value passed in.
         For nn = 0 To strLine.Length - 2
-            Select Case strLine(nn).Substring(0, 2).ToString
+            Select Case strLine(nn).Substring(0, 2)
                 Case "SR"
                     If strLine(nn).Trim.Length > 3 Then
                         iFilter = 1 'печать + колонки
@@ -120,7 +120,7 @@ Module mdlMain
             ' repeats, the point keeps the name from its first occurrence.
             For nn = 0 To strLine.Length - 2
                 .prBar.myValue = nn
-                Select Case strLine(nn).Substring(0, 2).ToString
+                Select Case strLine(nn).Substring(0, 2)
                     Case "N="
                         If ChekForPoints(BD, Val(GetPoints(strLine(nn), PointsSpliter.PointX)), _
                             Val(GetPoints(strLine(nn), PointsSpliter.PointY))) = 0 Then
@@ -139,7 +139,7 @@ Module mdlMain
             ' ignored.
             For nn = 0 To strLine.Length - 2
                 .prBar.myValue = nn
-                Select Case strLine(nn).Substring(0, 2).ToString
+                Select Case strLine(nn).Substring(0, 2)
                     Case "##"
                         ' "##" header: the fields are separated by "#", and the third one is the
                         ' organ. Growing the array to six slots lets a short header leave arrK(2)
@@ -274,7 +274,7 @@ Module mdlMain
                         ' tStr is the FL value with dashes removed and trimmed, but "fl" keeps the
                         ' raw text. In mode 2 any value other than "0" marks the parcel for
                         ' checking. In mode 1 only "1" does.
-                        tStr = GetStrings(strLine(nn).ToString).Replace("-", "").Trim.ToString 'получить значение ключа
+                        tStr = GetStrings(strLine(nn).ToString).Replace("-", "").Trim 'получить значение ключа
                         parcelRow("fl") = GetStrings(strLine(nn).ToString)
                         If iFilter = 2 Then 'iFilter получена на стадии предварительного анализа файла обмена
                             If tStr <> "0" Then
@@ -719,13 +719,13 @@ Module mdlMain
         Dim strDate As Date
         If sKode.Trim.Length = 10 Then
             Try
-                Select Case sKode.Substring(0, 5).ToString
+                Select Case sKode.Substring(0, 5)
                     Case "00000"
                         SetBirthDay = "01/01/1901"
                     Case Else
                         ' Val gives 0 for non-digits, so a non-numeric prefix lands one day before
                         ' the base date instead of failing.
-                        d2 = Val(sKode.Substring(0, 5).ToString) - 1
+                        d2 = Val(sKode.Substring(0, 5)) - 1
                         strDate = New Date(599266080000000000)
                         strDate = strDate.AddDays(d2)
 
@@ -762,7 +762,7 @@ Module mdlMain
         If strLine.Length = 3 Then 'Значение не содержит символов типа запятая
             Return strLine(1).ToString.Replace("_", "і").Replace("?", "і")
         Else
-            STrsRet = MyStr.Substring(4, MyStr.Length - 7).ToString
+            STrsRet = MyStr.Substring(4, MyStr.Length - 7)
             Return STrsRet
 
         End If
@@ -805,10 +805,10 @@ Module mdlMain
                 Return strLine(1)
             Case PointsSpliter.PointX
                 strLine = MyStr.Split(",")
-                Return strLine(2).Substring(2, strLine(2).Length - 2).ToString
+                Return strLine(2).Substring(2, strLine(2).Length - 2)
             Case PointsSpliter.PointY
                 strLine = MyStr.Split(",")
-                Return strLine(3).Substring(2, strLine(3).Length - 2).ToString
+                Return strLine(3).Substring(2, strLine(3).Length - 2)
 
         End Select
     End Function
@@ -1628,7 +1628,7 @@ Module mdlMain
                     ' Thresholds for mandatory descriptors: placeholders such as "-" or "1,-"
                     ' count as missing for CV, LM and PF (2 characters or fewer). TD and PZ need
                     ' more than 5 characters.
-                    If tStr.Trim.ToString.Length <= 2 Then
+                    If tStr.Trim.Length <= 2 Then
                         AddToError(bd, parcelRow("id"), "Ключ <CV> (Цільове використання) - відсутній або не має значення")
                     End If
                     'Test2
@@ -1638,27 +1638,27 @@ Module mdlMain
                     End If
                     'Test3
                     tStr = parcelRow("lm")
-                    If tStr.Trim.ToString.Length <= 2 Then
+                    If tStr.Trim.Length <= 2 Then
                         AddToError(bd, parcelRow("id"), "Ключ <LM> (Обмеження) - відсутній або не має значення")
                     End If
                     'Test4
                     tStr = parcelRow("pf")
-                    If tStr.Trim.ToString.Length <= 2 Then
+                    If tStr.Trim.Length <= 2 Then
                         AddToError(bd, parcelRow("id"), "Ключ <PF> (Форма власності) - відсутній або не має значення")
                     End If
                     'Test5
                     tStr = parcelRow("td")
-                    If tStr.Trim.ToString.Length <= 5 Then
+                    If tStr.Trim.Length <= 5 Then
                         AddToError(bd, parcelRow("id"), "Ключ <TD> (Вид технічної документації) - відсутній або не має значення")
                     End If
                     'Test6
                     tStr = parcelRow("pz")
-                    If tStr.Trim.ToString.Length <= 5 Then
+                    If tStr.Trim.Length <= 5 Then
                         AddToError(bd, parcelRow("id"), "Ключ <PZ> (Підстава надання) - відсутній або не має значення")
                     End If
                     'Test7
                     tStr = parcelRow("pv")
-                    If tStr.Trim.ToString.Length = 0 Then
+                    If tStr.Trim.Length = 0 Then
                         AddToError(bd, parcelRow("id"), "Ключ <PV> (Умови надання) - відсутній або не має значення")
                     End If
                     'Test8
@@ -1672,7 +1672,7 @@ Module mdlMain
                     'Test9
                     If iCurr = 1 Then
                         tStr = parcelRow("cp")
-                        If tStr.Trim.ToString.Length = 0 Or tStr.Trim.ToString = "-" Then
+                        If tStr.Trim.Length = 0 Or tStr.Trim = "-" Then
                             AddToError(bd, parcelRow("id"), "Ключ <CP> (Цільове згідно підстави надання) - відсутній або не має значення")
                         End If
                     End If
@@ -1687,7 +1687,7 @@ Module mdlMain
                         ' checks, and any other value is checked as a legal entity.
                         If ownInfo(0) = "Ф" Then
                             tStr = ownerRow("au")
-                            If tStr.Trim.ToString.Length <= 5 Then
+                            If tStr.Trim.Length <= 5 Then
                                 AddToError(bd, parcelRow("id"), "Ключ <AU> (Адреса проживання) - відсутній або не має значення")
                             End If
                             tStr = ownerRow("pp")
@@ -1719,40 +1719,40 @@ Module mdlMain
                             For Each sMyS As String In kodf
                                 tStr = sMyS
                                 'Test 18
-                                If tStr.Trim.ToString.Length <> 10 Then AddToError(bd, parcelRow("id"), "Ключ <KF> (Ідентифікаційний номер) - відсутній або має помилкове значення")
+                                If tStr.Trim.Length <> 10 Then AddToError(bd, parcelRow("id"), "Ключ <KF> (Ідентифікаційний номер) - відсутній або має помилкове значення")
                             Next
 
                             If iCurr = 1 Then
                                 'Test17
                                 tStr = ownerRow("gr")
-                                If tStr.Trim.ToString.Length = 0 Then AddToError(bd, parcelRow("id"), "Ключ <GR> (Громадянство) - відсутній або не має значення")
+                                If tStr.Trim.Length = 0 Then AddToError(bd, parcelRow("id"), "Ключ <GR> (Громадянство) - відсутній або не має значення")
                             End If
                             'Test16
                             tStr = ownerRow("pp")
-                            If tStr.Trim.ToString.Length <= 5 Then AddToError(bd, parcelRow("id"), "Ключ <PP> (Документ, що посвідчує особу) - відсутній або не має значення")
+                            If tStr.Trim.Length <= 5 Then AddToError(bd, parcelRow("id"), "Ключ <PP> (Документ, що посвідчує особу) - відсутній або не має значення")
                         Else
                             tStr = ownerRow("au")
-                            If tStr.Trim.ToString.Length <= 5 Then AddToError(bd, parcelRow("id"), "Ключ <AU> (Юридична адреса) - відсутній або не має значення")
+                            If tStr.Trim.Length <= 5 Then AddToError(bd, parcelRow("id"), "Ключ <AU> (Юридична адреса) - відсутній або не має значення")
 
                             tStr = ownerRow("kf")
-                            If tStr.Trim.ToString.Length < 7 Then AddToError(bd, parcelRow("id"), "Ключ <KF> (Код ЗКПВ) - відсутній або не має значення")
+                            If tStr.Trim.Length < 7 Then AddToError(bd, parcelRow("id"), "Ключ <KF> (Код ЗКПВ) - відсутній або не має значення")
 
                             If iCurr = 1 Then
                                 'Test17
                                 tStr = ownerRow("gr")
-                                If tStr.Trim.ToString.Length = 0 Then AddToError(bd, parcelRow("id"), "Ключ <GR> (Держава) - відсутній або не має значення")
+                                If tStr.Trim.Length = 0 Then AddToError(bd, parcelRow("id"), "Ключ <GR> (Держава) - відсутній або не має значення")
                                 'Test13
                                 tStr = ownerRow("ed")
-                                If tStr.Trim.ToString.Length <= 2 Then AddToError(bd, parcelRow("id"), "Ключ <ED> (Вид економічної діяльності) - відсутній або не має значення")
+                                If tStr.Trim.Length <= 2 Then AddToError(bd, parcelRow("id"), "Ключ <ED> (Вид економічної діяльності) - відсутній або не має значення")
                                 'Test14
                                 tStr = ownerRow("fg")
-                                If tStr.Trim.ToString.Length <= 2 Then AddToError(bd, parcelRow("id"), "Ключ <FG> (Форма господарювання) - відсутній або не має значення")
+                                If tStr.Trim.Length <= 2 Then AddToError(bd, parcelRow("id"), "Ключ <FG> (Форма господарювання) - відсутній або не має значення")
                                 'Test15
                                 tStr = ownerRow("ns")
-                                If tStr.Trim.ToString.Length <= 4 Then AddToError(bd, parcelRow("id"), "Ключ <NS> (Скорочена назва) - відсутній або не має значення")
+                                If tStr.Trim.Length <= 4 Then AddToError(bd, parcelRow("id"), "Ключ <NS> (Скорочена назва) - відсутній або не має значення")
                                 'Test16
                                 tStr = ownerRow("rs")
-                                If tStr.Trim.ToString.Length <= 5 Then AddToError(bd, parcelRow("id"), "Ключ <RS> (Свідоцтво про реєстрацію) - відсутній або не має значення")
+                                If tStr.Trim.Length <= 5 Then AddToError(bd, parcelRow("id"), "Ключ <RS> (Свідоцтво про реєстрацію) - відсутній або не має значення")
 
                             End If
                         End If
