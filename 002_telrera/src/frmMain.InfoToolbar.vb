@@ -201,8 +201,8 @@ Partial Public Class frmMain
         ' але треба вибрати тільки ті які ще не приєднані
 
         'спочатку знаходимо всі вже приєднані ділянки
-        Dim pid As String
-        Dim part As Boolean
+        Dim sOwnName As String
+        Dim bSelected As Boolean
         Dim owns() As DataRow
         Dim own As DataRow
         Dim prc() As DataRow
@@ -212,12 +212,12 @@ Partial Public Class frmMain
                 id = parcelRow.Item("id")
                 owns = mData.Tables("ownship").Select("parcel_id=" & id)
                 For Each own In owns
-                    pid = own.Item("nm")
+                    sOwnName = own.Item("nm")
                     Exit For
                 Next
                 ' Apostrophes are doubled so the name can sit inside a quoted Select filter. A
                 ' name containing one apostrophe gets a second one at that point.
-                owns = mData.Tables("ownship").Select("nm='" & Replace(pid, "'", "''") & "'")
+                owns = mData.Tables("ownship").Select("nm='" & Replace(sOwnName, "'", "''") & "'")
                 For Each own In owns
                     If Not own.Item("parcel_id") = id Then
                         prc = mData.Tables("parcel").Select("id=" & own.Item("parcel_id"))
@@ -246,19 +246,19 @@ Partial Public Class frmMain
                 For Each itm In lstDil.Items
                     If itm.Tag = id Then
                         If itm.Selected Then
-                            part = True
+                            bSelected = True
                         Else
-                            part = False
+                            bSelected = False
                         End If
                     End If
                 Next
-                If part = False Then
+                If bSelected = False Then
                     owns = mData.Tables("ownship").Select("parcel_id=" & id)
                     For Each own In owns
-                        pid = own.Item("nm")
+                        sOwnName = own.Item("nm")
                         Exit For
                     Next
-                    owns = mData.Tables("ownship").Select("nm='" & Replace(pid, "'", "''") & "'")
+                    owns = mData.Tables("ownship").Select("nm='" & Replace(sOwnName, "'", "''") & "'")
                     For Each own In owns
                         If Not own.Item("parcel_id") = id Then
                             prc = mData.Tables("parcel").Select("id=" & own.Item("parcel_id"))

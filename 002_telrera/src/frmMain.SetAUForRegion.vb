@@ -9,20 +9,18 @@ Partial Public Class frmMain
         Dim i As Short
         Dim ssc As String
         Dim k1, k2 As Short
-        Dim str1, strOut As String
+        Dim strOut As String
         Try
-            str1 = strIn
             Dim c(0) As Char
             c(0) = ","c
-            ss0 = str1.Split(c)
-            Dim EmptString As String
+            ss0 = strIn.Split(c)
             ' Pads short input to ten fields, or drops any past the tenth, so indexes 0 to 8
             ' always exist.
             ReDim Preserve ss0(9)
             For i = 0 To 8
                 ' Nothing equals "" in VB string comparison, so both empty and missing fields
                 ' become "-".
-                If (ss0(i) = EmptString) Then
+                If (ss0(i) = "") Then
                     ss0(i) = "-"
                 End If
             Next
@@ -42,7 +40,7 @@ Partial Public Class frmMain
                         ReDim Preserve ss2(sshh.Length - 1)
                         For k2 = 0 To ss2.Length - 1
                             ssc = ss2(k2)
-                            If (ssc = EmptString) Then
+                            If (ssc = "") Then
                                 ss2(k2) = "-"
                             End If
                         Next
