@@ -38,9 +38,9 @@ Partial Public Class frmMain
                     .Cells(cntRow, 13) = "Пасовища"
                     .Cells(cntRow, 14) = "Інші"
                     For Each pRow In pRows
-                        Dim v As Double, rllvn As Double, ssd As Double, sniz As Double, buazn As Double, rest As Double
+                        Dim rillya As Double, sady As Double, sinozhati As Double, pasovyshcha As Double, rest As Double
                         'Обнулимо змінні...
-                        v = 0 : rllvn = 0 : ssd = 0 : sniz = 0 : buazn = 0 : rest = 0
+                        rillya = 0 : sady = 0 : sinozhati = 0 : pasovyshcha = 0 : rest = 0
                         cntRow = cntRow + 1
                         aRows = mData.Tables("ownship").Select("parcel_id=" & pRow.Item("id"))
                         ' Row 1 is the header, so the sequence number is the sheet row minus one.
@@ -65,13 +65,13 @@ Partial Public Class frmMain
                             ' non-numeric code falls through to the "other" bucket.
                             iCn = Val(aRow.Item("cn"))
                             If iCn = 5.0 Then
-                                rllvn += aRow.Item("area")
+                                rillya += aRow.Item("area")
                             ElseIf iCn = 8.0 Then
-                                ssd += aRow.Item("area")
+                                sady += aRow.Item("area")
                             ElseIf iCn = 11.0 Then
-                                sniz += aRow.Item("area")
+                                sinozhati += aRow.Item("area")
                             ElseIf iCn = 12.0 Then
-                                buazn += aRow.Item("area")
+                                pasovyshcha += aRow.Item("area")
                             Else
                                 rest += aRow.Item("area")
                             End If
@@ -79,12 +79,12 @@ Partial Public Class frmMain
                         ' The agricultural total adds only codes 5, 8, 11 and 12. Column 8 comes
                         ' from the parcel's own area, not from the parts, so it need not equal
                         ' column 9 plus column 14.
-                        .Cells(cntRow, 9) = ((rllvn + ssd + sniz + buazn) / 10000)
+                        .Cells(cntRow, 9) = ((rillya + sady + sinozhati + pasovyshcha) / 10000)
                         ' Areas are divided by 10000 to get hectares, e.g. 25000 becomes 2.5.
-                        .Cells(cntRow, 10) = (rllvn / 10000)
-                        .Cells(cntRow, 11) = (ssd / 10000)
-                        .Cells(cntRow, 12) = (sniz / 10000)
-                        .Cells(cntRow, 13) = (buazn / 10000)
+                        .Cells(cntRow, 10) = (rillya / 10000)
+                        .Cells(cntRow, 11) = (sady / 10000)
+                        .Cells(cntRow, 12) = (sinozhati / 10000)
+                        .Cells(cntRow, 13) = (pasovyshcha / 10000)
                         .Cells(cntRow, 14) = (rest / 10000)
                     Next
                 End With
