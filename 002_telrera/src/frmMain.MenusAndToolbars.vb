@@ -352,7 +352,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub RedrawLst()
         Dim dRow As DataRow
-        Dim lsttem As ListViewItem
+        Dim lstItem As ListViewItem
         Dim bColor As Boolean
         For Each dRow In mData.Tables("parcel").Rows
             If dRow.Item("bool") = True Then
@@ -360,13 +360,13 @@ Partial Public Class frmMain
             Else
                 bColor = False
             End If
-            For Each lsttem In lstDil.Items
+            For Each lstItem In lstDil.Items
                 If dRow.Item("actual") = True Then
-                    If Val(lsttem.Tag) = dRow.Item("id") Then
+                    If Val(lstItem.Tag) = dRow.Item("id") Then
                         If bColor Then
-                            lsttem.BackColor = Color.LightYellow
+                            lstItem.BackColor = Color.LightYellow
                         Else
-                            lsttem.BackColor = Color.LightPink
+                            lstItem.BackColor = Color.LightPink
                         End If
                     End If
                 End If
@@ -405,59 +405,59 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub mnuErrList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuErrList.Click
         Dim rlError As New frmErrors
-        Dim listVlem As New ListViewItem
+        Dim listItem As New ListViewItem
         Dim pars As DataRow
         Dim sdata() As DataRow
         Dim ua As DataRow
         Try
             rlError.Text = "Список помилок. Перевірка № " & iChekCount
-            listVlem = New ListViewItem
-            listVlem.Text = "Перевірялось ділянок - " & DilForChek
-            listVlem.BackColor = Color.AliceBlue
-            listVlem.ForeColor = Color.Red
-            rlError.ListView1.Items.Add(listVlem)
+            listItem = New ListViewItem
+            listItem.Text = "Перевірялось ділянок - " & DilForChek
+            listItem.BackColor = Color.AliceBlue
+            listItem.ForeColor = Color.Red
+            rlError.ListView1.Items.Add(listItem)
             If Not kls.ChekTerra(koatu) Then
-                listVlem = New ListViewItem
-                listVlem.Text = "Невірно визначено КОАТУ"
-                listVlem.BackColor = Color.AliceBlue
-                listVlem.ForeColor = Color.Red
-                rlError.ListView1.Items.Add(listVlem)
+                listItem = New ListViewItem
+                listItem.Text = "Невірно визначено КОАТУ"
+                listItem.BackColor = Color.AliceBlue
+                listItem.ForeColor = Color.Red
+                rlError.ListView1.Items.Add(listItem)
             End If
             If sOrgan.Trim.Length = 0 Then
-                listVlem = New ListViewItem
-                listVlem.Text = "Не визначено організацію-виконавця"
-                listVlem.BackColor = Color.AliceBlue
-                listVlem.ForeColor = Color.Red
-                rlError.ListView1.Items.Add(listVlem)
+                listItem = New ListViewItem
+                listItem.Text = "Не визначено організацію-виконавця"
+                listItem.BackColor = Color.AliceBlue
+                listItem.ForeColor = Color.Red
+                rlError.ListView1.Items.Add(listItem)
             End If
             If sRaiZem.Trim.Length = 0 Then
-                listVlem = New ListViewItem
-                listVlem.Text = "Не визначено ПІБ Райзема"
-                listVlem.BackColor = Color.AliceBlue
-                listVlem.ForeColor = Color.Red
-                rlError.ListView1.Items.Add(listVlem)
+                listItem = New ListViewItem
+                listItem.Text = "Не визначено ПІБ Райзема"
+                listItem.BackColor = Color.AliceBlue
+                listItem.ForeColor = Color.Red
+                rlError.ListView1.Items.Add(listItem)
             End If
             If sGolova.Trim.Length = 0 Then
-                listVlem = New ListViewItem
-                listVlem.Text = "Не визначено ПІБ Голови"
-                listVlem.BackColor = Color.AliceBlue
-                listVlem.ForeColor = Color.Red
-                rlError.ListView1.Items.Add(listVlem)
+                listItem = New ListViewItem
+                listItem.Text = "Не визначено ПІБ Голови"
+                listItem.BackColor = Color.AliceBlue
+                listItem.ForeColor = Color.Red
+                rlError.ListView1.Items.Add(listItem)
             End If
             For Each pars In mData.Tables("parcel").Rows
                 If pars.Item("bool") = False Then
-                    listVlem = New ListViewItem
-                    listVlem.Text = "Ділянка № " & pars.Item("sc")
-                    listVlem.BackColor = Color.AliceBlue
-                    listVlem.ForeColor = Color.Red
-                    rlError.ListView1.Items.Add(listVlem)
+                    listItem = New ListViewItem
+                    listItem.Text = "Ділянка № " & pars.Item("sc")
+                    listItem.BackColor = Color.AliceBlue
+                    listItem.ForeColor = Color.Red
+                    rlError.ListView1.Items.Add(listItem)
                     ' The filter string is built by concatenating the parcel id, so it relies on
                     ' id being numeric.
                     sdata = mData.Tables("terr").Select("parcel_id=" & pars.Item("id"))
                     For Each ua In sdata
-                        listVlem = New ListViewItem
-                        listVlem.Text = ua.Item("comment")
-                        rlError.ListView1.Items.Add(listVlem)
+                        listItem = New ListViewItem
+                        listItem.Text = ua.Item("comment")
+                        rlError.ListView1.Items.Add(listItem)
                     Next
                 End If
             Next

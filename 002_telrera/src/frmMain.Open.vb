@@ -90,16 +90,16 @@ Partial Public Class frmMain
 	End Sub
 
 	Private Sub ReCount()
-		Dim i1, iPl, iCuplo As Integer
+		Dim i1, iPl, iUgd As Integer
 
 		i1 = mData.Tables("parcel").Rows.Count
-		iCuplo = mData.Tables("part").Rows.Count
+		iUgd = mData.Tables("part").Rows.Count
 		iPl = mData.Tables("pkt").Rows.Count
 		Dim rows() As System.Data.DataRow = mData.Tables("parcel").Select("actual=True")
 		Dim iAct As Integer = rows.Length
-		Dim iVuf As Integer = Me.lstDil.SelectedItems.Count
+		Dim iSelected As Integer = Me.lstDil.SelectedItems.Count
 
-		stBar.Panels(0).Text = "Ділянок: " & i1.ToString & "; Угідь: " & iCuplo.ToString & "; Пікетів: " & iPl.ToString & " (Ділянок для роботи - " & iAct.ToString & ", Виділено - " & iVuf.ToString & ")"
+		stBar.Panels(0).Text = "Ділянок: " & i1.ToString & "; Угідь: " & iUgd.ToString & "; Пікетів: " & iPl.ToString & " (Ділянок для роботи - " & iAct.ToString & ", Виділено - " & iSelected.ToString & ")"
 	End Sub
 
 	Private Sub FillLstDil()

@@ -837,7 +837,7 @@ Module mdlMain
         Dim Item As ListViewItem
         Dim i As Integer
         Dim rowInfo() As DataRow
-        Dim SomatRow As DataRow
+        Dim InfoRow As DataRow
         Dim DilRow As DataRow
         Dim ownParId As Integer
         Dim frmT As New frmTxtChange
@@ -933,13 +933,13 @@ Module mdlMain
                     frmC.ShowDialog(mFrm)
                     If NewValue.Length > 0 Then
                         rowInfo = BD.Tables("parcel").Select("id=" & parId)
-                        For Each SomatRow In rowInfo
+                        For Each InfoRow In rowInfo
                             ' kz is stored as a number through Val, and the other classifier keys
                             ' as text. Only the first matching row is updated.
                             If sKey = "kz" Then
-                                SomatRow(sKey) = Val(NewValue)
+                                InfoRow(sKey) = Val(NewValue)
                             Else
-                                SomatRow(sKey) = NewValue
+                                InfoRow(sKey) = NewValue
                             End If
                             Exit For
                         Next
@@ -956,9 +956,9 @@ Module mdlMain
                     frmT.ShowDialog(mFrm)
                     If NewValue.Length > 0 Then
                         rowInfo = BD.Tables("ownship").Select("id=" & ObjId)
-                        For Each SomatRow In rowInfo
-                            SomatRow(sKey) = NewValue
-                            ownParId = SomatRow("parcel_id")
+                        For Each InfoRow In rowInfo
+                            InfoRow(sKey) = NewValue
+                            ownParId = InfoRow("parcel_id")
                             Exit For
                         Next
 
@@ -968,7 +968,7 @@ Module mdlMain
                         ' A new owner name rewrites field 0 of the parent parcel's LE and SL,
                         ' keeping the layout GetFileAttr set up.
                         If sKey = "nm" Then 'если изменяем имя, то изменяется поле ОК
-                            For Each SomatRow In rowInfo
+                            For Each InfoRow In rowInfo
                                 rowInfo = BD.Tables("parcel").Select("id=" & ownParId)
                                 For Each DilRow In rowInfo
                                     DilRow("le") = SetNewValueForLE("nm", DilRow("le"), NewValue)
@@ -985,8 +985,8 @@ Module mdlMain
                         ' A new kf rewrites field 1 of LE and SL and recomputes dn from the new
                         ' code, so DN stays derived from KF.
                         If sKey = "kf" Then
-                            For Each SomatRow In rowInfo
-                                SomatRow("dn") = Join(Array.ConvertAll(NewValue.Split("|"), AddressOf SetBirthDay), "|")
+                            For Each InfoRow In rowInfo
+                                InfoRow("dn") = Join(Array.ConvertAll(NewValue.Split("|"), AddressOf SetBirthDay), "|")
                                 rowInfo = BD.Tables("parcel").Select("id=" & ownParId)
                                 For Each DilRow In rowInfo
                                     DilRow("le") = SetNewValueForLE("kf", DilRow("le"), NewValue)
@@ -1074,8 +1074,8 @@ Module mdlMain
                     frmC.ShowDialog(mFrm)
                     If NewValue.Length > 0 Then
                         rowInfo = BD.Tables("part").Select("id=" & ObjId)
-                        For Each SomatRow In rowInfo
-                            SomatRow(sKey) = NewValue
+                        For Each InfoRow In rowInfo
+                            InfoRow(sKey) = NewValue
                             Exit For
                         Next
                         For Each Item In Lst.Items
@@ -1427,7 +1427,7 @@ Module mdlMain
             Dim j, iRead As Byte
             Dim s, ss As String
             Dim vDin As String
-            Dim True1 As Boolean
+            Dim bKoordOk As Boolean
             Dim dilS, myRes As Double
 
             Dim iErr As Boolean
@@ -1476,18 +1476,18 @@ Module mdlMain
                 i = i + 1
                 If parcelRow("actual") = True Then
                     rowPkt = bd.Tables("point").Select("obj_id=" & parcelRow("id") & " And obj_type=1")
-                    True1 = True
+                    bKoordOk = True
                     For Each pointRow In rowPkt
                         rowInfo = bd.Tables("pkt").Select("id=" & pointRow("point_id"))
                         For Each pktRow In rowInfo
-                            True1 = ChekKoordLevel(pktRow("x"), pktRow("y"), iCurr, ch)
+                            bKoordOk = ChekKoordLevel(pktRow("x"), pktRow("y"), iCurr, ch)
                             ' Stops at the first bad coordinate, so each parcel gets at most one
                             ' error from this stage.
-                            If True1 = False Then Exit For
+                            If bKoordOk = False Then Exit For
                         Next
-                        If True1 = False Then Exit For
+                        If bKoordOk = False Then Exit For
                     Next
-                    If True1 = False Then
+                    If bKoordOk = False Then
                         AddToError(bd, parcelRow("id"), "Перевірте кількість знаків до коми у координатах")
                     End If
                 End If
@@ -1612,9 +1612,6 @@ Module mdlMain
                     End If
                 Next
             End If
-
-            Dim CountTest As Integer
-            CountTest = 0
 
             fr.lInfo.Text = "Перевірка наявності обов'язкових дескрипторів..."
             fr.lInfo.Refresh()
@@ -1968,29 +1965,29 @@ Module mdlMain
                         'TEst 2
                         tStr = ownerRow("au")
                         ownInfo = tStr.Split(",")
-                        True1 = True
+                        bKoordOk = True
                         For Each tStr In ownInfo
                             arVar1 = tStr.Split("|")
                             If ownCount <> arVar1.Length Then
-                                True1 = False
+                                bKoordOk = False
                                 Exit For
                             End If
                         Next
-                        If True1 = False Then
+                        If bKoordOk = False Then
                             AddToError(bd, parcelRow("id"), "Ключ <TV> <-> <AU>  - Перевірте співвласників")
                         End If
                         'TEst 3
                         tStr = ownerRow("pp")
                         ownInfo = tStr.Split(",")
-                        True1 = True
+                        bKoordOk = True
                         For Each tStr In ownInfo
                             arVar1 = tStr.Split("|")
                             If ownCount <> arVar1.Length Then
-                                True1 = False
+                                bKoordOk = False
                                 Exit For
                             End If
                         Next
-                        If True1 = False Then
+                        If bKoordOk = False Then
                             AddToError(bd, parcelRow("id"), "Ключ <TV> <-> <PP>  - Перевірте співвласників")
                         End If
                     Next
