@@ -1,11 +1,3 @@
-Imports telrera.mdlMain
-Imports telrera.mdlStd
-Imports telrera.mdlNew
-Imports telrera.mdlCom
-Imports telrera.mdlAddInfo
-Imports telrera.mdlDwg
-Imports telrera.frmMain
-Imports telrera.frmInfoA15500
 Public Class frmTD
 
 #Region " Windows Form Designer generated code "
