@@ -1,4 +1,3 @@
-Imports in4.mdlMain
 
 
 Public Class frmReg
