@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports DopInfoLib
 Public Class frmOrgan
 
 	Public Sub New()
