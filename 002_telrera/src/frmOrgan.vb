@@ -82,7 +82,7 @@ Public Class frmOrgan
 		iKoord = 2
 		cmb2.Visible = True
 		t2.Visible = False
-		sParametr = CStr(cmb2.Text)
+		sParametr = cmb2.Text
 	End Sub
 
 	Private Sub r3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles r3.CheckedChanged
@@ -96,7 +96,7 @@ Public Class frmOrgan
 	''' cmb2 and t2 share one spot and both write sParametr.
 	''' </summary>
 	Private Sub cmb2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb2.SelectedIndexChanged
-		sParametr = CStr(cmb2.Text)
+		sParametr = cmb2.Text
 	End Sub
 
 	Private Sub t2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles t2.TextChanged
