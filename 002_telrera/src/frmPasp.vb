@@ -82,7 +82,6 @@ Public Class frmPasp
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
         Dim it As New ListViewItem
-        Dim i As Byte
 
         ' Anything shorter than 9 characters is replaced with today's date as dd/MM/yyyy, which is
         ' 10 characters.
