@@ -59,7 +59,7 @@ Public Class frmPasp
                 NewValue = NewValue & str.Text & "|"
             Next
             ' Drops the trailing separator, so entries "A" and "B" give "A|B".
-            NewValue = NewValue.Substring(0, NewValue.Length - 1).ToString
+            NewValue = NewValue.Substring(0, NewValue.Length - 1)
             mainVal = NewValue
             Me.Close()
         Else

@@ -50,7 +50,7 @@ Public Class frmTerra
         If lstSelo.SelectedItems.Count > 0 Then
             ' Pads the tag to two digits, so tag 5 gives "05"; this becomes the settlement suffix
             ' of the code.
-            lSelo = Format(Val(lstSelo.SelectedItems(0).Tag), "00").ToString
+            lSelo = Format(Val(lstSelo.SelectedItems(0).Tag), "00")
         End If
     End Sub
 

@@ -26,7 +26,7 @@ Public Class frmTxtChange
 	Private Sub bOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bOk.Click
 		' Answering No keeps the form open with the edit intact.
 		If MsgBox("Внести зміни ?", MsgBoxStyle.YesNo, "Файли району") = MsgBoxResult.Yes Then
-			NewValue = tVal.Text.ToString
+			NewValue = tVal.Text
 			mainVal = NewValue
 			Me.Close()
 		End If
@@ -39,7 +39,7 @@ Public Class frmTxtChange
 			sTxt = tVal.Text.TrimEnd
 			' Trailing whitespace is ignored when looking for an existing separator, so "a| " gets
 			' none. "a " becomes "a |", and all-whitespace text gets one.
-			If sTxt.Length = 0 OrElse sTxt.Substring(sTxt.Length - 1, 1).ToString <> "|" Then
+			If sTxt.Length = 0 OrElse sTxt.Substring(sTxt.Length - 1, 1) <> "|" Then
 				tVal.Text = tVal.Text + "|"
 			End If
 		End If
