@@ -64,7 +64,7 @@ Public Class frmPasp
             Me.Close()
         Else
             ' With an empty list the form stays open.
-            MsgBox("Відсутні значення !!!", 16, "Обмінний файл")
+            MsgBox("Відсутні значення !!!", MsgBoxStyle.Critical, "Обмінний файл")
         End If
     End Sub
 
@@ -146,7 +146,7 @@ Public Class frmPasp
 
     Private Sub bDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bDel.Click
         If lstVal.SelectedItems.Count > 0 Then
-            If (MsgBox("Видалити значення", 4, "Обмінний файл") = MsgBoxResult.Yes) Then
+            If (MsgBox("Видалити значення", MsgBoxStyle.YesNo, "Обмінний файл") = MsgBoxResult.Yes) Then
                 lstVal.SelectedItems(0).Remove()
                 iSel = 0
             End If
