@@ -1,7 +1,4 @@
 Friend Module mdlNew
-	''' <summary>
-	''' In VB.NET, each As covers every name listed before it.
-	''' </summary>
 	Public oNM As String, OrendaId As Integer, oAU, oKF, oPP As String, Size_H, Size_W As Integer
 	Public sSavePath, sLastOrgan, sLastWorker As String
 	Public CurrOrenda As Boolean = False
