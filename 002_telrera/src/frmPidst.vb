@@ -28,7 +28,6 @@ Public Class frmPidst
 
     Private Sub bOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bOk.Click
 
-        Dim tStr As String
         ' Empty session, convocation and number become "0", so none of those fields is blank in
         ' the output.
         If tSes.Text.Length = 0 Then tSes.Text = "0"
@@ -42,8 +41,7 @@ Public Class frmPidst
         ' Produces six comma-separated fields in this fixed order: code, type, date, number,
         ' session, convocation. A comma typed into the number, session or convocation becomes a
         ' space, so it shifts no later field.
-        tStr = tRadaKode.Text & "," & tRType.Text & "," & tDate.Text.Replace(".", "/") & "," & tNum.Text.Replace(",", " ") & "," & tSes.Text.Replace(",", " ") & "," & tSkl.Text.Replace(",", " ")
-        NewValue = tStr
+        NewValue = tRadaKode.Text & "," & tRType.Text & "," & tDate.Text.Replace(".", "/") & "," & tNum.Text.Replace(",", " ") & "," & tSes.Text.Replace(",", " ") & "," & tSkl.Text.Replace(",", " ")
         mainVal = NewValue
 
         Me.Close()
