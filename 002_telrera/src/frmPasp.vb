@@ -81,7 +81,7 @@ Public Class frmPasp
     End Sub
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
-        Dim it As New ListViewItem
+        Dim it As ListViewItem
 
         ' Anything shorter than 9 characters is replaced with today's date as dd/MM/yyyy, which is
         ' 10 characters.
