@@ -16,10 +16,6 @@ Public Class frmKK
 
     Private bSort As Boolean
     Public chAuto As Boolean = False
-    Private Sub lst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-
-    End Sub
-
     Private Sub frmKK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If lst.SelectedItems.Count > 0 Then
             lst.SelectedItems(0).EnsureVisible()
