@@ -59,12 +59,12 @@ Public Class frmPasp
                 NewValue = NewValue & str.Text & "|"
             Next
             ' Drops the trailing separator, so entries "A" and "B" give "A|B".
-            NewValue = NewValue.Substring(0, NewValue.Length - 1).ToString
+            NewValue = NewValue.Substring(0, NewValue.Length - 1)
             mainVal = NewValue
             Me.Close()
         Else
             ' With an empty list the form stays open.
-            MsgBox("Відсутні значення !!!", 16, "Обмінний файл")
+            MsgBox("Відсутні значення !!!", MsgBoxStyle.Critical, "Обмінний файл")
         End If
     End Sub
 
@@ -81,8 +81,7 @@ Public Class frmPasp
     End Sub
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
-        Dim it As New ListViewItem
-        Dim i As Byte
+        Dim it As ListViewItem
 
         ' Anything shorter than 9 characters is replaced with today's date as dd/MM/yyyy, which is
         ' 10 characters.
@@ -147,7 +146,7 @@ Public Class frmPasp
 
     Private Sub bDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bDel.Click
         If lstVal.SelectedItems.Count > 0 Then
-            If (MsgBox("Видалити значення", 4, "Обмінний файл") = MsgBoxResult.Yes) Then
+            If (MsgBox("Видалити значення", MsgBoxStyle.YesNo, "Обмінний файл") = MsgBoxResult.Yes) Then
                 lstVal.SelectedItems(0).Remove()
                 iSel = 0
             End If
