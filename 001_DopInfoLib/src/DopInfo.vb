@@ -1,5 +1,3 @@
-Imports in4Lib.Global
-
 ''' <summary>
 ''' Holds the latest value of each supplementary field. Each Edit method splits the comma-separated
 ''' string into a modal dialog, then copies the shared sValue into the matching property once the

@@ -1,5 +1,3 @@
-Imports in4lib.MyLib
-
 Public Class frmEV
 
     Private Sub frmEV_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -1,5 +1,3 @@
-Imports in4lib.MyLib
-
 Public Class frmKls
 
     Public oldKey As String
