@@ -146,11 +146,8 @@ Public Class DopInfo
     ''' </summary>
     Sub EditLM(ByVal strIn As String, ByVal mFrm As Form)
         Dim fLM As New frmLM
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         If strBuf.Length = 7 Then
             fLM.tKode.Text = strBuf(0).ToString ' Код
             ' Any value other than "П" selects Strok, and any value other than "Д" selects Sud.
@@ -177,11 +174,8 @@ Public Class DopInfo
     End Sub
     Sub EditPV(ByVal strIn As String, ByVal mFrm As Form)
         Dim fPV As New frmPV
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         ' Exactly two fields are needed; any other count leaves both inputs empty.
         If strBuf.Length = 2 Then
             fPV.tKode.Text = strBuf(0)
@@ -195,11 +189,8 @@ Public Class DopInfo
 
     Sub EditAD(ByVal strIn As String, ByVal mFrm As Form)
         Dim fAD As New frmAD
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         ' Pads or truncates to six slots, so indices 0 to 4 always exist even when the string has
         ' fewer fields.
         If strBuf.Length <> 5 Then
@@ -221,16 +212,14 @@ Public Class DopInfo
     Sub EditPP(ByVal strIn As String, ByVal mFrm As Form)
 
         Dim fPP As New frmPP
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim stTmp(), res(), strVal() As String
         Dim I As Int16
         Dim J As Int16
 
-        Dim lvwNew As New ListViewItem
+        Dim lvwNew As ListViewItem
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
+        strBuf = strIn.Split(",")
         ' Pads to four slots. Comparing with Nothing treats an empty string as equal, so empty
         ' fields also become "-".
         ReDim Preserve strBuf(3)
@@ -247,8 +236,7 @@ Public Class DopInfo
         If stTmp.Length > 1 Then
             For I = 0 To stTmp.Length - 1
                 For J = 0 To 2 ' 2- 3 values
-                    strTmp = strBuf(J)
-                    strVal = strTmp.Split("|")
+                    strVal = strBuf(J).Split("|")
                     ' Trims or pads every field to the row count, so extra parts in later fields
                     ' are dropped.
                     ReDim Preserve strVal(stTmp.Length - 1)
@@ -281,11 +269,8 @@ Public Class DopInfo
     End Sub
     Sub EditPZ(ByVal strIn As String, ByVal mFrm As Form)
         Dim fPZ As New frmPZ
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         ' Padding guarantees indices 0 to 3 exist; a missing field shows as an empty input.
         ReDim Preserve strBuf(4)
 
@@ -300,11 +285,8 @@ Public Class DopInfo
     End Sub
     Sub EditTM(ByVal strIn As String, ByVal mFrm As Form)
         Dim fTM As New frmTM
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         ' Any count other than four fields leaves both radio buttons as the designer set them.
         ' With exactly four, only "Е" selects t2.
         If strBuf.Length <> 4 Then
@@ -326,14 +308,12 @@ Public Class DopInfo
     End Sub
     Sub EditEV(ByVal strIn As String, ByVal mFrm As Form)
         Dim fEV As New frmEV()
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
 
         ' Any failure while filling the form, including a Nothing input, is swallowed, so the
         ' dialog still opens.
         Try
-            strTmp = strIn
-            strBuf = strTmp.Split(",")
+            strBuf = strIn.Split(",")
             ReDim Preserve strBuf(7)
             For K As Int16 = 0 To strBuf.Length - 1
                 If strBuf(K) = Nothing Then
@@ -366,16 +346,14 @@ Public Class DopInfo
     End Sub
     Sub EditLS(ByVal strIn As String, ByVal mFrm As Form)
         Dim fLS As New frmLS
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim stTmp() As String
         Dim strItem As String
         Dim lvwNew As ListViewItem
 
 
         Try
-            strTmp = strIn
-            strBuf = strTmp.Split(",")
+            strBuf = strIn.Split(",")
             ReDim Preserve strBuf(6)
             ' Each "|" part of the first field becomes one list row.
             stTmp = strBuf(0).Split("|")
@@ -407,12 +385,10 @@ Public Class DopInfo
     End Sub
     Sub EditLE(ByVal strIn As String, ByVal mFrm As Form)
         Dim fLE As New frmLE
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim I As Int16
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
+        strBuf = strIn.Split(",")
         ' Pads to fourteen slots so indices 0 to 12 exist; empty or missing fields show as "-".
         ReDim Preserve strBuf(13)
 
@@ -443,12 +419,10 @@ Public Class DopInfo
 
     Sub EditSL(ByVal strIn As String, ByVal mFrm As Form)
         Dim fSL As New frmSL
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim I As Int16
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
+        strBuf = strIn.Split(",")
         ' Pads to eleven slots so indices 0 to 9 exist; the unit is field 4 here, not field 7 as
         ' in EditLE.
         ReDim Preserve strBuf(10)
@@ -485,16 +459,13 @@ Public Class DopInfo
     Sub EditTV(ByVal strIn As String, ByVal mFrm As Form)
 
         Dim fTV As New frmTV
-        Dim strTmp As String
         Dim I As Int16
-        Dim J As Int16
         Dim stTmp() As String
         Dim lvwNew As ListViewItem
 
-        strTmp = strIn
         ' Split always returns at least one element, so an empty string still yields one empty
         ' row.
-        stTmp = strTmp.Split("|")
+        stTmp = strIn.Split("|")
 
         If stTmp.Length > 1 Then
             For I = 0 To stTmp.Length - 1
@@ -536,15 +507,13 @@ Public Class DopInfo
     End Sub
     Sub EditAU(ByVal strIn As String, ByVal mFrm As Form)
         Dim f As New frmAU
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim stTmp(), res(), strVal() As String
         Dim I As Int16
         Dim J As Int16
         Dim lvwNew As ListViewItem
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
+        strBuf = strIn.Split(",")
         ' Same row building as EditPP, over nine fields instead of three.
         ReDim Preserve strBuf(9)
 
@@ -559,8 +528,7 @@ Public Class DopInfo
         If stTmp.Length > 1 Then
             For I = 0 To stTmp.Length - 1
                 For J = 0 To 8
-                    strTmp = strBuf(J)
-                    strVal = strTmp.Split("|")
+                    strVal = strBuf(J).Split("|")
                     ReDim Preserve strVal(stTmp.Length - 1)
                     For K As Int16 = 0 To strVal.Length - 1
                         If strVal(K) = Nothing Then
