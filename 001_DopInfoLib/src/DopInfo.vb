@@ -149,7 +149,7 @@ Public Class DopInfo
         Dim strBuf As String() = strIn.Split(",")
 
         If strBuf.Length = 7 Then
-            fLM.tKode.Text = strBuf(0).ToString ' Код
+            fLM.tKode.Text = strBuf(0) ' Код
             ' Any value other than "П" selects Strok, and any value other than "Д" selects Sud.
             If strBuf(1) = "П" Then 'Постановление или нет
                 fLM.Post.Checked = True
@@ -161,10 +161,10 @@ Public Class DopInfo
             Else
                 fLM.Sud.Checked = True
             End If
-            fLM.tDate.Text = strBuf(3).ToString ' Дата
-            fLM.tRegNum.Text = strBuf(4).ToString ' Номер регистрации
-            fLM.tIdent.Text = strBuf(5).ToString ' Идентификатор
-            fLM.tEval.Text = strBuf(6).ToString ' Оценка
+            fLM.tDate.Text = strBuf(3) ' Дата
+            fLM.tRegNum.Text = strBuf(4) ' Номер регистрации
+            fLM.tIdent.Text = strBuf(5) ' Идентификатор
+            fLM.tEval.Text = strBuf(6) ' Оценка
 
         End If
         fLM.ShowDialog(mFrm)
@@ -256,7 +256,7 @@ Public Class DopInfo
         End If
         For J = 0 To res.Length - 1
             ' Drops the trailing comma added after the last field.
-            res(J) = res(J).Substring(0, res(J).Length - 1).ToString
+            res(J) = res(J).Substring(0, res(J).Length - 1)
 
             lvwNew = New ListViewItem
             lvwNew.Text = res(J)
@@ -545,13 +545,13 @@ Public Class DopInfo
             Next
         End If
         For J = 0 To res.Length - 1
-            res(J) = res(J).Substring(0, res(J).Length - 1).ToString
+            res(J) = res(J).Substring(0, res(J).Length - 1)
 
             lvwNew = New ListViewItem
             lvwNew.Text = res(J)
             f.lstVal.Items.Add(lvwNew)
         Next
-        f.tAU.Text = strIn.ToString 'владелец
+        f.tAU.Text = strIn 'владелец
 
         f.ShowDialog(mFrm)
         AU = sValue

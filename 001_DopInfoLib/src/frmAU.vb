@@ -21,17 +21,17 @@ Public Class frmAU
     End Sub
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
-        If GetMyStr.ToString <> "-,-,-,-,-,-,-,-,-" Then
+        If GetMyStr <> "-,-,-,-,-,-,-,-,-" Then
             ' iOperand 1 appends a new address; 2 replaces the item chosen in bEdit and leaves
             ' edit mode.
             Select Case iOperand
                 Case 1
                     Dim itNew As New ListViewItem
-                    itNew.Text = GetMyStr.ToString
+                    itNew.Text = GetMyStr
                     lstVal.Items.Add(itNew)
                     iOperand = 1
                 Case 2
-                    lstVal.Items.Item(iSel).Text = GetMyStr.ToString
+                    lstVal.Items.Item(iSel).Text = GetMyStr
                     lstVal.Enabled = True
                     bEdit.Enabled = True
                     bDel.Enabled = True
@@ -141,11 +141,11 @@ Public Class frmAU
             ' Only entries with exactly nine fields are loaded back into the inputs. Edit mode is
             ' entered even when they are not.
             If t.Length = 9 Then
-                tCountryKode.Text = t(0).ToString
-                tPostIndex.Text = t(1).ToString
-                tObl.Text = t(2).ToString & "," & t(3).ToString
+                tCountryKode.Text = t(0)
+                tPostIndex.Text = t(1)
+                tObl.Text = t(2) & "," & t(3)
 
-                Dim d() As String = t(4).ToString.Split(New Char() {"."c}, 2)
+                Dim d() As String = t(4).Split(New Char() {"."c}, 2)
                 If d.Length <> 2 Then
                     ' Makes d(1) exist when the value has no dot.
                     ReDim Preserve d(2)
@@ -153,7 +153,7 @@ Public Class frmAU
                 tMType.Text = d(0) & If(d.Length = 2, ".", "")
                 tNPName.Text = d(1)
 
-                d = t(5).ToString.Split(New Char() {"."c}, 2)
+                d = t(5).Split(New Char() {"."c}, 2)
                 If d.Length <> 2 Then
                     ReDim Preserve d(2)
                 End If
@@ -271,7 +271,7 @@ Public Class frmAU
                 For j = 0 To s.Length - 1
                     ' Strips the trailing comma so the split below yields exactly nine fields per
                     ' address.
-                    s(j) = s(j).Substring(0, s(j).Length - 1).ToString
+                    s(j) = s(j).Substring(0, s(j).Length - 1)
                 Next
                 For ik = 0 To 8
                     For jk = 0 To s.Length - 1

@@ -167,7 +167,7 @@ Public Class frmLS
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
         Dim itm As ListViewItem
-        If Me.tKode.Text.Trim.ToString.Length > 0 Then
+        If Me.tKode.Text.Trim.Length > 0 Then
             For Each itm In Me.lstVal.Items
                 ' The duplicate check is an exact text match.
                 If itm.Text = Me.tKode.Text Then

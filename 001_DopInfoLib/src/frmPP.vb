@@ -58,7 +58,7 @@ Partial Public Class frmPP
                 Next
 
                 For i = 0 To MyStr.Length - 1
-                    MyStr(i) = MyStr(i).Substring(0, MyStr(i).Length - 1).ToString
+                    MyStr(i) = MyStr(i).Substring(0, MyStr(i).Length - 1)
                 Next
 
                 For j = 0 To 2

@@ -99,7 +99,7 @@ Public Class frmTV
             Next
             ' Drops the trailing "|", e.g. "Ф|Ю|" becomes "Ф|Ю". The list is never empty here, so
             ' the length is at least 2.
-            sValue = sValue.Substring(0, sValue.Length - 1).ToString
+            sValue = sValue.Substring(0, sValue.Length - 1)
             Me.Close()
         Else
             ' With no items sValue stays empty and the form stays open.
