@@ -134,7 +134,6 @@ Public Class frmAU
 
     Private Sub bEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bEdit.Click
         If lstVal.SelectedItems.Count > 0 Then
-            Dim i As Short
             Dim OrigStr As String = lstVal.SelectedItems.Item(0).Text
             Dim t() As String = OrigStr.Split(","c)
             iOperand = 2

@@ -46,7 +46,7 @@ Public Class frmTV
     End Sub
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
-        Dim Item As New ListViewItem
+        Dim Item As ListViewItem
         With Me
             Select Case iOperand
                 Case 1  'нове значення
@@ -68,8 +68,6 @@ Public Class frmTV
                     lstVal.Enabled = True : bEdit.Enabled = True : bDel.Enabled = True
                     iOperand = 1
             End Select
-
-            Dim ua As Byte
         End With
     End Sub
 
