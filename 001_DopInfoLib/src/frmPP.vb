@@ -21,7 +21,6 @@ Partial Public Class frmPP
 
     Private Sub bR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bR.Click
         Dim frm As New frmCmb
-        Dim kls As New in4lib.MyLib
         kls.FillCmbCls(frm.lstKls, "gr", Me.tCountryKode.Text)
         frm.ShowDialog(Me)
         frm.Dispose()
