@@ -1,5 +1,3 @@
-Imports in4Lib.Global
-
 ''' <summary>
 ''' Holds the latest value of each supplementary field. Each Edit method splits the comma-separated
 ''' string into a modal dialog, then copies the shared sValue into the matching property once the
@@ -148,13 +146,10 @@ Public Class DopInfo
     ''' </summary>
     Sub EditLM(ByVal strIn As String, ByVal mFrm As Form)
         Dim fLM As New frmLM
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         If strBuf.Length = 7 Then
-            fLM.tKode.Text = strBuf(0).ToString ' Код
+            fLM.tKode.Text = strBuf(0) ' Код
             ' Any value other than "П" selects Strok, and any value other than "Д" selects Sud.
             If strBuf(1) = "П" Then 'Постановление или нет
                 fLM.Post.Checked = True
@@ -166,10 +161,10 @@ Public Class DopInfo
             Else
                 fLM.Sud.Checked = True
             End If
-            fLM.tDate.Text = strBuf(3).ToString ' Дата
-            fLM.tRegNum.Text = strBuf(4).ToString ' Номер регистрации
-            fLM.tIdent.Text = strBuf(5).ToString ' Идентификатор
-            fLM.tEval.Text = strBuf(6).ToString ' Оценка
+            fLM.tDate.Text = strBuf(3) ' Дата
+            fLM.tRegNum.Text = strBuf(4) ' Номер регистрации
+            fLM.tIdent.Text = strBuf(5) ' Идентификатор
+            fLM.tEval.Text = strBuf(6) ' Оценка
 
         End If
         fLM.ShowDialog(mFrm)
@@ -179,11 +174,8 @@ Public Class DopInfo
     End Sub
     Sub EditPV(ByVal strIn As String, ByVal mFrm As Form)
         Dim fPV As New frmPV
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         ' Exactly two fields are needed; any other count leaves both inputs empty.
         If strBuf.Length = 2 Then
             fPV.tKode.Text = strBuf(0)
@@ -197,11 +189,8 @@ Public Class DopInfo
 
     Sub EditAD(ByVal strIn As String, ByVal mFrm As Form)
         Dim fAD As New frmAD
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         ' Pads or truncates to six slots, so indices 0 to 4 always exist even when the string has
         ' fewer fields.
         If strBuf.Length <> 5 Then
@@ -223,16 +212,14 @@ Public Class DopInfo
     Sub EditPP(ByVal strIn As String, ByVal mFrm As Form)
 
         Dim fPP As New frmPP
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim stTmp(), res(), strVal() As String
         Dim I As Int16
         Dim J As Int16
 
-        Dim lvwNew As New ListViewItem
+        Dim lvwNew As ListViewItem
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
+        strBuf = strIn.Split(",")
         ' Pads to four slots. Comparing with Nothing treats an empty string as equal, so empty
         ' fields also become "-".
         ReDim Preserve strBuf(3)
@@ -249,8 +236,7 @@ Public Class DopInfo
         If stTmp.Length > 1 Then
             For I = 0 To stTmp.Length - 1
                 For J = 0 To 2 ' 2- 3 values
-                    strTmp = strBuf(J)
-                    strVal = strTmp.Split("|")
+                    strVal = strBuf(J).Split("|")
                     ' Trims or pads every field to the row count, so extra parts in later fields
                     ' are dropped.
                     ReDim Preserve strVal(stTmp.Length - 1)
@@ -270,7 +256,7 @@ Public Class DopInfo
         End If
         For J = 0 To res.Length - 1
             ' Drops the trailing comma added after the last field.
-            res(J) = res(J).Substring(0, res(J).Length - 1).ToString
+            res(J) = res(J).Substring(0, res(J).Length - 1)
 
             lvwNew = New ListViewItem
             lvwNew.Text = res(J)
@@ -283,11 +269,8 @@ Public Class DopInfo
     End Sub
     Sub EditPZ(ByVal strIn As String, ByVal mFrm As Form)
         Dim fPZ As New frmPZ
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         ' Padding guarantees indices 0 to 3 exist; a missing field shows as an empty input.
         ReDim Preserve strBuf(4)
 
@@ -302,11 +285,8 @@ Public Class DopInfo
     End Sub
     Sub EditTM(ByVal strIn As String, ByVal mFrm As Form)
         Dim fTM As New frmTM
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String() = strIn.Split(",")
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
         ' Any count other than four fields leaves both radio buttons as the designer set them.
         ' With exactly four, only "Е" selects t2.
         If strBuf.Length <> 4 Then
@@ -328,14 +308,12 @@ Public Class DopInfo
     End Sub
     Sub EditEV(ByVal strIn As String, ByVal mFrm As Form)
         Dim fEV As New frmEV()
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
 
         ' Any failure while filling the form, including a Nothing input, is swallowed, so the
         ' dialog still opens.
         Try
-            strTmp = strIn
-            strBuf = strTmp.Split(",")
+            strBuf = strIn.Split(",")
             ReDim Preserve strBuf(7)
             For K As Int16 = 0 To strBuf.Length - 1
                 If strBuf(K) = Nothing Then
@@ -368,16 +346,14 @@ Public Class DopInfo
     End Sub
     Sub EditLS(ByVal strIn As String, ByVal mFrm As Form)
         Dim fLS As New frmLS
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim stTmp() As String
         Dim strItem As String
         Dim lvwNew As ListViewItem
 
 
         Try
-            strTmp = strIn
-            strBuf = strTmp.Split(",")
+            strBuf = strIn.Split(",")
             ReDim Preserve strBuf(6)
             ' Each "|" part of the first field becomes one list row.
             stTmp = strBuf(0).Split("|")
@@ -409,12 +385,10 @@ Public Class DopInfo
     End Sub
     Sub EditLE(ByVal strIn As String, ByVal mFrm As Form)
         Dim fLE As New frmLE
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim I As Int16
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
+        strBuf = strIn.Split(",")
         ' Pads to fourteen slots so indices 0 to 12 exist; empty or missing fields show as "-".
         ReDim Preserve strBuf(13)
 
@@ -445,12 +419,10 @@ Public Class DopInfo
 
     Sub EditSL(ByVal strIn As String, ByVal mFrm As Form)
         Dim fSL As New frmSL
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim I As Int16
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
+        strBuf = strIn.Split(",")
         ' Pads to eleven slots so indices 0 to 9 exist; the unit is field 4 here, not field 7 as
         ' in EditLE.
         ReDim Preserve strBuf(10)
@@ -487,16 +459,13 @@ Public Class DopInfo
     Sub EditTV(ByVal strIn As String, ByVal mFrm As Form)
 
         Dim fTV As New frmTV
-        Dim strTmp As String
         Dim I As Int16
-        Dim J As Int16
         Dim stTmp() As String
         Dim lvwNew As ListViewItem
 
-        strTmp = strIn
         ' Split always returns at least one element, so an empty string still yields one empty
         ' row.
-        stTmp = strTmp.Split("|")
+        stTmp = strIn.Split("|")
 
         If stTmp.Length > 1 Then
             For I = 0 To stTmp.Length - 1
@@ -538,15 +507,13 @@ Public Class DopInfo
     End Sub
     Sub EditAU(ByVal strIn As String, ByVal mFrm As Form)
         Dim f As New frmAU
-        Dim strTmp As String
-        Dim strBuf As String() = {}
+        Dim strBuf As String()
         Dim stTmp(), res(), strVal() As String
         Dim I As Int16
         Dim J As Int16
         Dim lvwNew As ListViewItem
 
-        strTmp = strIn
-        strBuf = strTmp.Split(",")
+        strBuf = strIn.Split(",")
         ' Same row building as EditPP, over nine fields instead of three.
         ReDim Preserve strBuf(9)
 
@@ -561,8 +528,7 @@ Public Class DopInfo
         If stTmp.Length > 1 Then
             For I = 0 To stTmp.Length - 1
                 For J = 0 To 8
-                    strTmp = strBuf(J)
-                    strVal = strTmp.Split("|")
+                    strVal = strBuf(J).Split("|")
                     ReDim Preserve strVal(stTmp.Length - 1)
                     For K As Int16 = 0 To strVal.Length - 1
                         If strVal(K) = Nothing Then
@@ -579,13 +545,13 @@ Public Class DopInfo
             Next
         End If
         For J = 0 To res.Length - 1
-            res(J) = res(J).Substring(0, res(J).Length - 1).ToString
+            res(J) = res(J).Substring(0, res(J).Length - 1)
 
             lvwNew = New ListViewItem
             lvwNew.Text = res(J)
             f.lstVal.Items.Add(lvwNew)
         Next
-        f.tAU.Text = strIn.ToString 'владелец
+        f.tAU.Text = strIn 'владелец
 
         f.ShowDialog(mFrm)
         AU = sValue

@@ -21,7 +21,6 @@ Partial Public Class frmPP
 
     Private Sub bR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bR.Click
         Dim frm As New frmCmb
-        Dim kls As New in4lib.MyLib
         kls.FillCmbCls(frm.lstKls, "gr", Me.tCountryKode.Text)
         frm.ShowDialog(Me)
         frm.Dispose()
@@ -58,7 +57,7 @@ Partial Public Class frmPP
                 Next
 
                 For i = 0 To MyStr.Length - 1
-                    MyStr(i) = MyStr(i).Substring(0, MyStr(i).Length - 1).ToString
+                    MyStr(i) = MyStr(i).Substring(0, MyStr(i).Length - 1)
                 Next
 
                 For j = 0 To 2

@@ -46,7 +46,7 @@ Public Class frmTV
     End Sub
 
     Private Sub bAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAdd.Click
-        Dim Item As New ListViewItem
+        Dim Item As ListViewItem
         With Me
             Select Case iOperand
                 Case 1  'нове значення
@@ -68,8 +68,6 @@ Public Class frmTV
                     lstVal.Enabled = True : bEdit.Enabled = True : bDel.Enabled = True
                     iOperand = 1
             End Select
-
-            Dim ua As Byte
         End With
     End Sub
 
@@ -99,7 +97,7 @@ Public Class frmTV
             Next
             ' Drops the trailing "|", e.g. "Ф|Ю|" becomes "Ф|Ю". The list is never empty here, so
             ' the length is at least 2.
-            sValue = sValue.Substring(0, sValue.Length - 1).ToString
+            sValue = sValue.Substring(0, sValue.Length - 1)
             Me.Close()
         Else
             ' With no items sValue stays empty and the form stays open.
