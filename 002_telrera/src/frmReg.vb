@@ -1,5 +1,3 @@
-
-
 Public Class frmReg
 
     Public Sub New()
