@@ -1,10 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     Private Sub lstDil_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstDil.SelectedIndexChanged
         Dim bl As Boolean
         Dim lItem As New ListViewItem

@@ -3,11 +3,6 @@ Imports System.IO
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-
-#Region " Windows Form Designer generated code "
-#End Region
-
-
     Private Sub tbMain_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles tbMain.ButtonClick
         ' Buttons are dispatched by their Tag string, so each Tag must match one of these cases
         ' exactly.

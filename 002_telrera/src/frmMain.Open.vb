@@ -5,9 +5,6 @@ Imports System.IO
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-#End Region
-
 	Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
 		End
 	End Sub

@@ -2,8 +2,6 @@ Option Strict Off
 Option Explicit On 
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
-#Region "Зміні"
-#End Region
 
 #Region "Запис у файл ДЗК1"
     ''' <summary>

@@ -2,9 +2,6 @@ Imports System.IO
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-#End Region
-
 #Region "Форматтвання та запис у файли"
 
     Private Sub SaveFileRegion()

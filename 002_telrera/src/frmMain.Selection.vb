@@ -3,10 +3,6 @@ Option Explicit On
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
 	Private Sub SelectMe(ByVal key As String, ByVal bHow As String, ByVal sVal As String, _
 	ByVal iSelInd As Short)
 		Dim oRow As DataRow

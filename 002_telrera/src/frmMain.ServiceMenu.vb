@@ -1,11 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
-
     Private Sub cMnuAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cMnuAll.Click
         ' не боятись, а просто обробляти і все ))
         ' заповнюємо все значеннями з одного

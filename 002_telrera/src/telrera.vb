@@ -1,10 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     Private Sub mnuParcelToExel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuParcelToExel.Click
         'Перевіримо, чи встановлено MS Excel...
         Try
