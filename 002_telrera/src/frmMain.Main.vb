@@ -29,9 +29,6 @@ Partial Public Class frmMain
         MyBase.Dispose(disposing)
     End Sub
 
-    'NOTE: The following procedure is required by the Windows Form Designer
-    'It can be modified using the Windows Form Designer.  
-    'Do not modify it using the code editor.
 #End Region
 
 End Class
